@@ -1,0 +1,330 @@
+Imports WMPLib
+Imports System.IO
+Imports System.Net
+Imports System.Math
+Imports Microsoft.VisualBasic.FileIO
+Imports System.ComponentModel
+Partial Public Class ePlay
+    Inherits System.Windows.Forms.Form
+    Dim PlayaChEm As String : Dim PlayaChPw As String
+
+    Private Sub btnLogB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim Pset As String
+        Dim AckBack As Boolean = False
+        If Not txtLog1B.Text = "" Then
+            If My.Computer.FileSystem.FileExists(Fldr & txtLog1B.Text) Then Kill(Fldr & txtLog1B.Text)
+            Try
+                My.Computer.Network.DownloadFile _
+              ("ftp://ftp.streamhub.example/ePlay/playaz/" & LCase(txtLog1B.Text) & "/reg.dat", _
+              Fldr & txtLog1B.Text, "upload@streamhub.example", "YOUR_FTP_PASSWORD")
+            Catch ex As Exception
+                lblPlayaStat.Text = "ePlayaz: Offline"
+                lblStatus.Text = "Account fetch failed! - Account not found"
+                MsgBox("Unable to retrieve account details !" & vbCr & vbCr & "Account not found on server !", MsgBoxStyle.Critical)
+                AckBack = True
+            End Try
+            If AckBack = False Then
+                Pset = My.Computer.FileSystem.ReadAllText(Fldr & txtLog1B.Text)
+                DND = Pset
+                Decrypt_settings()
+                If CDate(DND.Split("¬")(5)) = CDate(dtpLog.Text) Then
+                    lblStatus.Text = "E-mailing your password..."
+                    Application.DoEvents()
+                    PlayaRN = DND.Split("¬")(3) : PlayaSN = DND.Split("¬")(2) : DND = DND.Split("¬")(0)
+                    SendPasswordMail()
+                    lblStatus.Text = "Password sent by e-mail"
+                    MsgBox("Password was sent by e-mail !", MsgBoxStyle.Information)
+                Else
+                    lblStatus.Text = "Security failure: Access denied!"
+                    MsgBox("Date of birth could not be verified !" & vbCr & "DOB entered is incorrect !", MsgBoxStyle.Exclamation)
+                    AckBack = True
+                End If
+            End If
+            If My.Computer.FileSystem.FileExists(Fldr & txtLog1B.Text) Then Kill(Fldr & txtLog1B.Text)
+        Else
+            MsgBox("You must enter your e-mail address !", MsgBoxStyle.Exclamation)
+        End If
+    End Sub
+    Private Sub btnRegGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        tabs.TabPages.Add(tabReg)
+        tabs.SelectTab(tabReg)
+    End Sub
+    Private Sub tabCharts_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim Count, AehemZ As Integer
+        Dim line As String
+        If ChartsLoad = False Then
+            lblStatus.Text = "Analysing usage data: Movies..."
+            Application.DoEvents()
+            Try
+
+                Dim ftpRequest As Net.FtpWebRequest = _
+                CType(Net.WebRequest.Create("ftp://ftp.streamhub.example/ePlay/mcharts/"), Net.FtpWebRequest)
+                ftpRequest.Method = Net.WebRequestMethods.Ftp.ListDirectory
+                ftpRequest.Credentials = _
+                New Net.NetworkCredential("upload@streamhub.example", "YOUR_FTP_PASSWORD")
+                Dim FTPResp As Net.FtpWebResponse = CType(ftpRequest.GetResponse(), Net.FtpWebResponse)
+                Dim dirFTPStream As IO.Stream = FTPResp.GetResponseStream()
+                Dim FTPReader As New IO.StreamReader(dirFTPStream, True)
+                While dirFTPStream.CanRead
+                    line = FTPReader.ReadLine()
+                    If Not line = "." And Not line = ".." And Not line = "" Then
+                        lstChtTits.Items.Add(line)
+                    End If
+                End While
+                dirFTPStream.Close()
+                FTPReader.Close()
+            Catch ex As Exception
+                If lstTitles.Items.Count = 0 Then
+                    MsgBox("Movie charts could not be obtained" & vbCr & "from the StreamHub server !" & vbCr & vbCr & _
+                           "Check your internet connection & firewall!", MsgBoxStyle.Exclamation, _
+                           "StreamHub server error:")
+                End If
+            End Try
+
+            While AehemZ < lstChtTits.Items.Count
+                line = lstChtTits.Items(AehemZ)
+                dgvSYSmov.Rows.Add(line)
+                Try
+                    My.Computer.Network.DownloadFile( _
+                    "ftp://ftp.streamhub.example/ePlay/mcharts/" & line, _
+                    Fldr & "cache\" & line, "upload@streamhub.example", "YOUR_FTP_PASSWORD")
+                    Count = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & line)
+                    dgvSYSmov.Item(1, AehemZ).Value = Count
+                Catch ex As Exception
+                End Try
+
+                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & line) Then Kill(Fldr & "cache\" & line)
+                AehemZ += 1
+            End While
+            dgvSYSmov.Sort(Column28, ComponentModel.ListSortDirection.Descending)
+
+            AehemZ = 0 : While AehemZ < 10 And AehemZ < dgvSYSmov.Rows.Count
+                Dim ears As String = AehemZ + 1
+                dgvTop10Mv.Rows.Add(ears)
+                dgvTop10Mv.Item(1, AehemZ).Value = dgvSYSmov.Item(0, AehemZ).Value
+                dgvTop10Mv.Item(2, AehemZ).Value = dgvSYSmov.Item(1, AehemZ).Value
+                AehemZ += 1
+            End While
+            ChartsLoad = True
+        End If
+    End Sub
+    Private Sub ShowLogoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If ShowLogoToolStripMenuItem.CheckState = CheckState.Checked Then
+            EPLogo = True
+        Else
+            EPLogo = False
+        End If
+        SaveSettings()
+    End Sub
+    Private Sub chkLog2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If chkLog2.CheckState = CheckState.Checked Then
+            Zautlog = True
+        Else
+            Zautlog = False
+        End If
+        Zuname = txtLog1.Text
+        Zpword = txtLog2.Text
+        SaveSettings()
+    End Sub
+    Private Sub SaveMovie()
+        Dim sr As Integer = SaveMovNum
+        Dim MovFile As String = dgvMovs.Item(0, sr).Value & ".ePlay"
+        MovFile = MovFile.Replace(ProcessPath, "")
+        My.Computer.FileSystem.WriteAllText(Fldr & "Movies\" & MovFile, _
+                        dgvMovs.Item(5, sr).Value & "^" & dgvMovs.Item(6, sr).Value & "^" & _
+                        dgvMovs.Item(7, sr).Value & "^" & dgvMovs.Item(8, sr).Value & "^" & _
+                        dgvMovs.Item(9, sr).Value & "^" & dgvMovs.Item(10, sr).Value & "^" & _
+                        dgvMovs.Item(11, sr).Value & "^" & dgvMovs.Item(12, sr).Value & "^" & _
+                        dgvMovs.Item(13, sr).Value & "^" & dgvMovs.Item(14, sr).Value & "^" & _
+                        dgvMovs.Item(18, sr).Value & "^" & dgvMovs.Item(19, sr).Value & "^" & _
+                        dgvMovs.Item(17, sr).Value & "^" & dgvMovs.Item(4, sr).Value & "^" & _
+                        dgvMovs.Item(20, sr).Value, False)
+    End Sub
+    Private Sub IncrementUser()
+        If PlayaOL = True Then
+            If My.Computer.FileSystem.FileExists(Fldr & "Cache\enum") Then _
+                Kill(Fldr & "Cache\enum")
+            Try
+                My.Computer.Network.DownloadFile _
+              ("ftp://ftp.streamhub.example/ePlay/playaz/" & PlayaEM & "/enum", _
+              Fldr & "Cache/enum", "upload@streamhub.example", "YOUR_FTP_PASSWORD")
+                Dim increment As Integer
+                increment = My.Computer.FileSystem.ReadAllText(Fldr & "Cache\enum")
+                increment += 1 : WatchCount = increment
+                My.Computer.FileSystem.WriteAllText(Fldr & "Cache\enum", increment, False)
+                My.Computer.Network.UploadFile _
+                (Fldr & "Cache/enum", "ftp://ftp.streamhub.example/ePlay/playaz/" & PlayaEM & "/enum")
+                CalculateRank()
+            Catch ex As Exception
+            End Try
+            Dim updatepath As String
+            updatepath = Now.Year & "-" & Now.Month
+            'inc moviez charts
+            Try
+                My.Computer.Network.DownloadFile _
+              ("ftp://ftp.streamhub.example/ePlay/ucharts/" & updatepath & "/" & PlayaSN, _
+              Fldr & "cache\enumM", "upload@streamhub.example", "YOUR_FTP_PASSWORD")
+                Dim increment As Integer
+                increment = My.Computer.FileSystem.ReadAllText(Fldr & "cache\enumM")
+                increment += 1
+                My.Computer.FileSystem.WriteAllText(Fldr & "cache\enumM", increment, False)
+            Catch ex As Exception
+                My.Computer.FileSystem.WriteAllText(Fldr & CurrTitle, "1", False)
+            End Try
+            Try
+                My.Computer.Network.UploadFile _
+                (Fldr & "cache\enumM", "ftp://ftp.streamhub.example/ePlay/ucharts/" & updatepath & "/" & PlayaSN, _
+                "upload@streamhub.example", "YOUR_FTP_PASSWORD")
+            Catch ex As Exception
+                If My.Computer.FileSystem.FileExists(Fldr & "cache\enumM") Then _
+                    Kill(Fldr & "cache\enumM")
+            End Try
+
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\enumM") Then _
+                        Kill(Fldr & "cache\enumM")
+        End If
+    End Sub
+    Private Sub btnAcSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        PlayaEM = txtAcEmail.Text
+        PlayaPW = txtAcPword.Text
+        PlayaSN = txtAcSname.Text
+        PlayaRN = txtAcRname.Text
+        If cmbAcSex.Text = "I'm a boy" Then PlayaSX = "M" Else PlayaSX = "F"
+        PlayaDB = dtpAcDOB.Text
+        PlayaCT = cmbAcCunt.Text
+        SaveAccount()
+        If Not PlayaChEm = txtAcEmail.Text Then MsgBox _
+        ("Your e-mail address was changed!", MsgBoxStyle.Information)
+        If Not PlayaChPw = txtAcPword.Text Then MsgBox _
+        ("Your password was changed!", MsgBoxStyle.Information)
+        PlayaChEm = PlayaEM : PlayaChPw = PlayaPW
+        lblStatus.Text = "Account details saved"
+    End Sub
+    Private Sub SaveAccount()
+        Dim Pset As String
+        Pset = PlayaPW & "¬" & PlayaSN & "¬" & PlayaRN & "¬" & PlayaSX & "¬" & PlayaDB & "¬" & PlayaRK & "¬" & PlayaCT & "¬" & Uname & "¬" & PlayaJN & "¬" & PlayaZA & "¬" & PlayaZB & "¬" & PlayaZC & "¬" & PlayaZD & "¬" & PlayaZE & "¬" & PlayaZF & "¬" & PlayaZG & "¬" & PlayaZH
+        DND = Pset
+        EncryptSettings()
+        Pset = DND
+        My.Computer.FileSystem.WriteAllText(Fldr & PlayaEM, Pset, False)
+        Try
+            My.Computer.Network.UploadFile _
+              (Fldr & PlayaEM, "ftp://ftp.streamhub.example/ePlay/playaz/" & LCase(PlayaEM) & "/reg.dat", _
+              "upload@streamhub.example", "YOUR_FTP_PASSWORD")
+            Kill(Fldr & PlayaEM)
+        Catch ex As Exception
+        End Try
+    End Sub
+    Private Sub btnACSsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        lblStatus.Text = "Saving changes to profile"
+        Application.DoEvents()
+        If chkACS0.CheckState = CheckState.Checked Then PlayaZA = True Else PlayaZA = False
+        If chkACS1.CheckState = CheckState.Checked Then PlayaZB = True Else PlayaZB = False
+        If chkACS2.CheckState = CheckState.Checked Then PlayaZD = True Else PlayaZD = False
+        If chkACS3.CheckState = CheckState.Checked Then PlayaZE = True Else PlayaZE = False
+        If chkACS4.CheckState = CheckState.Checked Then PlayaZF = True Else PlayaZF = False
+        If chkACS5.CheckState = CheckState.Checked Then PlayaZC = True Else PlayaZC = False
+        If chkACS6.CheckState = CheckState.Checked Then PlayaZG = True Else PlayaZG = False
+        PlayaZH = numACS.Value
+        SaveAccount()
+        lblStatus.Text = "Ready"
+    End Sub
+    Private Sub ToolStripMenuItem10_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If TVfileMenuItem10.CheckState = CheckState.Checked Then
+            dgvTV.Columns(0).Visible = True
+        Else
+            dgvTV.Columns(0).Visible = False
+        End If
+    End Sub
+    Private Sub ToolStripMenuItem11_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If ToolStripMenuItem11.CheckState = CheckState.Checked Then
+            dgvTV.Columns(1).Visible = True
+        Else
+            dgvTV.Columns(1).Visible = False
+        End If
+    End Sub
+    Private Sub ToolStripMenuItem12_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If ToolStripMenuItem12.CheckState = CheckState.Checked Then
+            dgvTV.Columns(2).Visible = True
+        Else
+            dgvTV.Columns(2).Visible = False
+        End If
+    End Sub
+    Private Sub ToolStripMenuItem13_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If ToolStripMenuItem13.CheckState = CheckState.Checked Then
+            dgvTV.Columns(3).Visible = True
+        Else
+            dgvTV.Columns(3).Visible = False
+        End If
+    End Sub
+    Private Sub ToolStripMenuItem14_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If ToolStripMenuItem14.CheckState = CheckState.Checked Then
+            dgvTV.Columns(4).Visible = True
+        Else
+            dgvTV.Columns(4).Visible = False
+        End If
+    End Sub
+    Private Sub ToolStripMenuItem15_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If ToolStripMenuItem15.CheckState = CheckState.Checked Then
+            dgvTV.Columns(13).Visible = True
+        Else
+            dgvTV.Columns(13).Visible = False
+        End If
+    End Sub
+    Private Sub ToolStripMenuItem16_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If ToolStripMenuItem16.CheckState = CheckState.Checked Then
+            dgvTV.Columns(17).Visible = True
+        Else
+            dgvTV.Columns(17).Visible = False
+        End If
+    End Sub
+    Private Sub AddTVShowsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim tvfile As String
+        Dim ChosenTvPath As Integer = FolderBrowserDialog1.ShowDialog
+        If ChosenTvPath = 1 Then
+            tabs.SelectTab(tabTV)
+            Dim tPath As String = FolderBrowserDialog1.SelectedPath
+            TVPath(tPaths) = tPath
+            tPaths += 1
+            lsttPaths.Items.Add(tPath)
+            Dim sr As StreamWriter = File.CreateText(Fldr & "tPaths.ref")
+            Dim cntr As Integer
+            While cntr < tPaths
+                sr.WriteLine(TVPath(cntr))
+                cntr += 1
+            End While
+            sr.Close()
+            ProcessPath = tPath
+            Load_tPath()
+            TVEditMode()
+            tabs.SelectTab(tabTV)
+            cntr = 0 : While cntr < TotalShows
+                tvfile = dgvTV.Item(1, cntr).Value
+                SaveTVNum = cntr
+                SaveShow()
+                cntr += 1
+            End While
+
+            Dim LatestTV As Integer = tPaths - 1
+            ForgetTVFolderToolStripMenuItem.DropDownItems.Add(TVPath(LatestTV), Nothing, AddressOf ForgetTVFldr_Click)
+        End If
+
+        Me.UseWaitCursor = False
+        prgStatus.Value = 0
+        lblStatus.Text = "Ready"
+    End Sub
+    Private Sub ProcessTree(ByVal Dir As String)
+        If Not Dir.Contains("RECYCLE") Then lstTree.Items.Add(Dir)
+        Dim diar1 As IO.DirectoryInfo() = New IO.DirectoryInfo(Dir).GetDirectories("*.*")
+        Dim isd As IO.DirectoryInfo
+        For Each isd In diar1
+            If Not isd.Name = "System Volume Information" And Not isd.Name = "RECYCLER" Then
+                Try
+                    ProcessTree(isd.FullName)
+                Catch ex As Exception
+                    MsgBox("Error accessing " & isd.FullName, MsgBoxStyle.Critical)
+                End Try
+            End If
+        Next isd
+    End Sub
+End Class

@@ -1,0 +1,638 @@
+Imports System.Drawing.Imaging
+Imports System.IO.StreamReader
+Imports System.Threading
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class ePlay
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    ''' <summary>
+    ''' WithEvents lets event handlers bind to each control with Handles clauses. Assigning a new
+    ''' control to one of these fields moves those handlers to the new instance and detaches them
+    ''' from the old one. Friend makes the controls reachable from any code in this assembly, not
+    ''' only this form.
+    ''' </summary>
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents EPlayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddMoviesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddTVShowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoDownloadDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AutoUploadDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    ''' <summary>
+    ''' Despite the MenuItem name this field is a ToolStripSeparator, as are the other
+    ''' ToolStripMenuItemN fields typed that way. It draws a divider, takes no click and raises no
+    ''' Click event, so a Handles clause for Click on it would not compile.
+    ''' </summary>
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ForgetFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tabs As System.Windows.Forms.TabControl
+    Friend WithEvents tabHome As System.Windows.Forms.TabPage
+    Friend WithEvents tabMovs As System.Windows.Forms.TabPage
+    Friend WithEvents tabTV As System.Windows.Forms.TabPage
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Friend WithEvents prgStatus As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents lblStatus As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents OnlineHelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EnterUnlockCodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutEPlayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtMovSearch As System.Windows.Forms.TextBox
+    Friend WithEvents btnMovSave As System.Windows.Forms.Button
+    Friend WithEvents cmbMovFilt As System.Windows.Forms.ComboBox
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AutoCheckForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlAbout As System.Windows.Forms.Panel
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents picAbout As System.Windows.Forms.PictureBox
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents QuaraTecWebSiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AuthorsWebSiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblVbuild As System.Windows.Forms.Label
+    Friend WithEvents lblRted As System.Windows.Forms.Label
+    Friend WithEvents lblRegname As System.Windows.Forms.Label
+    Friend WithEvents dgvMovs As System.Windows.Forms.DataGridView
+    Friend WithEvents menMovs As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents FilenameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PathToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SizeonDriveToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuyUnlockCodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents ForgetTVFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IMDBURLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tabPlayer As System.Windows.Forms.TabPage
+    ''' <summary>
+    ''' The player is an ActiveX interop wrapper. The Windows Media Player control must be
+    ''' registered on the machine for the wrapper to create it.
+    ''' </summary>
+    Friend WithEvents wmp As AxWMPLib.AxWindowsMediaPlayer
+    Friend WithEvents BuiltInEPlayerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents UseEPlayerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StartFullScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TooldToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RandomMovieToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RandomShowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BritishBBFCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AmericanToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents pnlTitle As System.Windows.Forms.Panel
+    Friend WithEvents TableLayoutPanel8 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblTitAddFile As System.Windows.Forms.Label
+    ''' <summary>
+    ''' This is a second, independent player instance. Its URL, play state and events are separate
+    ''' from wmp, so stopping one does not stop the other.
+    ''' </summary>
+    Friend WithEvents wmpTitAdd As AxWMPLib.AxWindowsMediaPlayer
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents btnTitAdd As System.Windows.Forms.Button
+    Friend WithEvents cmbTitAdd As System.Windows.Forms.ComboBox
+    Friend WithEvents UnlockCodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AustralianOFLCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lblMovTot As System.Windows.Forms.Label
+    ''' <summary>
+    ''' This is the Windows Forms timer, spelled out with its full namespace. Its Tick runs on the
+    ''' UI thread, so handlers may touch controls directly. With System.Threading imported, a bare
+    ''' Timer could mean System.Threading.Timer instead, whose callback runs on a pool thread.
+    ''' </summary>
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents SubFldrMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents FindDuplicatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ResolutionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LastWatchedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TransparentModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AddedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tabHistory As System.Windows.Forms.TabPage
+    Friend WithEvents tabPlayaz As System.Windows.Forms.TabPage
+    Friend WithEvents tabReg As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel11 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtReg1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtReg2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtReg3 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbReg As System.Windows.Forms.ComboBox
+    Friend WithEvents dtpReg As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnReg As System.Windows.Forms.Button
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents ShowLogoToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tabsPlayaz As System.Windows.Forms.TabControl
+    Friend WithEvents tabLogin As System.Windows.Forms.TabPage
+    Friend WithEvents tabZacc As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel12 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents txtLog1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' A MaskedTextBox holds its own mask and text. With a mask set, its Text can differ from what
+    ''' was typed, depending on its TextMaskFormat setting.
+    ''' </summary>
+    Friend WithEvents txtLog2 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents chkLog2 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLog As System.Windows.Forms.Button
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents txtLog1B As System.Windows.Forms.TextBox
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents dtpLog As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnLogB As System.Windows.Forms.Button
+    Friend WithEvents btnRegGo As System.Windows.Forms.Button
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents cmbRegCunt As System.Windows.Forms.ComboBox
+    Friend WithEvents TableLayoutPanel13 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents txtAcPword As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents txtAcSname As System.Windows.Forms.TextBox
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents txtAcRname As System.Windows.Forms.TextBox
+    Friend WithEvents btnAcSave As System.Windows.Forms.Button
+    Friend WithEvents dtpAcDOB As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents cmbAcCunt As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbAcSex As System.Windows.Forms.ComboBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents txtAcEmail As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel14 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents MaskedTextBox1 As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents lblAcRank As System.Windows.Forms.Label
+    Friend WithEvents lblPlayaStat As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents tabZcharts As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel15 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents dgvPlayaz As System.Windows.Forms.DataGridView
+    ''' <summary>
+    ''' Column field names are numbered without regard to position. Column26 need not be the first
+    ''' column, so use the field reference or the column's Index, not the number in its name.
+    ''' </summary>
+    Friend WithEvents Column26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dgvTop10Mv As System.Windows.Forms.DataGridView
+    ''' <summary>
+    ''' This grid is declared like the others. Its columns are the DataGridViewTextBoxColumnN fields
+    ''' typed for it, whose names carry no order, so match columns by reference rather than by name.
+    ''' </summary>
+    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblACjoined As System.Windows.Forms.Label
+    Friend WithEvents tabZsys0 As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel16 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents dgvSYSmov As System.Windows.Forms.DataGridView
+    Friend WithEvents Column27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents tabZsets As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel17 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents chkACS5 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkACS1 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkACS0 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkACS6 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkACS3 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkACS4 As System.Windows.Forms.CheckBox
+    Friend WithEvents chkACS2 As System.Windows.Forms.CheckBox
+    Friend WithEvents tabZfriends As System.Windows.Forms.TabPage
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents btnACS0 As System.Windows.Forms.Button
+    Friend WithEvents btnACS1 As System.Windows.Forms.Button
+    Friend WithEvents btnACSsave As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel18 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents dgvHistory As System.Windows.Forms.DataGridView
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents btnPost As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel19 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtTV As System.Windows.Forms.TextBox
+    Friend WithEvents btnTVsave As System.Windows.Forms.Button
+    Friend WithEvents cmbTV As System.Windows.Forms.ComboBox
+    Friend WithEvents lblTV As System.Windows.Forms.Label
+    Friend WithEvents menTV As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents TVfileMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents dgvTV As System.Windows.Forms.DataGridView
+    Friend WithEvents btnTVwatch As System.Windows.Forms.Button
+    Friend WithEvents pnlTVtit As System.Windows.Forms.Panel
+    Friend WithEvents TableLayoutPanel21 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblTVfile As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents cmbTVtit As System.Windows.Forms.ComboBox
+    Friend WithEvents btnTVfind As System.Windows.Forms.Button
+    Friend WithEvents ToolStripMenuItem17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents EpisodeTitleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents GenreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents LengthToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AirDateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CreatorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CountryToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lstEpisodes As System.Windows.Forms.ListBox
+    Friend WithEvents btnTVskip As System.Windows.Forms.Button
+    Friend WithEvents btnTVokay As System.Windows.Forms.Button
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lstUSN As System.Windows.Forms.ListBox
+    ''' <summary>
+    ''' This control type comes from the mkc_ColorCombobox namespace. Its assembly must be
+    ''' referenced and shipped beside the program, or the form cannot load.
+    ''' </summary>
+    Friend WithEvents mkcWatchCol As mkc_ColorCombobox.mkc_ColorCombobox
+    Friend WithEvents ClearAllColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    ''' <summary>
+    ''' This is a second colour combobox of the same type. Each keeps its own selected colour, so
+    ''' setting one does not change the other.
+    ''' </summary>
+    Friend WithEvents mkcWatchColM As mkc_ColorCombobox.mkc_ColorCombobox
+    Friend WithEvents chkSALL As System.Windows.Forms.CheckBox
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column36 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column34 As System.Windows.Forms.DataGridViewTextBoxColumn
+    ''' <summary>
+    ''' This column is a DataGridViewComboBoxColumn, so a cell value must appear among the column's
+    ''' items or the grid raises a DataError.
+    ''' </summary>
+    Friend WithEvents Column37 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    ''' <summary>
+    ''' Clicks on a DataGridViewButtonColumn arrive through the grid's CellContentClick event, not
+    ''' through a Click event on the column.
+    ''' </summary>
+    Friend WithEvents DataGridViewButtonColumn1 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Column35 As System.Windows.Forms.DataGridViewButtonColumn
+    ''' <summary>
+    ''' This column is a DataGridViewCheckBoxColumn, so its cell values are Boolean or Nothing
+    ''' rather than text.
+    ''' </summary>
+    Friend WithEvents Column30 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column47 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TableLayoutPanel22 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents dgvFriends As System.Windows.Forms.DataGridView
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel23 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents txtAddFriend As System.Windows.Forms.TextBox
+    Friend WithEvents btnAddFriend As System.Windows.Forms.Button
+    Friend WithEvents dgvPendFrnd As System.Windows.Forms.DataGridView
+    Friend WithEvents Column42 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column43 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Column44 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents lstFriends As System.Windows.Forms.ListBox
+    Friend WithEvents tabZhome As System.Windows.Forms.TabPage
+    ''' <summary>
+    ''' The WebBrowser control hosts the Internet Explorer engine installed on the machine, so pages
+    ''' render with that engine's rules.
+    ''' </summary>
+    Friend WithEvents wwwPlaya As System.Windows.Forms.WebBrowser
+    Friend WithEvents tabDev As System.Windows.Forms.TabPage
+    Friend WithEvents tabsDev As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel6 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lstmPaths As System.Windows.Forms.ListBox
+    Friend WithEvents lsttPaths As System.Windows.Forms.ListBox
+    Friend WithEvents lstmFiles As System.Windows.Forms.ListBox
+    Friend WithEvents lsttFiles As System.Windows.Forms.ListBox
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel20 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lstTree As System.Windows.Forms.ListBox
+    Friend WithEvents lstEps As System.Windows.Forms.ListBox
+    Friend WithEvents lstShows As System.Windows.Forms.ListBox
+    Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel24 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lstRandom As System.Windows.Forms.ListBox
+    Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel25 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel9 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lstLocalTor As System.Windows.Forms.ListBox
+    Friend WithEvents lstSrvrTor As System.Windows.Forms.ListBox
+    Friend WithEvents tabSYS2 As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel7 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lstTitles As System.Windows.Forms.ListBox
+    Friend WithEvents lblTitTot As System.Windows.Forms.Label
+    Friend WithEvents lblTitStat As System.Windows.Forms.Label
+    Friend WithEvents lstChtTits As System.Windows.Forms.ListBox
+    Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel26 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents dgvCentM As System.Windows.Forms.DataGridView
+    Friend WithEvents dgvCentT As System.Windows.Forms.DataGridView
+    Friend WithEvents menCntM As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents BuildMoviesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Column49 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column50 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column51 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column52 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column53 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column54 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column55 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column56 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column57 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column58 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column59 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column60 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column61 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column62 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column63 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column64 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents menCntT As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents BuildTVShowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents menPlayaz As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents OpenInBrowserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lstTemp As System.Windows.Forms.ListBox
+    Friend WithEvents ToolStripMenuItem18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UpdateMyProfileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column3 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents Column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column5 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents Column15 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents Column16 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents Column6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column9 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Column10 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Column21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MovMissing As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column46 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lstComments As System.Windows.Forms.ListBox
+    Friend WithEvents Column38 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column39 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column41 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column73 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column40 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Column72 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column70 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column71 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents tabZRmndr As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel28 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel29 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents cmbRemF As System.Windows.Forms.ComboBox
+    ''' <summary>
+    ''' A DateTimePicker always holds a Date, so its Value is never Nothing, even when the user has
+    ''' not touched it.
+    ''' </summary>
+    Friend WithEvents dtpRem As System.Windows.Forms.DateTimePicker
+    Friend WithEvents txtRemN As System.Windows.Forms.TextBox
+    Friend WithEvents txtRemM As System.Windows.Forms.TextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' A MonthCalendar selection is a range with a start and an end. Code that wants one day should
+    ''' read SelectionStart.
+    ''' </summary>
+    Friend WithEvents calRem As System.Windows.Forms.MonthCalendar
+    Friend WithEvents btnRemAdd As System.Windows.Forms.Button
+    Friend WithEvents TableLayoutPanel30 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents dgvRemndrs As System.Windows.Forms.DataGridView
+    Friend WithEvents lstRmndrs As System.Windows.Forms.ListBox
+    Friend WithEvents Column74 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column76 As System.Windows.Forms.DataGridViewComboBoxColumn
+    Friend WithEvents Column75 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column77 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column78 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    ''' <summary>
+    ''' A NumericUpDown clamps Value to its Minimum and Maximum. Setting a value outside that range
+    ''' from code throws ArgumentOutOfRangeException.
+    ''' </summary>
+    Friend WithEvents numACS As System.Windows.Forms.NumericUpDown
+    Friend WithEvents chkACS7 As System.Windows.Forms.CheckBox
+    Friend WithEvents menHist As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents GenreToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Column29 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column48 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column32 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column17 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Column18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column79 As System.Windows.Forms.DataGridViewButtonColumn
+    Friend WithEvents Column33 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column65 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column80 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Column81 As System.Windows.Forms.DataGridViewTextBoxColumn
+    ''' <summary>
+    ''' This is a second, separate browser instance with its own navigation history.
+    ''' </summary>
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents VideoTutorialsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tabTVPL As System.Windows.Forms.TabPage
+    Friend WithEvents TableLayoutPanel33 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lstTVpl As System.Windows.Forms.ListBox
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel34 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btnPLshuf As System.Windows.Forms.Button
+    Friend WithEvents btnPLclear As System.Windows.Forms.Button
+    Friend WithEvents btnPLwatch As System.Windows.Forms.Button
+    Friend WithEvents btnPLrem As System.Windows.Forms.Button
+    Friend WithEvents ClearSelectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents WatchPlaylistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitEPlayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents lstRemndrs As System.Windows.Forms.ListBox
+
+    ''' <summary>
+    ''' String fields with no initializer start as Nothing, not an empty string. In VB, a comparison
+    ''' such as Uname = "" is True for Nothing, but calling a member such as .Length or .Trim on it
+    ''' throws.
+    ''' </summary>
+    Private Uname As String
+    Private Ucode As String
+    Private SecFldr As String
+    Private Fldr As String
+    Private Regname As String
+    ''' <summary>
+    ''' Boolean fields with no initializer start as False, so every flag below is off until code
+    ''' sets it.
+    ''' </summary>
+    Private Start As Boolean
+    Private PLload As Boolean
+    Private PreCon As Boolean
+    Private PreConTV As Boolean
+    Private TVop As Integer
+    ''' <summary>
+    ''' Color is a structure, so this field is never Nothing. It starts as Color.Empty, and IsEmpty
+    ''' tells whether a colour was ever chosen.
+    ''' </summary>
+    Private SelColr As Color
+    Private StringCol As String
+    Private XceedM As Boolean
+    Private XceedT As Boolean
+    'Playaz Details
+    Private PlayaOL As Boolean
+    Private PlayaEM As String
+    Private PlayaPW As String
+    Private PlayaSN As String
+    Private PlayaRN As String
+    Private PlayaSX As String
+    ''' <summary>
+    ''' Date is a value type, so this field cannot be Nothing. Until it is assigned it holds
+    ''' Date.MinValue, and code that needs to know whether it was set must compare against that.
+    ''' </summary>
+    Private PlayaDB As Date
+    Private PlayaOR As String
+    ''' <summary>
+    ''' Integer fields with no initializer start at 0. PlayaRK is an Integer while PlayaRKt is a
+    ''' String, so the two are kept separately and neither updates the other.
+    ''' </summary>
+    Private PlayaRK As Integer
+    Private PlayaRKt As String
+    Private PlayaCT As String
+    Private PlayaJN As String
+    Private PlayaZA As Boolean
+    Private PlayaZB As Boolean
+    Private PlayaZC As Boolean
+    Private PlayaZD As Boolean
+    Private PlayaZE As Boolean
+    Private PlayaZF As Boolean
+    Private PlayaZG As Boolean
+    ''' <summary>
+    ''' Unlike the True/False flags just above, this one is an Integer and starts at 0.
+    ''' </summary>
+    Private PlayaZH As Integer
+    Private PlayaFRNDS As Integer
+    'EPlayer Update Auto Requests
+    Private ReqProUpM As Boolean
+    Private ReqProUpT As Boolean
+    Private ReqProUpW As Boolean
+    Private ReqProUpC As Boolean
+    'EPlayer Features
+    Private ChartsLoad As Boolean
+    Private Zuname As String
+    Private Zpword As String
+    Private Zautlog As Boolean
+    Private AutUp As Boolean
+    Private AutDn As Boolean
+    Private Vcheck As Boolean
+    Private UseEPL As Boolean
+    Private EPLful As Boolean
+    Private EPLogo As Boolean
+    Private Transp As Boolean
+    Private FreeEd As Boolean
+    Private BBFC As String
+    ''' <summary>
+    ''' The brackets make Await an ordinary field name. Inside an Async method a bare Await is read
+    ''' as the operator, so references there must keep the brackets.
+    ''' </summary>
+    Private [Await] As Boolean
+    Private TempCast As String
+    Private subPass As Boolean
+    'MOVIES
+    Private mPaths As Integer
+    Private tPaths As Integer
+    ''' <summary>
+    ''' Dim in a class body declares a Private field. The array has no bounds here, so it stays
+    ''' Nothing until ReDim or an assignment gives it elements. Reading Length, UBound or any index
+    ''' before that throws NullReferenceException.
+    ''' </summary>
+    Dim MovPath() As String
+    ''' <summary>
+    ''' This array is separate from MovPath and is sized on its own, so a ReDim of one leaves the
+    ''' other unchanged. It also stays Nothing until first sized.
+    ''' </summary>
+    Dim TVPath() As String
+    Private ProcessPath As String
+    ''' <summary>
+    ''' The Save, Total and Found counters for movies and for TV are separate Integer fields. Each
+    ''' starts at 0, and updating the movie counts leaves the TV counts unchanged.
+    ''' </summary>
+    Private SaveMovNum As Integer
+    Private TotalMovs As Integer
+    Private FoundMovs As Integer
+    Private SaveTVNum As Integer
+    Private TotalShows As Integer
+    Private FoundShows As Integer
+    Private TVsub As String
+    ''' <summary>
+    ''' This starts at 0 like the other counters. Integer is 32-bit, so it holds values up to
+    ''' 2,147,483,647.
+    ''' </summary>
+    Private WatchCount As Integer
+    ''' <summary>
+    ''' ColRef and dgRef are plain Integer fields starting at 0, and 0 is also a valid row or column
+    ''' index in a DataGridView. A value of 0 therefore does not by itself mean "unset".
+    ''' </summary>
+    Private ColRef As Integer
+    Private dgRef As Integer
+    ''' <summary>
+    ''' These strings start as Nothing until assigned, the same as the other String fields.
+    ''' </summary>
+    Private CurrTitle As String
+    Private SingleFile As String
+    ''' <summary>
+    ''' This flag starts as False, and nothing in its declaration links it to the actual play state
+    ''' of wmp.
+    ''' </summary>
+    Private wmpPaused As Boolean
+    Private subfile As String
+    Private subtitle As String
+    Private DND As String
+End Class
