@@ -8,7 +8,7 @@ Partial Public Class ePlay
     Inherits System.Windows.Forms.Form
     Dim PlayaChEm As String : Dim PlayaChPw As String
 
-    Private Sub btnLogB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLogB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogB.Click
         Dim Pset As String
         Dim AckBack As Boolean = False
         If Not txtLog1B.Text = "" Then
@@ -45,11 +45,11 @@ Partial Public Class ePlay
             MsgBox("You must enter your e-mail address !", MsgBoxStyle.Exclamation)
         End If
     End Sub
-    Private Sub btnRegGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnRegGo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRegGo.Click
         tabs.TabPages.Add(tabReg)
         tabs.SelectTab(tabReg)
     End Sub
-    Private Sub tabCharts_Enter(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tabCharts_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabZcharts.Enter
         Dim Count, AehemZ As Integer
         Dim line As String
         If ChartsLoad = False Then
@@ -108,7 +108,7 @@ Partial Public Class ePlay
             ChartsLoad = True
         End If
     End Sub
-    Private Sub ShowLogoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowLogoToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ShowLogoToolStripMenuItem.Click
         If ShowLogoToolStripMenuItem.CheckState = CheckState.Checked Then
             EPLogo = True
         Else
@@ -116,7 +116,7 @@ Partial Public Class ePlay
         End If
         SaveSettings()
     End Sub
-    Private Sub chkLog2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkLog2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkLog2.CheckedChanged
         If chkLog2.CheckState = CheckState.Checked Then
             Zautlog = True
         Else
@@ -184,7 +184,7 @@ Partial Public Class ePlay
                         Kill(Fldr & "cache\enumM")
         End If
     End Sub
-    Private Sub btnAcSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAcSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAcSave.Click
         PlayaEM = txtAcEmail.Text
         PlayaPW = txtAcPword.Text
         PlayaSN = txtAcSname.Text
@@ -215,7 +215,7 @@ Partial Public Class ePlay
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub btnACSsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnACSsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnACSsave.Click
         lblStatus.Text = "Saving changes to profile"
         Application.DoEvents()
         If chkACS0.CheckState = CheckState.Checked Then PlayaZA = True Else PlayaZA = False
@@ -229,56 +229,56 @@ Partial Public Class ePlay
         SaveAccount()
         lblStatus.Text = "Ready"
     End Sub
-    Private Sub ToolStripMenuItem10_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TVfileMenuItem10.Click
         If TVfileMenuItem10.CheckState = CheckState.Checked Then
             dgvTV.Columns(0).Visible = True
         Else
             dgvTV.Columns(0).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem11_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem11.Click
         If ToolStripMenuItem11.CheckState = CheckState.Checked Then
             dgvTV.Columns(1).Visible = True
         Else
             dgvTV.Columns(1).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem12_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem12.Click
         If ToolStripMenuItem12.CheckState = CheckState.Checked Then
             dgvTV.Columns(2).Visible = True
         Else
             dgvTV.Columns(2).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem13_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem13.Click
         If ToolStripMenuItem13.CheckState = CheckState.Checked Then
             dgvTV.Columns(3).Visible = True
         Else
             dgvTV.Columns(3).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem14_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem14.Click
         If ToolStripMenuItem14.CheckState = CheckState.Checked Then
             dgvTV.Columns(4).Visible = True
         Else
             dgvTV.Columns(4).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem15_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem15.Click
         If ToolStripMenuItem15.CheckState = CheckState.Checked Then
             dgvTV.Columns(13).Visible = True
         Else
             dgvTV.Columns(13).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem16_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem16_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem16.Click
         If ToolStripMenuItem16.CheckState = CheckState.Checked Then
             dgvTV.Columns(17).Visible = True
         Else
             dgvTV.Columns(17).Visible = False
         End If
     End Sub
-    Private Sub AddTVShowsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddTVShowsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTVShowsToolStripMenuItem.Click
         Dim tvfile As String
         Dim ChosenTvPath As Integer = FolderBrowserDialog1.ShowDialog
         If ChosenTvPath = 1 Then

@@ -5,7 +5,7 @@ Partial Public Class ePlay
     Inherits System.Windows.Forms.Form
 
 #Region "Post Data"
-    Private Sub btnPost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPost_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPost.Click
         Dim intS As Integer
         If PlayaOL = True Then
             Dim swHistory As StreamWriter
@@ -277,7 +277,7 @@ Partial Public Class ePlay
     End Sub
 #End Region
 
-    Private Sub ClearAllColoursToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearAllColoursToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearAllColoursToolStripMenuItem.Click
         Dim intT As Integer
         Select Case tabs.SelectedTab.ToString
             Case "TabPage: {TV Shows}"

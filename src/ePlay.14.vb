@@ -12,7 +12,7 @@ Partial Public Class ePlay
     ''' the catalogue file and 27 alphabetical index pages. All work happens in the cache folder
     ''' under Fldr.
     ''' </summary>
-    Private Sub BuildMoviesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BuildMoviesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuildMoviesToolStripMenuItem.Click
         Dim FirstPass As Integer, Index As String, x As Integer, MovName As String, MovURL As String, MovFuncInd As String
         Dim MovRate As String, MovGnre As String, MovLen As String, MovYear As String, MovCountry As String, MovDirector As String
         Dim PgWriter As System.IO.StreamWriter

@@ -394,7 +394,7 @@ Partial Public Class ePlay
 #End Region
 
 #Region "History"
-    Private Sub dgvHistory_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvHistory_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvHistory.CellContentClick
         If IsANonHeaderButtonCellHist(e) Then
             'A1 Perform button functionality
             ClickHistory(e)
@@ -406,13 +406,13 @@ Partial Public Class ePlay
             ClickRmndr(e)
         End If
     End Sub
-    Private Sub dgvPendFrnd_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvPendFrnd_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvPendFrnd.CellContentClick
         If IsANonHeaderButtonCellPF(e) Then
             'A1 Perform button functionality
             ClickPendFriend(e)
         End If
     End Sub
-    Private Sub dgvFriends_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvFriends_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvFriends.CellContentClick
         If IsANonHeaderButtonCellF(e) Then
             'A1 Perform button functionality
             ClickFriend(e)

@@ -212,7 +212,7 @@ Partial Public Class ePlay
         smtp.Send(message)
 
     End Sub
-    Private Sub btnAddFriend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAddFriend_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAddFriend.Click
         If txtAddFriend.Text.ToLower = PlayaEM Then
             MsgBox("You can not add yourself as a friend !", MsgBoxStyle.Exclamation)
         ElseIf txtAddFriend.Text = "" Then
@@ -302,63 +302,63 @@ Partial Public Class ePlay
 #End Region
 #Region " AVI Action Handles "
 
-    Private Sub RandomShowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RandomShowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RandomShowToolStripMenuItem.Click
         RandomShow()
     End Sub
     Private Sub BETAReportABugToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Process.Start("http://www.files-host.example/support/ePlay/bugreport.html")
     End Sub
-    Private Sub chkACS6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkACS6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkACS6.CheckedChanged
         If chkACS6.CheckState = CheckState.Checked Then
             PlayaZG = True
         Else
             PlayaZG = False
         End If
     End Sub
-    Private Sub chkACS5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkACS5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkACS5.CheckedChanged
         If chkACS5.CheckState = CheckState.Checked Then
             PlayaZC = True
         Else
             PlayaZC = False
         End If
     End Sub
-    Private Sub chkACS4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkACS4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkACS4.CheckedChanged
         If chkACS4.CheckState = CheckState.Checked Then
             PlayaZF = True
         Else
             PlayaZF = False
         End If
     End Sub
-    Private Sub chkACS3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkACS3_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkACS3.CheckedChanged
         If chkACS3.CheckState = CheckState.Checked Then
             PlayaZE = True
         Else
             PlayaZE = False
         End If
     End Sub
-    Private Sub chkACS2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkACS2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkACS2.CheckedChanged
         If chkACS2.CheckState = CheckState.Checked Then
             PlayaZD = True
         Else
             PlayaZD = False
         End If
     End Sub
-    Private Sub chkACS0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub chkACS0_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkACS0.CheckedChanged
         If chkACS0.CheckState = CheckState.Checked Then
             PlayaZA = True
         Else
             PlayaZA = False
         End If
     End Sub
-    Private Sub VideoTutorialsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub VideoTutorialsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VideoTutorialsToolStripMenuItem.Click
         Process.Start("http://www.eplayaz.example/tutor")
     End Sub
-    Private Sub btnPLwatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPLwatch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPLwatch.Click, btnTVwatch.Click
 
         WatchPlaylist()
 
     End Sub
-    Private Sub btnPLclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPLclear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPLclear.Click
         Dim r As Integer
         lstTVpl.Items.Clear()
         While r < TotalShows
@@ -366,10 +366,10 @@ Partial Public Class ePlay
             r += 1
         End While
     End Sub
-    Private Sub btnPLrem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPLrem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPLrem.Click
         lstTVpl.Items.Remove(lstTVpl.SelectedItem)
     End Sub
-    Private Sub ClearSelectionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearSelectionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearSelectionToolStripMenuItem.Click
         Dim r As Integer
         lstTVpl.Items.Clear()
         While r < TotalShows
@@ -379,13 +379,13 @@ Partial Public Class ePlay
         ClearSelectionToolStripMenuItem.Enabled = False
         WatchPlaylistToolStripMenuItem.Enabled = False
     End Sub
-    Private Sub WatchPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub WatchPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WatchPlaylistToolStripMenuItem.Click
         WatchPlaylist()
     End Sub
-    Private Sub ExitEPlayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitEPlayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitEPlayToolStripMenuItem.Click
         End
     End Sub
-    Private Sub BritishBBFCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BritishBBFCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BritishBBFCToolStripMenuItem.Click
         BritishBBFCToolStripMenuItem.CheckState = CheckState.Checked
         AmericanToolStripMenuItem.CheckState = CheckState.Unchecked
         AustralianOFLCToolStripMenuItem.CheckState = CheckState.Unchecked
@@ -395,7 +395,7 @@ Partial Public Class ePlay
         dgvMovs.Columns(9).Visible = False
         dgvMovs.Columns(10).Visible = False
     End Sub
-    Private Sub AmericanToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AmericanToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AmericanToolStripMenuItem.Click
         AmericanToolStripMenuItem.CheckState = CheckState.Checked
         BritishBBFCToolStripMenuItem.CheckState = CheckState.Unchecked
         AustralianOFLCToolStripMenuItem.CheckState = CheckState.Unchecked
@@ -405,7 +405,7 @@ Partial Public Class ePlay
         dgvMovs.Columns(9).Visible = True
         dgvMovs.Columns(10).Visible = False
     End Sub
-    Private Sub AustralianOFLCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AustralianOFLCToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AustralianOFLCToolStripMenuItem.Click
         AustralianOFLCToolStripMenuItem.CheckState = CheckState.Checked
         BritishBBFCToolStripMenuItem.CheckState = CheckState.Unchecked
         AmericanToolStripMenuItem.CheckState = CheckState.Unchecked

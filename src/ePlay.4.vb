@@ -13,7 +13,7 @@ Partial Public Class ePlay
         DND = DATAstrng
         EncryptSettings()
         DATAstrng = DND
-        My.Computer.FileSystem.WriteAllText("C:\Users\" & Uname & "\ePlay\ePlay.dll", DATAstrng, False)
+        My.Computer.FileSystem.WriteAllText(Fldr & "ePlay.dll", DATAstrng, False)
     End Sub
     Private Sub WrongDLL()
         MsgBox("The system has detected an invalid ePlay.dll file !" & vbCr & vbCr & "Please delete this file before restarting ePlay !", MsgBoxStyle.Exclamation, "ePlay Piracy Protection")
@@ -205,7 +205,7 @@ Partial Public Class ePlay
         DND = DND.Replace("9", "6,")
         DND = DND.Replace(":\", "^^,")
     End Sub
-    Private Sub EnterUnlockCodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EnterUnlockCodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EnterUnlockCodeToolStripMenuItem.Click
         Dim UC As String
         UC = InputBox("Please enter your unlock code:")
         If UC = "DEVELOPER_CODE_PLACEHOLDER" Then
@@ -237,7 +237,7 @@ Partial Public Class ePlay
             End If
         End If
     End Sub
-    Private Sub dgvTV_BtnContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvTV_BtnContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvTV.CellContentClick
         If dgvTV.CurrentCell.ColumnIndex = 16 Then
             Dim n As Integer = dgvTV.CurrentCell.RowIndex
             Dim content As String = dgvTV.Item(1, n).Value & "\" & dgvTV.Item(0, n).Value
@@ -269,44 +269,44 @@ Partial Public Class ePlay
             btnTVwatch.Text = "Watch now (" & lstTVpl.Items.Count & ")"
         End If
     End Sub
-    Private Sub AboutEPlayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutEPlayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutEPlayToolStripMenuItem.Click
         Me.pnlAbout.BringToFront()
     End Sub
-    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picAbout.Click
         Me.pnlAbout.SendToBack()
     End Sub
-    Private Sub OnlineHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnlineHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnlineHelpToolStripMenuItem.Click
         System.Diagnostics.Process.Start("http://www.mediaplayer-vendor.example/help")
     End Sub
-    Private Sub QuaraTecWebSiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub QuaraTecWebSiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles QuaraTecWebSiteToolStripMenuItem.Click
         System.Diagnostics.Process.Start("http://www.mediaplayer-vendor.example")
     End Sub
-    Private Sub AuthorsWebSiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AuthorsWebSiteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AuthorsWebSiteToolStripMenuItem.Click
         System.Diagnostics.Process.Start("http://www.author-homepage.example")
     End Sub
-    Private Sub BuyUnlockCodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BuyUnlockCodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BuyUnlockCodeToolStripMenuItem.Click
         System.Diagnostics.Process.Start("http://www.mediaplayer-vendor.example/purchase")
     End Sub
-    Private Sub AutoDownloadDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AutoDownloadDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoDownloadDataToolStripMenuItem.Click
         If AutoDownloadDataToolStripMenuItem.Checked = False Then AutDn = False
         If AutoDownloadDataToolStripMenuItem.Checked = True Then AutDn = True
         SaveSettings()
     End Sub
-    Private Sub AutoUploadDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AutoUploadDataToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoUploadDataToolStripMenuItem.Click
         If AutoUploadDataToolStripMenuItem.Checked = False Then AutUp = False
         If AutoUploadDataToolStripMenuItem.Checked = True Then AutUp = True
         SaveSettings()
     End Sub
-    Private Sub AutoCheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AutoCheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AutoCheckForUpdatesToolStripMenuItem.Click
         If AutoCheckForUpdatesToolStripMenuItem.Checked = False Then Vcheck = False
         If AutoCheckForUpdatesToolStripMenuItem.Checked = True Then Vcheck = True
         SaveSettings()
     End Sub
-    Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CheckForUpdatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckForUpdatesToolStripMenuItem.Click
         VersionCheck()
     End Sub
 #Region "Add Movies"
-    Private Sub AddMoviesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddMoviesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddMoviesToolStripMenuItem.Click
         Dim result As Integer = FolderBrowserDialog1.ShowDialog()
         If result = DialogResult.OK Then
             tabs.SelectTab(tabMovs)

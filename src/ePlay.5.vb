@@ -234,7 +234,7 @@ Partial Public Class ePlay
         lblMovTot.Text = "Total movies: " & TotalMovs
     End Sub
 
-    Private Sub FilenameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FilenameToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FilenameToolStripMenuItem.Click
         If FilenameToolStripMenuItem.Checked = True Then
             dgvMovs.Columns(0).Visible = True
         End If
@@ -243,7 +243,7 @@ Partial Public Class ePlay
         End If
     End Sub
 
-    Private Sub PathToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PathToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PathToolStripMenuItem.Click
         If PathToolStripMenuItem.Checked = True Then
             dgvMovs.Columns(1).Visible = True
         End If
@@ -252,7 +252,7 @@ Partial Public Class ePlay
         End If
     End Sub
 
-    Private Sub SizeonDriveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SizeonDriveToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SizeonDriveToolStripMenuItem.Click
         If SizeonDriveToolStripMenuItem.Checked = True Then
             dgvMovs.Columns(2).Visible = True
         End If
@@ -261,7 +261,7 @@ Partial Public Class ePlay
         End If
     End Sub
 
-    Private Sub IMDBURLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub IMDBURLToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IMDBURLToolStripMenuItem.Click
         If IMDBURLToolStripMenuItem.Checked = True Then
             ' Column 14 is also the column that btnMovSave_Click checks before uploading.
             dgvMovs.Columns(14).Visible = True
@@ -276,7 +276,7 @@ Partial Public Class ePlay
     ''' is not empty. The marker is cleared and saved before the upload, then restored and saved
     ''' again if the upload fails.
     ''' </summary>
-    Private Sub btnMovSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMovSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMovSave.Click
         Dim ctMovs As Integer
         Do While ctMovs < dgvMovs.Rows.Count
             lblStatus.Text = "Saving movies..."

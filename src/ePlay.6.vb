@@ -169,7 +169,7 @@ Partial Public Class ePlay
         End If
     End Sub
 
-    Private Sub dgvMovs_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvMovs_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvMovs.CellContentClick
         If IsANonHeaderButtonCell(e) Then ClickPlayMovie(e)
     End Sub
 
@@ -295,7 +295,7 @@ Partial Public Class ePlay
         End If
     End Sub
 
-    Private Sub dgvTV_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvTV_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvTV.CellContentClick
         If IsANonHeaderButtonCellTV(e) Then ClickPlayEpisode(e)
     End Sub
 

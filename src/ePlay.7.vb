@@ -242,7 +242,7 @@ Partial Public Class ePlay
         Return False
     End Function
 
-    Private Sub UseEPlayerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UseEPlayerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UseEPlayerToolStripMenuItem.Click
         If UseEPlayerToolStripMenuItem.Checked = True Then
             UseEPL = True
         End If
@@ -252,7 +252,7 @@ Partial Public Class ePlay
         ' The choice is saved as soon as the item is clicked.
         SaveSettings()
     End Sub
-    Private Sub StartFullScreenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StartFullScreenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartFullScreenToolStripMenuItem.Click
         If StartFullScreenToolStripMenuItem.Checked = True Then
             EPLful = True
         End If
@@ -262,7 +262,7 @@ Partial Public Class ePlay
         SaveSettings()
     End Sub
 
-    Private Sub btnTitAdd_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub btnTitAdd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTitAdd.Click
         If cmbTitAdd.Text <> "" Then
             ' Clearing Await is the only effect; a blank title leaves it as it was.
             Await = False
@@ -271,14 +271,14 @@ Partial Public Class ePlay
         End If
     End Sub
 
-    Private Sub UnlockCodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UnlockCodeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnlockCodeToolStripMenuItem.Click
         ' EncryptCode is given Ucode through DND, and the message shows DND as it stands
         ' afterwards.
         DND = Ucode
         EncryptCode()
         MsgBox(DND, MsgBoxStyle.Information, "Local unlock code ONLY")
     End Sub
-    Private Sub txtMovSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMovSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMovSearch.Click
         ' The first click clears the placeholder, which also fires TextChanged and refilters with
         ' an empty search. The filename and web address columns are hidden, and their menu items
         ' are unchecked to match.
@@ -290,7 +290,7 @@ Partial Public Class ePlay
             IMDBURLToolStripMenuItem.CheckState = CheckState.Unchecked
         End If
     End Sub
-    Private Sub txtTVSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtTVSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTV.Click
         ' Works as for movies, hiding the file, genre, country and creator columns.
         If txtTV.Text = "--> New TV Shows -->" Then
             txtTV.Text = ""
@@ -311,7 +311,7 @@ Partial Public Class ePlay
     ''' Nothing is filtered while Start is True. An empty search matches every non-empty value,
     ''' because InStr finds an empty string at position 1.
     ''' </summary>
-    Private Sub txtMovSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMovSearch_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMovSearch.TextChanged
         If Start = False Then
             Dim Search As String
             Dim SL As Integer
@@ -506,12 +506,12 @@ Partial Public Class ePlay
             lblTV.Text = "Found: " & FoundTv & " episodes"
         End If
     End Sub
-    Private Sub SubFldrMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SubFldrMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SubFldrMenuItem.Click
         ' Fldr is used as a bare prefix throughout, so it must end with a path separator.
         Process.Start(Fldr & "subtitles")
     End Sub
 
-    Private Sub RandomMovieToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub RandomMovieToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RandomMovieToolStripMenuItem.Click
         RandomMovie()
     End Sub
     ''' <summary>

@@ -137,7 +137,7 @@ Partial Public Class ePlay
         SelColrX = SelColrX.Replace("]", "")
         dgvTV.Item(19, SngTVfnd).Value = SelColrX
     End Sub
-    Private Sub FindDuplicatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FindDuplicatesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindDuplicatesToolStripMenuItem.Click
         Dim DupCount As Integer = 0
         Do While DupCount < TotalMovs
             lstRandom.Items.Add(dgvMovs.Item(5, DupCount).Value)
@@ -158,7 +158,7 @@ Partial Public Class ePlay
         lstRandom.Items.Clear()
     End Sub
 
-    Private Sub TransparentModeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TransparentModeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransparentModeToolStripMenuItem.Click
         If TransparentModeToolStripMenuItem.Checked = True Then
             Me.Opacity = 0.8
             Transp = True
@@ -169,7 +169,7 @@ Partial Public Class ePlay
         SaveSettings()
     End Sub
 
-    Private Sub AddedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddedToolStripMenuItem.Click
         If AddedToolStripMenuItem.Checked = True Then
             dgvMovs.Columns(3).Visible = True
         Else
@@ -177,7 +177,7 @@ Partial Public Class ePlay
         End If
     End Sub
 
-    Private Sub ResolutionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ResolutionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResolutionToolStripMenuItem.Click
         If ResolutionToolStripMenuItem.Checked = True Then
             dgvMovs.Columns(4).Visible = True
         Else
@@ -185,7 +185,7 @@ Partial Public Class ePlay
         End If
     End Sub
 
-    Private Sub LastWatchedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LastWatchedToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LastWatchedToolStripMenuItem.Click
         If LastWatchedToolStripMenuItem.Checked = True Then
             dgvMovs.Columns(17).Visible = True
         Else
@@ -193,7 +193,7 @@ Partial Public Class ePlay
         End If
     End Sub
 
-    Private Sub btnReg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnReg_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReg.Click
         lblStatus.Text = "Checking screen name..."
         Application.DoEvents()
         lstRandom.Items.Clear()
@@ -562,10 +562,10 @@ Partial Public Class ePlay
         smtpMail.Credentials = smtpUserInfo
         smtpMail.Send(yourMail)
     End Sub
-    Private Sub txtReg1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtReg1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtReg1.TextChanged
         txtLog1.Text = txtReg1.Text
     End Sub
-    Private Sub btnLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLog_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLog.Click
         ProceedLogin()
     End Sub
 End Class
