@@ -13,7 +13,13 @@ Public Module Ui
     Public Answers As New Queue(Of String)
     ''' <summary>The text of each message box shown.</summary>
     Public Said As New List(Of String)
+    ''' <summary>What the user does next while the program waits (on a panel, say): each step runs once its condition holds.</summary>
+    Public Steps As New Queue(Of KeyValuePair(Of Func(Of Boolean), Action))
     Private WithEvents Answerer As Timer
+
+    Public Sub WhenThen(ByVal Condition As Func(Of Boolean), ByVal [Step] As Action)
+        Steps.Enqueue(New KeyValuePair(Of Func(Of Boolean), Action)(Condition, [Step]))
+    End Sub
 
     Public Function Start(Optional ByVal Fresh As Boolean = True) As ePlay
         If Fresh AndAlso Directory.Exists(Profile) Then Directory.Delete(Profile, True)
@@ -21,6 +27,8 @@ Public Module Ui
         Answerer = New Timer With {.Interval = 100}
         Answerer.Start()
         Said.Clear()
+        Answers.Clear()
+        Steps.Clear()
         Dim Form As New ePlay
         Form.Show()
         Pump()
@@ -58,7 +66,8 @@ Public Module Ui
             Else
                 Dialog.DialogResult = DialogResult.OK
             End If
-            Exit For
+            Exit Sub
         Next
+        If Steps.Count > 0 AndAlso Steps.Peek.Key.Invoke() Then Steps.Dequeue.Value.Invoke()
     End Sub
 End Module
