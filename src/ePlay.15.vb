@@ -333,7 +333,7 @@ Partial Public Class ePlay
             Dim cwrite As Integer = 0
             If q = 0 Then
                 While cwrite < mov 'While we are less than the first movie that starts with 'A'
-                    Dim movie As String = lstTitles.Items(cwrite)   'Variable equals a movie to be written
+                    Dim movie As String = lstShows.Items(cwrite)   'Variable equals a movie to be written
                     Dim mvURI As String = movie & ".html"  'Edit the movie url
                     mvURI = mvURI.Replace("?", "%3f")
                     Newmov.WriteLine("  <p align=""center"" class=""style4""><span class=""style7""><a href=""" _
