@@ -654,6 +654,7 @@ Partial Public Class ePlay
         Me.UnlockCodeToolStripMenuItem.Name = "UnlockCodeToolStripMenuItem"
         Me.UnlockCodeToolStripMenuItem.Size = New System.Drawing.Size(211, 22)
         Me.UnlockCodeToolStripMenuItem.Text = "Unlock code"
+        Me.UnlockCodeToolStripMenuItem.Visible = False
         '
         'ToolStripMenuItem18
         '
