@@ -22,6 +22,7 @@ Partial Public Class ePlay
             Transp = Sets(11) : Zuname = Sets(12) : Zpword = Sets(13) : Zautlog = Sets(14)
         Else
             FreeEd = True
+            AutUp = AutoUploadDataToolStripMenuItem.Checked
             AutDn = AutoDownloadDataToolStripMenuItem.Checked
             Vcheck = AutoCheckForUpdatesToolStripMenuItem.Checked
             UseEPL = UseEPlayerToolStripMenuItem.Checked
@@ -49,6 +50,7 @@ Partial Public Class ePlay
             AmericanToolStripMenuItem.Enabled = True
             AustralianOFLCToolStripMenuItem.Enabled = True
         End If
+        If BBFC = "BBFC" Then BritishBBFCToolStripMenuItem_Click(Nothing, Nothing)
         If BBFC = "MPAA" Then AmericanToolStripMenuItem_Click(Nothing, Nothing)
         If BBFC = "OFLC" Then AustralianOFLCToolStripMenuItem_Click(Nothing, Nothing)
 
