@@ -10,9 +10,7 @@ Partial Public Class ePlay
     Private Sub RandomShow()
 
         lstRandom.Items.Clear()
-        If FoundShows = 0 Then
-            FoundShows = TotalShows
-        End If
+        CountSearchResultsTV()
 
         Dim MS1 As Integer
         Dim Tv1 As Integer = 0
@@ -67,7 +65,7 @@ Partial Public Class ePlay
                 Dim TVthisnum As Integer
                 Dim SRCHfnd As Integer
                 Do While SRCHfnd < TotalShows
-                    If SingleFile = dgvTV.Item(0, SRCHfnd).Value Then
+                    If SingleFile = dgvTV.Item(1, SRCHfnd).Value & "\" & dgvTV.Item(0, SRCHfnd).Value Then
                         TVthisnum = SRCHfnd
                         SRCHfnd = TotalShows
                     End If
@@ -88,9 +86,9 @@ Partial Public Class ePlay
                 dgvHistory.Item(1, dgvHistory.Rows.Count - 1).Value = RandShow(4, ShFnd)
                 dgvHistory.Item(2, dgvHistory.Rows.Count - 1).Value = ShLoc
                 dgvHistory.Item(3, dgvHistory.Rows.Count - 1).Value = "TV Show: Random"
-                dgvHistory.Item(5, dgvHistory.Rows.Count - 1).Value = ShCHEK
+                dgvHistory.Item(8, dgvHistory.Rows.Count - 1).Value = ShCHEK
                 dgvHistory.Sort(Column29, System.ComponentModel.ListSortDirection.Descending)
-                My.Computer.FileSystem.WriteAllText(Fldr & "History.log", Now() & "^" & ShNme & "^" & ShLoc & "^TV Show: Random^^^^" & ShCHEK & vbCr, True)
+                My.Computer.FileSystem.WriteAllText(Fldr & "History.log", Now() & "^" & ShNme & "^" & ShLoc & "^TV Show: Random^^^" & ShCHEK & vbCr, True)
                 Tv1 = FoundShows
             Else
                 RandCount = RandCount - 1
