@@ -365,9 +365,15 @@ Partial Public Class ePlay
             dgvTV(16, r).Value = CheckState.Unchecked
             r += 1
         End While
+        ClearSelectionToolStripMenuItem_Click(sender, e)
     End Sub
     Private Sub btnPLrem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPLrem.Click
+        For r As Integer = 0 To TotalShows - 1
+            If dgvTV.Item(1, r).Value & "\" & dgvTV.Item(0, r).Value = lstTVpl.SelectedItem Then dgvTV(16, r).Value = False
+        Next
         lstTVpl.Items.Remove(lstTVpl.SelectedItem)
+        btnTVwatch.Text = "Watch now (" & lstTVpl.Items.Count & ")"
+        If lstTVpl.Items.Count = 0 Then ClearSelectionToolStripMenuItem_Click(sender, e)
     End Sub
     Private Sub ClearSelectionToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearSelectionToolStripMenuItem.Click
         Dim r As Integer
@@ -378,6 +384,22 @@ Partial Public Class ePlay
         End While
         ClearSelectionToolStripMenuItem.Enabled = False
         WatchPlaylistToolStripMenuItem.Enabled = False
+        PLload = False
+        If tabs.SelectedTab Is tabTVPL Then tabs.SelectTab(tabTV)
+        tabs.TabPages.Remove(tabTVPL)
+        btnTVwatch.Enabled = False
+        btnTVwatch.Text = "Watch now"
+    End Sub
+    Private Sub SelectAllToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectAllToolStripMenuItem.Click
+        For r As Integer = 0 To TotalShows - 1
+            If dgvTV.Rows(r).Visible And dgvTV(16, r).Value <> True Then dgvTV.CurrentCell = dgvTV(16, r) : dgvTV_BtnContentClick(sender, Nothing)
+        Next
+    End Sub
+    Private Sub btnPLshuf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPLshuf.Click
+        Dim ShRNG As New Random
+        Dim Shuffled() As Object = lstTVpl.Items.Cast(Of Object).OrderBy(Function(Episode) ShRNG.Next).ToArray
+        lstTVpl.Items.Clear()
+        lstTVpl.Items.AddRange(Shuffled)
     End Sub
     Private Sub WatchPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WatchPlaylistToolStripMenuItem.Click
         WatchPlaylist()
