@@ -278,6 +278,48 @@ Partial Public Class ePlay
             dgvTV.Columns(17).Visible = False
         End If
     End Sub
+    Private Sub EpisodeTitleToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EpisodeTitleToolStripMenuItem.Click
+        If EpisodeTitleToolStripMenuItem.CheckState = CheckState.Checked Then
+            dgvTV.Columns(7).Visible = True
+        Else
+            dgvTV.Columns(7).Visible = False
+        End If
+    End Sub
+    Private Sub GenreToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GenreToolStripMenuItem.Click
+        If GenreToolStripMenuItem.CheckState = CheckState.Checked Then
+            dgvTV.Columns(8).Visible = True
+        Else
+            dgvTV.Columns(8).Visible = False
+        End If
+    End Sub
+    Private Sub LengthToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LengthToolStripMenuItem.Click
+        If LengthToolStripMenuItem.CheckState = CheckState.Checked Then
+            dgvTV.Columns(9).Visible = True
+        Else
+            dgvTV.Columns(9).Visible = False
+        End If
+    End Sub
+    Private Sub AirDateToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AirDateToolStripMenuItem.Click
+        If AirDateToolStripMenuItem.CheckState = CheckState.Checked Then
+            dgvTV.Columns(10).Visible = True
+        Else
+            dgvTV.Columns(10).Visible = False
+        End If
+    End Sub
+    Private Sub CountryToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CountryToolStripMenuItem.Click
+        If CountryToolStripMenuItem.CheckState = CheckState.Checked Then
+            dgvTV.Columns(11).Visible = True
+        Else
+            dgvTV.Columns(11).Visible = False
+        End If
+    End Sub
+    Private Sub CreatorToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CreatorToolStripMenuItem.Click
+        If CreatorToolStripMenuItem.CheckState = CheckState.Checked Then
+            dgvTV.Columns(12).Visible = True
+        Else
+            dgvTV.Columns(12).Visible = False
+        End If
+    End Sub
     Private Sub AddTVShowsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTVShowsToolStripMenuItem.Click
         Dim tvfile As String
         Dim ChosenTvPath As Integer = FolderBrowserDialog1.ShowDialog

@@ -255,6 +255,15 @@ Partial Public Class ePlay
                         dgvTV.Item(19, sr).Value, False)
     End Sub
 
+    Private Sub btnTVsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTVsave.Click
+        lblStatus.Text = "Saving TV shows..."
+        For ctTV As Integer = 0 To dgvTV.Rows.Count - 1
+            SaveTVNum = ctTV
+            SaveShow()
+        Next
+        lblStatus.Text = "TV shows saved successfully!"
+    End Sub
+
     Private Sub FillShow(ByVal sr As Integer, ByVal tDat As String)
         Dim Fields() As String = tDat.Split("^")
         For c As Integer = 0 To 8

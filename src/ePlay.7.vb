@@ -305,6 +305,17 @@ Partial Public Class ePlay
 
         End If
     End Sub
+    Private Sub txtTV_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTV.TextChanged
+        ' Filters map to columns as follows: Filename 0, Path 1, TV Show 5, Episode title 7, Genre 8,
+        ' Air date 10, Country 11, Creator 12. Any other filter text leaves visibility unchanged.
+        If Start = False Then
+            Dim Col As Integer = Array.IndexOf(New String() {"Filename", "Path", Nothing, Nothing, Nothing, "TV Show", Nothing, "Episode title", "Genre", Nothing, "Air date", "Country", "Creator"}, cmbTV.Text)
+            For Count As Integer = 0 To dgvTV.RowCount - 1
+                If Col > -1 Then dgvTV.Rows(Count).Visible = (dgvTV(Col, Count).Value & "").ToLower.Contains(txtTV.Text.ToLower)
+            Next
+            CountSearchResultsTV()
+        End If
+    End Sub
 
     ''' <summary>
     ''' Hides every movie row whose chosen column does not contain the search text, ignoring case.
