@@ -27,10 +27,10 @@ Partial Public Class ePlay
                 Pset = My.Computer.FileSystem.ReadAllText(Fldr & txtLog1B.Text)
                 DND = Pset
                 Decrypt_settings()
-                If CDate(DND.Split("¬")(5)) = CDate(dtpLog.Text) Then
+                If CDate(DND.Split("¬")(4)) = CDate(dtpLog.Text) Then
                     lblStatus.Text = "E-mailing your password..."
                     Application.DoEvents()
-                    PlayaRN = DND.Split("¬")(3) : PlayaSN = DND.Split("¬")(2) : DND = DND.Split("¬")(0)
+                    PlayaRN = DND.Split("¬")(2) : PlayaSN = DND.Split("¬")(1) : DND = DND.Split("¬")(0)
                     SendPasswordMail()
                     lblStatus.Text = "Password sent by e-mail"
                     MsgBox("Password was sent by e-mail !", MsgBoxStyle.Information)

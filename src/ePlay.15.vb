@@ -377,7 +377,7 @@ Partial Public Class ePlay
 #Region "Playaz"
     Private Sub OpenInBrowserToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenInBrowserToolStripMenuItem.Click
         Dim PlayaURL As String = "http://www.bravevik.example/quaratec/ePlay/playaz/" & PlayaSN
-        Process.Start(wwwPlaya.Url.ToString)
+        Process.Start(PlayaURL)
     End Sub
     Private Sub UpdateMyProfileToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateMyProfileToolStripMenuItem.Click
         If PlayaOL = True Then

@@ -452,6 +452,7 @@ Partial Public Class ePlay
                     Catch ex As Exception
                         MsgBox("Account already exists!!", MsgBoxStyle.Critical)
                         lblStatus.Text = "Registration failed!"
+                        Exit Sub
                     End Try
                     PlayaEM = txtReg1.Text.ToLower
                     PlayaPW = PWRAND
@@ -490,6 +491,11 @@ Partial Public Class ePlay
                         Sysrequest3.Method = WebRequestMethods.Ftp.MakeDirectory
                         Sysrequest3.Credentials = New System.Net.NetworkCredential("upload@mediahub.example", "FTP_PASSWORD")
                         Dim Systresponse3 As FtpWebResponse = CType(Sysrequest3.GetResponse, System.Net.FtpWebResponse)
+                        Dim Sysrequest4 As FtpWebRequest
+                        Sysrequest4 = FtpWebRequest.Create("ftp://ftp.bravevik.example/quaratec/ePlay/playaz/" & txtReg2.Text)
+                        Sysrequest4.Method = WebRequestMethods.Ftp.MakeDirectory
+                        Sysrequest4.Credentials = New System.Net.NetworkCredential("ftpweb@bravevik.example", "<ftp-password>")
+                        Dim Systresponse4 As FtpWebResponse = CType(Sysrequest4.GetResponse, System.Net.FtpWebResponse)
                     Catch ex As Exception
                     End Try
                     Try

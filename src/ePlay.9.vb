@@ -99,7 +99,7 @@ Partial Public Class ePlay
                             Else
                                 cmbAcSex.Text = "I'm a boy"
                             End If
-                            dtpAcDOB.Text = PlayaDB
+                            dtpAcDOB.Value = PlayaDB
                             cmbAcCunt.Text = PlayaCT
 
 
@@ -351,17 +351,17 @@ Partial Public Class ePlay
         If PlayaRK < 8 Then
             PlayaRK = 1
             Try
-                If My.Computer.FileSystem.FileExists(Fldr & "Cache\" & "enum") Then
-                    Kill(Fldr & "Cache\" & "enum")
+                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & "enum") Then
+                    Kill(Fldr & "cache\" & "enum")
                 End If
-                My.Computer.Network.DownloadFile("ftp://ftp.bravevik.example/ePlay/playaz/" & PlayaEM & "/enum", Fldr & "Cache\" & "enum", "upload@bravevik.example", "FTP_PASSWORD")
-                Dim SplitData001 As Int32 = My.Computer.FileSystem.ReadAllText(Fldr & "Cache\" & "enum")
+                My.Computer.Network.DownloadFile("ftp://ftp.bravevik.example/ePlay/playaz/" & PlayaEM & "/enum", Fldr & "cache\" & "enum", "upload@bravevik.example", "FTP_PASSWORD")
+                Dim SplitData001 As Int32 = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & "enum")
                 WatchCount = SplitData001
             Catch fail23D As Exception
 
             End Try
-            If My.Computer.FileSystem.FileExists(Fldr & "Cache\" & "enum") Then
-                Kill(Fldr & "Cache\" & "enum")
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\" & "enum") Then
+                Kill(Fldr & "cache\" & "enum")
             End If
             If WatchCount > 49 Then
                 PlayaRK = 1

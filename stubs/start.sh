@@ -6,7 +6,7 @@
 set -e
 here=$(dirname "$(readlink -f "$0")")
 ftproot=${1:-/tmp/eplay-ftp}; maildir=${2:-/tmp/eplay-mail}
-mkdir -p "$ftproot" "$maildir"
+mkdir -p "$ftproot" "$maildir"/tmp "$maildir"/new "$maildir"/cur
 for h in ftp.bravevik.example ftp.mediahub.example ftp.streamhub.example ftp.files-host.example \
          ftp.charts.example ftp.mediacharts.example ftp.ratings-host.example ftp.mediavault.example \
          mail.uk2.net; do
