@@ -107,10 +107,11 @@ Partial Public Class ePlay
                                 swRate.Close()
                                 My.Computer.Network.UploadFile(Fldr & "cache\rate", "ftp://ftp.ratings-host.example/ePlay/ratings/" & Play & ".rat", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
                                 gRate = "X"
+                                Kill(Fldr & "cache\rate")
                             Catch ex As Exception
                                 gRate = ""
                             End Try
-                        Else
+                        ElseIf boolExists = False Then
                             Try
                                 My.Computer.FileSystem.WriteAllText(Fldr & "cache\rate", Rating, False)
                                 My.Computer.Network.UploadFile(Fldr & "cache\rate", "ftp://ftp.ratings-host.example/ePlay/ratings/" & Play & ".rat", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
@@ -247,6 +248,7 @@ Partial Public Class ePlay
                                 swRate.Close()
                                 My.Computer.Network.UploadFile(Fldr & "cache\rate", "ftp://ftp.ratings-host.example/ePlay/ratings/" & Play & ".rat", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
                                 gRate = "X"
+                                Kill(Fldr & "cache\rate")
                             Catch ex As Exception
                                 gRate = ""
                             End Try

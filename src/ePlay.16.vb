@@ -109,7 +109,7 @@ Partial Public Class ePlay
 
             '1ST REMOVE FROM FRIEND PROFILE
             Dim requestP As System.Net.FtpWebRequest = DirectCast(Net.WebRequest.Create("ftp://ftp.files-host.example/ePlay/playaz/" & PlayaEM & "/friends/" & FND & "^C"), System.Net.FtpWebRequest)
-            requestP.Method = Net.WebRequestMethods.Ftp.RemoveDirectory
+            requestP.Method = Net.WebRequestMethods.Ftp.DeleteFile
 
             requestP.Credentials = New Net.NetworkCredential("upload@files-host.example", "<ftp-password>")
 
@@ -120,7 +120,7 @@ Partial Public Class ePlay
             '2ND IF YES REMOVE FRIEND
             If ar <> 7 Then
                 Dim requestD As System.Net.FtpWebRequest = DirectCast(Net.WebRequest.Create("ftp://ftp.files-host.example/ePlay/playaz/" & FND & "/friends/" & PlayaEM & "^C"), System.Net.FtpWebRequest)
-                requestD.Method = Net.WebRequestMethods.Ftp.RemoveDirectory
+                requestD.Method = Net.WebRequestMethods.Ftp.DeleteFile
 
                 requestD.Credentials = New Net.NetworkCredential("upload@files-host.example", "<ftp-password>")
 
@@ -133,6 +133,7 @@ Partial Public Class ePlay
             End If
 
             dgvFriends.Rows.RemoveAt(buttonClick.RowIndex)
+            PlayaFRNDS = dgvFriends.Rows.Count
             lblStatus.Text = "Ready"
         End If
 
@@ -260,7 +261,7 @@ Partial Public Class ePlay
 
     End Sub
     Private Sub calRem_DateChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles calRem.DateChanged
-        dtpRem.Text = calRem.SelectionStart
+        dtpRem.Value = calRem.SelectionStart
     End Sub
     Private Sub btnRemAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRemAdd.Click
         Dim c As Integer

@@ -141,7 +141,7 @@ Partial Public Class ePlay
                     Dim df As Boolean = False
                     If Not FormatedDate.Year = Now.Year Then
                         While df = False
-                            FormatedDate = FormatedDate.AddYears(1)
+                            FormatedDate = FormatedDate.AddYears(Now.Year - FormatedDate.Year)
                             If FormatedDate.Year = Now.Year Then df = True
                         End While
                     Else
@@ -158,7 +158,7 @@ Partial Public Class ePlay
                     lstRemndrs.Items.Add(FormatedDate & "^" & DaysOut & "^" & dgvRemndrs.Item(3, i).Value)
                 End If
 
-                If bling.AddDays(14) = FormatedDate Then
+                If bling.Date.AddDays(14) = FormatedDate Then
                     DaysOut = "2 weeks"
                     lstRemndrs.Items.Add(FormatedDate & "^" & DaysOut & "^" & dgvRemndrs.Item(3, i).Value)
                 End If

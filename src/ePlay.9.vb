@@ -191,6 +191,7 @@ Partial Public Class ePlay
                                     Try 'DOWNLOADING & READING PLAYER SETTINGS
                                         My.Computer.Network.DownloadFile("Ftp://ftp.bravevik.example/ePlay/playaz/" & Split(FriendRECORD, "^")(0) & "/reg.dat", Fldr & "cache\" & "pend", "upload@bravevik.example", "FTP_PASSWORD")
                                         Dim File018 As String = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & "pend")
+                                        Kill(Fldr & "cache\" & "pend")
                                         DND = File018
                                         Decrypt_settings()
                                         Dim SplitZF = Split(DND, "¬")
