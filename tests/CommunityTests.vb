@@ -180,7 +180,7 @@ Public Class CommunityTests
         Dim Pass As String = Register(Form, A, "Post" & Id)
         Form.Close()
         Dim Rated As String = "Rated" & Id, Unrated As String = "Unrated" & Id
-        File.WriteAllText(Profile & "History.log", String.Join(vbCr, {Now & "^" & Rated & "^2001^Movie: User^^^^", Now & "^" & Unrated & "^2002^Movie: User^^^^", Now.AddDays(-1) & "^" & Rated & "^2001^Movie: User^^^^"}))
+        File.WriteAllText(Profile & "History.log", String.Join(vbCr, {Now & "^" & Rated & "^2001^Movie: User^^^^", Now.AddDays(-2) & "^" & Unrated & "^2002^Movie: User^^^^", Now.AddDays(-1) & "^" & Rated & "^2001^Movie: User^^^^"}))
         File.WriteAllText(FtpRoot & "ePlay/ratings/" & Rated & ".rat", "4" & vbCrLf)
         File.WriteAllText(FtpRoot & "ePlay/ratings/" & Unrated & ".rat", "3" & vbCrLf & "5" & vbCrLf)
         Form = Start(False)
