@@ -504,6 +504,7 @@ Partial Public Class ePlay
                         SendVerifyMail()
                         lblStatus.Text = "Registration complete!"
                         MsgBox("Your password has been sent by e-mail!", MsgBoxStyle.Information)
+                        tabs.SelectTab(tabPlayaz)
                         tabs.TabPages.Remove(tabReg)
                     Catch ex As Exception
                         MsgBox("No such e-mail address!!", MsgBoxStyle.Critical)

@@ -25,6 +25,7 @@ Public Module Playaz
         Form.txtReg1.Text = Email : Form.txtReg2.Text = Name : Form.txtReg3.Text = RealName
         Form.cmbReg.Text = "I'm a boy" : Form.dtpReg.Value = Born
         Answers.Enqueue("OK")
+        Form.btnReg.Focus()
         Form.btnReg.PerformClick()
         Return Password(Mails(Email).LastOrDefault)
     End Function
@@ -67,6 +68,7 @@ Public Class AccountTests
         Assert.AreEqual("0", File.ReadAllText(Home(Email) & "enum"))
         Assert.True(Directory.Exists(Home(Email) & "friends") AndAlso Directory.Exists(Home(Email) & "reminders"))
         Assert.False(Form.tabs.TabPages.Contains(Form.tabReg))
+        Assert.True(Form.Visible)
         Form.Close()
     End Sub
 
