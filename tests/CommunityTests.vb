@@ -151,7 +151,7 @@ Public Class CommunityTests
         File.WriteAllText(Home(A) & Title & ".rat", "4")
         LogIn(Form, B, PassB)
         Form.tabsPlayaz.SelectTab(Form.tabZRmndr)
-        For Each Reminder In {Tuple.Create("Party", "Annual", Today.AddYears(2)), Tuple.Create("Trip", "Single", Today.AddDays(14)), Tuple.Create("Later", "Single", Today.AddDays(20))}
+        For Each Reminder In {Tuple.Create("Party", "Annual", Today.AddYears(4)), Tuple.Create("Trip", "Single", Today.AddDays(14)), Tuple.Create("Later", "Single", Today.AddDays(20))}
             Form.txtRemN.Text = Reminder.Item1 : Form.txtRemM.Text = Reminder.Item1 & " " & Id
             Form.cmbRemF.Text = Reminder.Item2 : Form.dtpRem.Value = Reminder.Item3
             Form.btnRemAdd.PerformClick()
