@@ -299,6 +299,7 @@ Partial Public Class ePlay
                     If dgvMovs.Rows(intT).Visible = True Then
                         dgvMovs.Item(20, intT).Value = "color.Black"
                         dgvMovs.Item(5, intT).Style.ForeColor = System.Drawing.Color.Black
+                        ProcessPath = dgvMovs.Item(1, intT).Value
                         SaveMovNum = intT
                         SaveMovie()
                     End If

@@ -213,7 +213,7 @@ Partial Public Class ePlay
         Dim holder As Integer
         CurrTitle = CurrTitle.Replace(":", "{colon}")
         Try
-            My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/mcharts/" & CurrTitle, Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
+            My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/mcharts/" & CurrTitle.Replace("{colon}", ":"), Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
             holder = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & CurrTitle)
             holder += 1
             My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
@@ -231,7 +231,7 @@ Partial Public Class ePlay
         Dim YearChange As String
         YearChange = Now.Year & "-" & Now.Month
         Try
-            My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/mcharts/" & YearChange & "/" & CurrTitle, Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
+            My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/mcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
             holder = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & CurrTitle)
             holder += 1
             My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)

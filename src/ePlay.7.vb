@@ -325,6 +325,7 @@ Partial Public Class ePlay
             ' visibility unchanged.
             If cmbMovFilt.Text = "Filename" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(0, Count).Value <> "" Then
                         Res = dgvMovs(0, Count).Value.ToString.ToLower
                     End If
@@ -339,6 +340,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Path" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(1, Count).Value <> "" Then
                         Res = dgvMovs(1, Count).Value.ToString.ToLower
                     End If
@@ -353,6 +355,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Title" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(5, Count).Value <> "" Then
                         Res = dgvMovs(5, Count).Value.ToString.ToLower
                     End If
@@ -367,6 +370,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Genre" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(6, Count).Value <> "" Then
                         Res = dgvMovs(6, Count).Value.ToString.ToLower
                     End If
@@ -381,6 +385,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "BBFC" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(8, Count).Value <> "" Then
                         Res = dgvMovs(8, Count).Value.ToString.ToLower
                     End If
@@ -395,6 +400,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "MPAA" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(9, Count).Value <> "" Then
                         Res = dgvMovs(9, Count).Value.ToString.ToLower
                     End If
@@ -409,6 +415,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "OFLC" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(10, Count).Value <> "" Then
                         Res = dgvMovs(10, Count).Value.ToString.ToLower
                     End If
@@ -423,6 +430,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Year" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(11, Count).Value <> "" Then
                         Res = dgvMovs(11, Count).Value.ToString.ToLower
                     End If
@@ -437,6 +445,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Country" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(12, Count).Value <> "" Then
                         Res = dgvMovs(12, Count).Value.ToString.ToLower
                     End If
@@ -451,6 +460,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Director" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(13, Count).Value <> "" Then
                         Res = dgvMovs(13, Count).Value.ToString.ToLower
                     End If
@@ -525,11 +535,7 @@ Partial Public Class ePlay
         Dim ResultGen As String
 
         lstRandom.Items.Clear()
-        ' A FoundMovs of 0 is taken to mean no search has been counted yet, so every movie is
-        ' included.
-        If FoundMovs = 0 Then
-            FoundMovs = TotalMovs
-        End If
+        CountSearchResults()
 
         Dim ResultsCount As Integer
         Dim Count As Integer
