@@ -2,15 +2,27 @@
 Public Class MoviesTests
     Private Id As String
 
+    Private Made As New List(Of String)
+
     <SetUp>
     Public Sub NewId()
         Id = Guid.NewGuid.ToString("N").Substring(0, 6)
+    End Sub
+
+    <TearDown>
+    Public Sub DropTestFiles()
+        For Each Put As String In Directory.GetFiles(FtpRoot & "ePlay", "*" & Id & "*", SearchOption.AllDirectories)
+            File.Delete(Put)
+        Next
+        Made.ForEach(Sub(Dir) Directory.Delete(Dir, True))
+        Made.Clear()
     End Sub
 
     ''' <summary>A folder of small files in the temp folder; "name:MB" makes a file of that size.</summary>
     Private Function Folder(ByVal ParamArray Files() As String) As String
         Dim Dir As String = Path.Combine(Path.GetTempPath, "eplay-movies-" & Guid.NewGuid.ToString("N").Substring(0, 6))
         Directory.CreateDirectory(Dir)
+        Made.Add(Dir)
         For Each Name As String In Files
             File.WriteAllBytes(Path.Combine(Dir, Name.Split(":")(0)), New Byte(CInt(Val(Name.Split(":").ElementAtOrDefault(1))) * 1048576) {})
         Next
@@ -27,7 +39,7 @@ Public Class MoviesTests
         File.WriteAllText(Profile & "Movies/" & FileName & ".ePlay", Record)
     End Sub
 
-    ''' <summary>Adds a folder of files that each have a local record titled as given, in that order.</summary>
+    ''' <summary>Adds a new folder with one file for each record given, each file with that local record.</summary>
     Private Function AddRecorded(ByVal Form As ePlay, ByVal ParamArray Records() As String) As String
         Dim Dir As String = Folder()
         For Each Record As String In Records
