@@ -336,6 +336,7 @@ Partial Public Class ePlay
             ' visibility unchanged.
             If cmbMovFilt.Text = "Filename" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(0, Count).Value <> "" Then
                         Res = dgvMovs(0, Count).Value.ToString.ToLower
                     End If
@@ -350,6 +351,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Path" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(1, Count).Value <> "" Then
                         Res = dgvMovs(1, Count).Value.ToString.ToLower
                     End If
@@ -364,6 +366,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Title" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(5, Count).Value <> "" Then
                         Res = dgvMovs(5, Count).Value.ToString.ToLower
                     End If
@@ -378,6 +381,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Genre" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(6, Count).Value <> "" Then
                         Res = dgvMovs(6, Count).Value.ToString.ToLower
                     End If
@@ -392,6 +396,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "BBFC" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(8, Count).Value <> "" Then
                         Res = dgvMovs(8, Count).Value.ToString.ToLower
                     End If
@@ -406,6 +411,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "MPAA" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(9, Count).Value <> "" Then
                         Res = dgvMovs(9, Count).Value.ToString.ToLower
                     End If
@@ -420,6 +426,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "OFLC" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(10, Count).Value <> "" Then
                         Res = dgvMovs(10, Count).Value.ToString.ToLower
                     End If
@@ -434,6 +441,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Year" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(11, Count).Value <> "" Then
                         Res = dgvMovs(11, Count).Value.ToString.ToLower
                     End If
@@ -448,6 +456,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Country" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(12, Count).Value <> "" Then
                         Res = dgvMovs(12, Count).Value.ToString.ToLower
                     End If
@@ -462,6 +471,7 @@ Partial Public Class ePlay
             End If
             If cmbMovFilt.Text = "Director" Then
                 While Count < dgvMovs.RowCount
+                    Res = ""
                     If dgvMovs(13, Count).Value <> "" Then
                         Res = dgvMovs(13, Count).Value.ToString.ToLower
                     End If
@@ -536,11 +546,7 @@ Partial Public Class ePlay
         Dim ResultGen As String
 
         lstRandom.Items.Clear()
-        ' A FoundMovs of 0 is taken to mean no search has been counted yet, so every movie is
-        ' included.
-        If FoundMovs = 0 Then
-            FoundMovs = TotalMovs
-        End If
+        CountSearchResults()
 
         Dim ResultsCount As Integer
         Dim Count As Integer
