@@ -95,6 +95,8 @@ Partial Public Class ePlay
                 End If
             Next
         End If
+        CountSearchResults()
+        CountSearchResultsTV()
         Me.UseWaitCursor = False
         lblStatus.Text = "Ready"
 

@@ -2,6 +2,7 @@
 """Stand-in for ePlay's FTP servers: one pyftpdlib server on 127.0.0.1:21 whose root serves
 every ftp.*.example host name the program uses. It accepts any login and password.
 Usage: ftpserver.py ROOT"""
+import datetime
 import os
 import sys
 
@@ -26,7 +27,8 @@ class AnyLogin(DummyAuthorizer):
 
 
 root = os.path.abspath(sys.argv[1])
-for folder in FOLDERS:
+month = "{0.year}-{0.month}".format(datetime.date.today())  # the charts' folder for this month
+for folder in FOLDERS + ["ePlay/mcharts/" + month, "ePlay/tcharts/" + month, "ePlay/ucharts/" + month]:
     os.makedirs(os.path.join(root, folder), exist_ok=True)
 open(os.path.join(root, "ePlay/names.txt"), "a").close()
 if not os.path.exists(os.path.join(root, "ePlay/version.txt")):

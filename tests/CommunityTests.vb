@@ -224,8 +224,10 @@ Public Class CommunityTests
             Pump()
             Dim Listed = Form.dgvSYSmov.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(r) CStr(r.Cells(0).Value), Function(r) r.Cells(1).Value)
             Assert.AreEqual(2000000000, Listed(Path.GetFileName(Top)))
-            Assert.AreEqual({"1", Path.GetFileName(Top), "2000000000"}, {Form.dgvTop10Mv(0, 0).Value, Form.dgvTop10Mv(1, 0).Value, CStr(Form.dgvTop10Mv(2, 0).Value)})
-            Assert.AreEqual(Path.GetFileName(Next2), Form.dgvTop10Mv(1, 1).Value)
+            ' The month folders are listed too, with no count.
+            Dim Ranked = Form.dgvTop10Mv.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(2).Value IsNot Nothing)
+            Assert.AreEqual({Path.GetFileName(Top), Path.GetFileName(Next2)}, Ranked.Take(2).Select(Function(r) r.Cells(1).Value))
+            Assert.AreEqual("2000000000", CStr(Ranked.First.Cells(2).Value))
             Assert.LessOrEqual(Form.dgvTop10Mv.Rows.Count, 10)
             Form.Close()
         Finally

@@ -136,16 +136,19 @@ Public Class MoviesTests
     End Sub
 
     <Test>
-    Public Sub SaveWritesEveryRecordAndTheFreeEditionUploadsNothing()
+    Public Sub SaveWritesEveryRecordAndUploadsTheMarkedOnes()
         Dim Form As ePlay = Start()
         AddRecorded(Form, Rec("Save " & Id, Url:="http://imdb.example/" & Id, Mark:="X"), Rec("Save2 " & Id))
         Form.dgvMovs(6, 0).Value = "Comedy"
         Form.dgvMovs(6, 1).Value = "Horror"
         Form.btnMovSave.PerformClick()
         Assert.AreEqual("Movies saved successfully!", Form.lblStatus.Text)
+        Dim Marked As String = FileOf("Save " & Id)
         Assert.AreEqual({"Comedy", "Horror"}, {Fields(FileOf(Form.dgvMovs(5, 0).Value))(1), Fields(FileOf(Form.dgvMovs(5, 1).Value))(1)})
-        Assert.IsEmpty(Directory.GetFiles(FtpRoot & "ePlay/mfiles", "*" & Id & "*"))
-        Assert.IsEmpty(Directory.GetFiles(FtpRoot & "ePlay/movies", "*" & Id & "*"))
+        ' Auto upload is on, and can't be turned off, in the free edition: the marked row goes up and loses its mark.
+        Assert.AreEqual("", Fields(Marked)(10))
+        Assert.AreEqual({Marked & ".ePlay"}, Directory.GetFiles(FtpRoot & "ePlay/mfiles", "*" & Id & "*").Select(AddressOf Path.GetFileName))
+        Assert.AreEqual({"Save " & Id & ".ePlay"}, Directory.GetFiles(FtpRoot & "ePlay/movies", "*" & Id & "*").Select(AddressOf Path.GetFileName))
         Form.Close()
     End Sub
 
@@ -193,7 +196,6 @@ Public Class MoviesTests
     Public Sub PlaySavesWatchedStateLogsHistoryWritesPlaylistAndSubtitlesAndCountsCharts()
         Dim Form As ePlay = Start()
         Dim Month As String = FtpRoot & "ePlay/mcharts/" & Now.Year & "-" & Now.Month & "/"
-        Directory.CreateDirectory(Month)
         Dim Title As String = "Play: " & Id
         Dim Dir As String = AddRecorded(Form, Rec(Title))
         Form.mkcWatchColM.SelectedColor = Drawing.Color.Green
