@@ -227,7 +227,7 @@ Partial Public Class ePlay
                     End Try
                     lstTemp.Items.Clear()
                     If boolL = True Then
-                        If boolExists = True Then
+                        If boolExists = True And Rating > 0 Then
                             'get cached value from server
                             Try
                                 My.Computer.Network.DownloadFile("ftp://ftp.ratings-host.example/ePlay/ratings/" & Play & ".rat", Fldr & "cache\rate", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
@@ -252,7 +252,7 @@ Partial Public Class ePlay
                             Catch ex As Exception
                                 gRate = ""
                             End Try
-                        Else
+                        ElseIf boolExists = False Then
                             Try
                                 My.Computer.FileSystem.WriteAllText(Fldr & "cache\rate", Rating, False)
                                 My.Computer.Network.UploadFile(Fldr & "cache\rate", "ftp://ftp.ratings-host.example/ePlay/ratings/" & Play & ".rat", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
