@@ -129,7 +129,7 @@ Public Class SettingsTests
         StringAssert.DoesNotContain("Test Count", Output)
     End Sub
 
-    ' The developer code is not used here: the Developer tab is put up as that code does.
+    ' The Developer tab comes up with the developer code in Enter unlock code; the edition stays free.
     <Test>
     Public Sub BuildMoviesUploadsThePagesTheCatalogueAndTheIndexes()
         Dim Titles() As String = {"0 Settings Film", "A Settings Film"}
@@ -138,7 +138,10 @@ Public Class SettingsTests
         Next
         Try
             Dim Form As ePlay = Start()
-            Form.tabs.TabPages.Add(Form.tabDev)
+            Answers.Enqueue("DEVELOPER_CODE_PLACEHOLDER")
+            Form.EnterUnlockCodeToolStripMenuItem.PerformClick()
+            Assert.True(Form.tabs.TabPages.Contains(Form.tabDev))
+            Assert.AreNotEqual("PRO EDITION", Form.lblRted.Text)
             Form.BuildMoviesToolStripMenuItem.PerformClick()
             Dim Site As String = FtpRoot & "quaratec/ePlay/"
             StringAssert.Contains("Jo Director", File.ReadAllText(Site & "movies/" & Titles(0) & ".html"))
@@ -163,7 +166,8 @@ Public Class SettingsTests
         Next
         Try
             Dim Form As ePlay = Start()
-            Form.tabs.TabPages.Add(Form.tabDev)
+            Answers.Enqueue("DEVELOPER_CODE_PLACEHOLDER")
+            Form.EnterUnlockCodeToolStripMenuItem.PerformClick()
             Form.BuildTVShowsToolStripMenuItem.PerformClick()
             Dim Site As String = FtpRoot & "quaratec/ePlay/"
             StringAssert.Contains("Pilot", File.ReadAllText(Site & "shows/" & Shows(0) & ".html"))
