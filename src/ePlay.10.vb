@@ -142,46 +142,22 @@ Partial Public Class ePlay
     End Sub
     Private Sub IncrementUser()
         If PlayaOL = True Then
-            If My.Computer.FileSystem.FileExists(Fldr & "Cache\enum") Then _
-                Kill(Fldr & "Cache\enum")
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\enum") Then _
+                Kill(Fldr & "cache\enum")
             Try
                 My.Computer.Network.DownloadFile _
               ("ftp://ftp.streamhub.example/ePlay/playaz/" & PlayaEM & "/enum", _
-              Fldr & "Cache/enum", "upload@streamhub.example", "YOUR_FTP_PASSWORD")
+              Fldr & "cache\enum", "upload@streamhub.example", "YOUR_FTP_PASSWORD")
                 Dim increment As Integer
-                increment = My.Computer.FileSystem.ReadAllText(Fldr & "Cache\enum")
+                increment = My.Computer.FileSystem.ReadAllText(Fldr & "cache\enum")
                 increment += 1 : WatchCount = increment
-                My.Computer.FileSystem.WriteAllText(Fldr & "Cache\enum", increment, False)
+                My.Computer.FileSystem.WriteAllText(Fldr & "cache\enum", increment, False)
                 My.Computer.Network.UploadFile _
-                (Fldr & "Cache/enum", "ftp://ftp.streamhub.example/ePlay/playaz/" & PlayaEM & "/enum")
+                (Fldr & "cache\enum", "ftp://ftp.streamhub.example/ePlay/playaz/" & PlayaEM & "/enum", _
+                "upload@streamhub.example", "YOUR_FTP_PASSWORD")
                 CalculateRank()
             Catch ex As Exception
             End Try
-            Dim updatepath As String
-            updatepath = Now.Year & "-" & Now.Month
-            'inc moviez charts
-            Try
-                My.Computer.Network.DownloadFile _
-              ("ftp://ftp.streamhub.example/ePlay/ucharts/" & updatepath & "/" & PlayaSN, _
-              Fldr & "cache\enumM", "upload@streamhub.example", "YOUR_FTP_PASSWORD")
-                Dim increment As Integer
-                increment = My.Computer.FileSystem.ReadAllText(Fldr & "cache\enumM")
-                increment += 1
-                My.Computer.FileSystem.WriteAllText(Fldr & "cache\enumM", increment, False)
-            Catch ex As Exception
-                My.Computer.FileSystem.WriteAllText(Fldr & CurrTitle, "1", False)
-            End Try
-            Try
-                My.Computer.Network.UploadFile _
-                (Fldr & "cache\enumM", "ftp://ftp.streamhub.example/ePlay/ucharts/" & updatepath & "/" & PlayaSN, _
-                "upload@streamhub.example", "YOUR_FTP_PASSWORD")
-            Catch ex As Exception
-                If My.Computer.FileSystem.FileExists(Fldr & "cache\enumM") Then _
-                    Kill(Fldr & "cache\enumM")
-            End Try
-
-            If My.Computer.FileSystem.FileExists(Fldr & "cache\enumM") Then _
-                        Kill(Fldr & "cache\enumM")
         End If
     End Sub
     Private Sub btnAcSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAcSave.Click

@@ -67,7 +67,11 @@ Partial Public Class ePlay
         txtMovSearch.Text = "--> New Movies -->"
         txtTV.Text = "--> New TV Shows -->"
         Start = False
+    End Sub
 
+    ' The saved folders are reloaded once the window is on screen, as a new video in them waits
+    ' on the title or episode panel.
+    Private Sub ePlay_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         'FOLDERS
         ReDim MovPath(999)
         ReDim TVPath(999)
@@ -234,10 +238,13 @@ Partial Public Class ePlay
         ForgetTVFolderToolStripMenuItem.DropDownItems.Remove(CType(sender, ToolStripItem))
         For r As Integer = dgvTV.Rows.Count - 1 To 0 Step -1
             If dgvTV.Item(1, r).Value = OldPath Or CStr(dgvTV.Item(1, r).Value).StartsWith(OldPath & IO.Path.DirectorySeparatorChar) Then
+                lstTVpl.Items.Remove(dgvTV.Item(1, r).Value & "\" & dgvTV.Item(0, r).Value)
                 dgvTV.Rows.RemoveAt(r)
                 TotalShows -= 1
             End If
         Next
+        btnTVwatch.Text = "Watch now (" & lstTVpl.Items.Count & ")"
+        If lstTVpl.Items.Count = 0 Then ClearSelectionToolStripMenuItem_Click(sender, e)
         CountSearchResultsTV()
     End Sub
 #End Region
@@ -247,16 +254,16 @@ Partial Public Class ePlay
         Return Fldr & IO.Path.GetFileName(dgvTV.Item(1, sr).Value) & " - " & dgvTV.Item(0, sr).Value & ".ePlay"
     End Function
 
+    ' A show record holds columns 4 to 13 (Resolution, TV Show, S x E, Episode title ... Creator,
+    ' IMDB URL), then X, Last watched and Colour.
     Private Sub SaveShow()
         Dim sr As Integer = SaveTVNum
-        My.Computer.FileSystem.WriteAllText(ShowRecord(sr), _
-                        dgvTV.Item(5, sr).Value & "^" & dgvTV.Item(6, sr).Value & "^" & _
-                        dgvTV.Item(7, sr).Value & "^" & dgvTV.Item(8, sr).Value & "^" & _
-                        dgvTV.Item(9, sr).Value & "^" & dgvTV.Item(10, sr).Value & "^" & _
-                        dgvTV.Item(11, sr).Value & "^" & dgvTV.Item(12, sr).Value & "^" & _
-                        dgvTV.Item(13, sr).Value & "^" & dgvTV.Item(18, sr).Value & "^" & _
-                        dgvTV.Item(17, sr).Value & "^" & dgvTV.Item(4, sr).Value & "^" & _
-                        dgvTV.Item(19, sr).Value, False)
+        Dim tDat As String = ""
+        For c As Integer = 4 To 13
+            tDat = tDat & dgvTV.Item(c, sr).Value & "^"
+        Next
+        My.Computer.FileSystem.WriteAllText(ShowRecord(sr), tDat & dgvTV.Item(18, sr).Value & "^" & _
+                        dgvTV.Item(17, sr).Value & "^" & dgvTV.Item(19, sr).Value, False)
     End Sub
 
     Private Sub btnTVsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTVsave.Click
@@ -270,12 +277,11 @@ Partial Public Class ePlay
 
     Private Sub FillShow(ByVal sr As Integer, ByVal tDat As String)
         Dim Fields() As String = tDat.Split("^")
-        For c As Integer = 0 To 8
-            dgvTV.Item(c + 5, sr).Value = Fields(c)
+        For c As Integer = 0 To 9
+            dgvTV.Item(c + 4, sr).Value = Fields(c)
         Next
-        dgvTV.Item(18, sr).Value = Fields(9)
-        dgvTV.Item(17, sr).Value = Fields(10)
-        dgvTV.Item(4, sr).Value = Fields(11)
+        dgvTV.Item(18, sr).Value = Fields(10)
+        dgvTV.Item(17, sr).Value = Fields(11)
         dgvTV.Item(19, sr).Value = Fields(12)
         StringCol = Fields(12)
         GetSTRcolr()
@@ -351,6 +357,10 @@ Partial Public Class ePlay
                         wmp.Ctlcontrols.stop()
                         If chkSALL.Checked = False Then
                             If PreConTV = False Then ConnectTV()
+                            While lstEpisodes.Items.Count > 1
+                                lstEpisodes.Items.RemoveAt(1)
+                            End While
+                            lstEpisodes.SelectedIndex = 0
                             lblTVfile.Text = seShow
                             pnlTVtit.BringToFront()
                             cmbTVtit.Focus()

@@ -246,10 +246,11 @@ Partial Public Class ePlay
         End Try
         If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then Kill(Fldr & "cache\" & CurrTitle)
         PlayaChart()
+        IncrementUser()
 
         ReqProUpW = True
         ReqProUpC = True
-        BuildPlaya()
+        If PlayaOL = True Then BuildPlaya()
         lblStatus.Text = "Ready"
     End Sub
 
@@ -337,45 +338,49 @@ Partial Public Class ePlay
         Application.DoEvents()
 
         Dim holder As Integer
-        Try
-            My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/tcharts/" & CurrTitle, Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
-            holder = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & CurrTitle)
-            holder += 1
-            My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
-        Catch ex As Exception
-            My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, "1", False)
-        End Try
+        ' A skipped episode has no TV Show, so it has no chart to count.
+        If CurrTitle <> "" Then
+            Try
+                My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/tcharts/" & CurrTitle, Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
+                holder = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & CurrTitle)
+                holder += 1
+                My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
+            Catch ex As Exception
+                My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, "1", False)
+            End Try
 
-        Try
-            My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/tcharts/" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
-        Catch ex As Exception
+            Try
+                My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/tcharts/" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
+            Catch ex As Exception
+                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then Kill(Fldr & "cache\" & CurrTitle)
+            End Try
             If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then Kill(Fldr & "cache\" & CurrTitle)
-        End Try
-        If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then Kill(Fldr & "cache\" & CurrTitle)
 
 
-        Dim YearChange As String
-        YearChange = Now.Year & "-" & Now.Month
-        Try
-            My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/tcharts/" & YearChange & "/" & CurrTitle, Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
-            holder = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & CurrTitle)
-            holder += 1
-            My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
-        Catch ex As Exception
-            My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, "1", False)
-        End Try
+            Dim YearChange As String
+            YearChange = Now.Year & "-" & Now.Month
+            Try
+                My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/tcharts/" & YearChange & "/" & CurrTitle, Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
+                holder = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & CurrTitle)
+                holder += 1
+                My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
+            Catch ex As Exception
+                My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, "1", False)
+            End Try
 
-        Try
-            My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/tcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
-        Catch ex As Exception
-            Kill(Fldr & "cache\" & CurrTitle)
-        End Try
-        If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then Kill(Fldr & "cache\" & CurrTitle)
+            Try
+                My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/tcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
+            Catch ex As Exception
+                Kill(Fldr & "cache\" & CurrTitle)
+            End Try
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then Kill(Fldr & "cache\" & CurrTitle)
+        End If
         PlayaChart()
+        IncrementUser()
 
         ReqProUpW = True
         ReqProUpC = True
-        BuildPlaya()
+        If PlayaOL = True Then BuildPlaya()
         lblStatus.Text = "Ready"
     End Sub
 

@@ -16,47 +16,46 @@ Partial Public Class ePlay
             ' The month is not zero-padded, so March gives a folder ending in "-3", not "-03".
             fldrr = Now.Year & "-" & (Now.Month)
             Try
-                ' The local file is named after CurrTitle inside Fldr. CurrTitle must be set
-                ' before this runs and must be usable as a file name.
-                My.Computer.Network.DownloadFile("ftp://ftp.mediacharts.example/ePlay/ucharts/" & fldrr & "/" & PlayaSN, fldr & CurrTitle, "upload@mediacharts.example", "FTP_PASSWORD")
+                ' The local file is named after the screen name in the cache folder.
+                My.Computer.Network.DownloadFile("ftp://ftp.mediacharts.example/ePlay/ucharts/" & fldrr & "/" & PlayaSN, Fldr & "cache\" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
                 Dim OriginalCount As Integer
                 ' If the remote file is missing or its text is not a whole number, the Catch runs
                 ' and the count restarts at 1.
-                OriginalCount = My.Computer.FileSystem.ReadAllText(fldr & CurrTitle)
+                OriginalCount = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & PlayaSN)
                 OriginalCount = OriginalCount + 1
-                My.Computer.FileSystem.WriteAllText((fldr & CurrTitle), OriginalCount, False)
+                My.Computer.FileSystem.WriteAllText((Fldr & "cache\" & PlayaSN), OriginalCount, False)
             Catch ex As Exception
-                My.Computer.FileSystem.WriteAllText((fldr & CurrTitle), "1", False)
+                My.Computer.FileSystem.WriteAllText((Fldr & "cache\" & PlayaSN), "1", False)
             End Try
             Try
-                My.Computer.Network.UploadFile(fldr & CurrTitle, "ftp://ftp.mediacharts.example/ePlay/ucharts/" & fldrr & "/" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
+                My.Computer.Network.UploadFile(Fldr & "cache\" & PlayaSN, "ftp://ftp.mediacharts.example/ePlay/ucharts/" & fldrr & "/" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
             Catch ex As Exception
-                Kill(fldr & CurrTitle)
+                Kill(Fldr & "cache\" & PlayaSN)
             End Try
             ' The local file must be gone before the second download. DownloadFile without the
             ' overwrite flag throws if the target exists, and that would reset the all-time count
             ' to 1. The FileExists check also stops Kill from throwing when the upload Catch has
             ' already deleted the file.
-            If My.Computer.FileSystem.FileExists(fldr & CurrTitle) = True Then
-                Kill(fldr & CurrTitle)
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) = True Then
+                Kill(Fldr & "cache\" & PlayaSN)
             End If
 
             Try
-                My.Computer.Network.DownloadFile("ftp://ftp.mediacharts.example/ePlay/ucharts/" & PlayaSN, fldr & CurrTitle, "upload@mediacharts.example", "FTP_PASSWORD")
+                My.Computer.Network.DownloadFile("ftp://ftp.mediacharts.example/ePlay/ucharts/" & PlayaSN, Fldr & "cache\" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
                 Dim OriginalCount As Integer
-                OriginalCount = My.Computer.FileSystem.ReadAllText(fldr & CurrTitle)
+                OriginalCount = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & PlayaSN)
                 OriginalCount = OriginalCount + 1
-                My.Computer.FileSystem.WriteAllText((fldr & CurrTitle), OriginalCount, False)
+                My.Computer.FileSystem.WriteAllText((Fldr & "cache\" & PlayaSN), OriginalCount, False)
             Catch ex As Exception
-                My.Computer.FileSystem.WriteAllText((fldr & CurrTitle), "1", False)
+                My.Computer.FileSystem.WriteAllText((Fldr & "cache\" & PlayaSN), "1", False)
             End Try
             Try
-                My.Computer.Network.UploadFile(fldr & CurrTitle, "ftp://ftp.mediacharts.example/ePlay/ucharts/" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
+                My.Computer.Network.UploadFile(Fldr & "cache\" & PlayaSN, "ftp://ftp.mediacharts.example/ePlay/ucharts/" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
             Catch ex As Exception
-                Kill(fldr & CurrTitle)
+                Kill(Fldr & "cache\" & PlayaSN)
             End Try
-            If My.Computer.FileSystem.FileExists(fldr & CurrTitle) = True Then
-                Kill(fldr & CurrTitle)
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) = True Then
+                Kill(Fldr & "cache\" & PlayaSN)
             End If
         End If
     End Sub
@@ -307,9 +306,9 @@ Partial Public Class ePlay
     End Sub
     Private Sub txtTV_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTV.TextChanged
         ' Filters map to columns as follows: Filename 0, Path 1, TV Show 5, Episode title 7, Genre 8,
-        ' Air date 10, Country 11, Creator 12. Any other filter text leaves visibility unchanged.
+        ' Air date and Year 10, Country 11, Creator 12. Any other filter text leaves visibility unchanged.
         If Start = False Then
-            Dim Col As Integer = Array.IndexOf(New String() {"Filename", "Path", Nothing, Nothing, Nothing, "TV Show", Nothing, "Episode title", "Genre", Nothing, "Air date", "Country", "Creator"}, cmbTV.Text)
+            Dim Col As Integer = Array.IndexOf(New String() {"Filename", "Path", Nothing, Nothing, Nothing, "TV Show", Nothing, "Episode title", "Genre", Nothing, "Air date", "Country", "Creator"}, cmbTV.Text.Replace("Year", "Air date"))
             For Count As Integer = 0 To dgvTV.RowCount - 1
                 If Col > -1 Then dgvTV.Rows(Count).Visible = (dgvTV(Col, Count).Value & "").ToLower.Contains(txtTV.Text.ToLower)
             Next

@@ -170,6 +170,11 @@ Public Class CommunityTests
         Assert.That(Subtitles, Does.Contain("Party " & Id).And.Contain(" (Today!)"))
         Assert.That(Subtitles, Does.Contain("Trip " & Id).And.Contain(" (2 weeks)"))
         Assert.That(Subtitles, Does.Not.Contain("Later " & Id))
+
+        ClickCell(Form.dgvMovs, 16, RowOf(Form.dgvMovs, 5, Title))
+        ClickCell(Form.dgvMovs, 16, RowOf(Form.dgvMovs, 5, Title))
+        Assert.AreEqual("3", File.ReadAllText(Home(B) & "enum"), "Each play adds one to the member's count")
+        Assert.AreEqual("3", File.ReadAllText(FtpRoot & "ePlay/ucharts/" & Now.Year & "-" & Now.Month & "/Sb" & Id), "The month's user chart counts each play once")
         Form.Close()
     End Sub
 

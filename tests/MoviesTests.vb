@@ -200,6 +200,7 @@ Public Class MoviesTests
         Dim Dir As String = AddRecorded(Form, Rec(Title))
         Form.mkcWatchColM.SelectedColor = Drawing.Color.Green
         ClickCell(Form.dgvMovs, 16, 0)
+        Assert.IsEmpty(Directory.GetFiles(FtpRoot & "quaratec/ePlay/playaz"), "Logged out, no profile pages are published")
         Assert.IsNotEmpty(Fields(FileOf(Title))(12))
         Assert.AreEqual("color.Green", Fields(FileOf(Title))(14))
         Assert.AreEqual(Drawing.Color.Green, Form.dgvMovs(5, 0).Style.ForeColor)

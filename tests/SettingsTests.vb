@@ -162,7 +162,7 @@ Public Class SettingsTests
     Public Sub BuildTVShowsUploadsThePagesTheCatalogueAndTheIndexes()
         Dim Shows() As String = {"0 Settings Show", "A Settings Show"}
         For Each Show As String In Shows
-            File.WriteAllText(FtpRoot & "ePlay/shows/" & Show & " - 1x01.ePlay", Show & "^1^1^Pilot^Comedy^30 min^2009^UK^Jo Creator^^^^")
+            File.WriteAllText(FtpRoot & "ePlay/shows/" & Show & " - 1x01.ePlay", "640 x 480^" & Show & "^1x01^Pilot^Comedy^30 min^2009^UK^Jo Creator^^^^")
         Next
         Try
             Dim Form As ePlay = Start()

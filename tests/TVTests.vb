@@ -22,7 +22,7 @@ Public Class TVTests
     End Sub
 
     Private Function Record(ByVal Show As String, ByVal Ep As Integer) As String
-        Return Show & "^1x0" & Ep & "^Title " & Ep & "^Comedy^0:30^2001-0" & Ep & "-01^UK^Maker " & Show & "^http://imdb.example/" & Show & Ep & "^^^640 x 480^color.Black"
+        Return "640 x 480^" & Show & "^1x0" & Ep & "^Title " & Ep & "^Comedy^0:30^2001-0" & Ep & "-01^UK^Maker " & Show & "^http://imdb.example/" & Show & Ep & "^^^color.Black"
     End Function
 
     ' The program started on a clean profile with the folder added (every episode tagged).
@@ -84,15 +84,26 @@ Public Class TVTests
         Assert.AreEqual({Id & "A", "Title 1"}, {Form.dgvTV(5, A1).Value, Form.dgvTV(7, A1).Value})
         Assert.AreEqual({Id & "B", "Title 1"}, {Form.dgvTV(5, B1).Value, Form.dgvTV(7, B1).Value})
         Assert.AreEqual({Id & "B", "1x02", "Title 2"}, {Form.dgvTV(5, B2).Value, Form.dgvTV(6, B2).Value, Form.dgvTV(7, B2).Value})
-        StringAssert.StartsWith(Id & "B^1x02^Title 2^", File.ReadAllText(Profile & "B - " & Id & "B.S01E02.mkv.ePlay"))
+        StringAssert.StartsWith("640 x 480^" & Id & "B^1x02^Title 2^", File.ReadAllText(Profile & "B - " & Id & "B.S01E02.mkv.ePlay"))
         Assert.AreEqual({Shows}, File.ReadAllLines(Profile & "tPaths.ref"))
         Assert.AreEqual({Shows}, Form.ForgetTVFolderToolStripMenuItem.DropDownItems.Cast(Of ToolStripItem).Select(Function(i) i.Text).ToArray)
         Form.Close()
 
+        ' A new untagged video in the saved folder is asked about once the window is on screen.
+        File.WriteAllBytes(Path.Combine(Shows, "B/" & Id & "B.S01E03.mkv"), {})
+        Dim AskedOnScreen As Boolean = False
+        WhenThen(Function() Application.OpenForms.OfType(Of ePlay).Any(Function(f) f.lblTVfile.Text.EndsWith("B.S01E03.mkv")),
+                 Sub()
+                     Dim Asking As ePlay = Application.OpenForms.OfType(Of ePlay).Single
+                     ' Mono puts the window on screen once its Load is done.
+                     AskedOnScreen = GetType(Form).GetField("is_loaded", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Asking)
+                     Asking.btnTVskip.PerformClick()
+                 End Sub)
         Form = Start(False)
-        Assert.AreEqual(4, Form.dgvTV.Rows.Count)
+        Assert.True(AskedOnScreen)
+        Assert.AreEqual(5, Form.dgvTV.Rows.Count)
         Assert.AreEqual("Title 2", Form.dgvTV(7, Row(Form, "B.S01E02.mkv")).Value)
-        Assert.AreEqual("Total episodes: 4", Form.lblTV.Text)
+        Assert.AreEqual("Total episodes: 5", Form.lblTV.Text)
         Form.Close()
     End Sub
 
@@ -104,9 +115,17 @@ Public Class TVTests
             File.Delete(Rec)
         Next
         File.Delete(FtpRoot & "ePlay/shows/" & Id & "B.S01E01.mkv.ePlay")
+        File.WriteAllBytes(Path.Combine(Shows, "A/" & Id & "A.S01E03.avi"), {})
         Dim Shown As New List(Of String)
         Dim Panel = Function() Form.lblTVfile.Text.Contains(Id) AndAlso Not Shown.Contains(Form.lblTVfile.Text)
         Form.FolderBrowserDialog1.SelectedPath = Shows
+        WhenThen(Panel, Sub()
+                            Shown.Add(Form.lblTVfile.Text)
+                            Form.cmbTVtit.Text = Id & "B"
+                            Form.btnTVfind.PerformClick()
+                            Form.lstEpisodes.SelectedIndex = 1
+                            Form.btnTVokay.PerformClick()
+                        End Sub)
         WhenThen(Panel, Sub()
                             Shown.Add(Form.lblTVfile.Text)
                             Form.cmbTVtit.Text = Id & "Typed"
@@ -126,18 +145,31 @@ Public Class TVTests
                         End Sub)
         Form.AddTVShowsToolStripMenuItem.PerformClick()
 
-        Assert.AreEqual(3, Shown.Count, "Skip all leaves the rest without asking")
-        Dim Typed As Integer = Row(Form, Path.GetFileName(Shown(0)))
-        Assert.AreEqual(Id & "Typed", Form.dgvTV(5, Typed).Value)
-        Assert.AreEqual(1, Form.dgvTV.Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells(5).Value) <> ""), "Skipped files stay untagged")
-        Assert.AreEqual(4, Form.dgvTV.Rows.Count)
+        Assert.AreEqual(4, Shown.Count, "Skip all leaves the rest without asking")
+        Assert.AreEqual({Id & "B", "Title 2"}, {Form.dgvTV(5, Row(Form, Path.GetFileName(Shown(0)))).Value, Form.dgvTV(7, Row(Form, Path.GetFileName(Shown(0)))).Value})
+        Dim Typed As Integer = Row(Form, Path.GetFileName(Shown(1)))
+        Assert.AreEqual({Id & "Typed", ""}, {Form.dgvTV(5, Typed).Value, Form.dgvTV(6, Typed).Value & ""}, "The last file's pick is not kept")
+        Assert.AreEqual(2, Form.dgvTV.Rows.Cast(Of DataGridViewRow).Count(Function(r) CStr(r.Cells(5).Value) <> ""), "Skipped files stay untagged")
+        Assert.AreEqual(5, Form.dgvTV.Rows.Count)
+
+        ' A skipped episode plays and is counted for the member like any other.
+        Dim Email As String = Id.ToLower & "@playaz.example"
+        LogIn(Form, Email, Register(Form, Email, Id & "M"))
+        ClickCell(Form.dgvTV, 15, Row(Form, Path.GetFileName(Shown(2))))
+        Assert.AreEqual({" - ", "TV Show: User"}, {Form.dgvHistory(1, 0).Value, Form.dgvHistory(3, 0).Value})
+        Assert.AreEqual(Form.tabPlayer, Form.tabs.SelectedTab)
+        Assert.AreEqual({"1", "1"}, {File.ReadAllText(FtpRoot & "ePlay/ucharts/" & Id & "M"), File.ReadAllText(Home(Email) & "enum")})
         Form.Close()
     End Sub
 
     <Test>
     Public Sub ForgetTVFolderDropsRowsLineAndMenuItem()
         Dim Form As ePlay = Loaded()
+        ClickCell(Form.dgvTV, 16, Row(Form, "A.S01E01.avi"))
         Form.ForgetTVFolderToolStripMenuItem.DropDownItems(0).PerformClick()
+        Assert.IsEmpty(Form.lstTVpl.Items)
+        Assert.False(Form.tabs.TabPages.Contains(Form.tabTVPL))
+        Assert.AreEqual("Watch now", Form.btnTVwatch.Text)
         Assert.AreEqual(0, Form.dgvTV.Rows.Count)
         Assert.AreEqual("Total episodes: 0", Form.lblTV.Text)
         Assert.IsEmpty(File.ReadAllLines(Profile & "tPaths.ref"))
@@ -150,7 +182,8 @@ Public Class TVTests
         Dim Form As ePlay = Loaded()
         Form.dgvTV(7, Row(Form, "A.S01E02.avi")).Value = "Edited " & Id
         Form.btnTVsave.PerformClick()
-        StringAssert.StartsWith(Id & "A^1x02^Edited " & Id & "^", File.ReadAllText(Profile & "A - " & Id & "A.S01E02.avi.ePlay"))
+        Dim Fields() As String = File.ReadAllText(Profile & "A - " & Id & "A.S01E02.avi.ePlay").Split("^")
+        Assert.AreEqual({"Edited " & Id, "Comedy", "0:30", "2001-02-01", "UK", "Maker " & Id & "A"}, Fields.Skip(3).Take(6), "Fields 3-8 are what Build TV Shows reads")
         Form.Close()
     End Sub
 
@@ -174,8 +207,9 @@ Public Class TVTests
         Assert.True(Form.dgvTV.Rows(Row(Form, "A.S01E01.avi")).Visible)
         Assert.AreEqual(2, Visible(Form))
         Form.cmbTV.Text = "Year"
-        Form.txtTV.Text = "nothing"
-        Assert.AreEqual(2, Visible(Form), "A filter with no column leaves the rows")
+        Form.txtTV.Text = "-02-"
+        Assert.AreEqual(2, Visible(Form))
+        Assert.True(Form.dgvTV.Rows(Row(Form, "B.S01E02.mkv")).Visible)
         Form.Close()
     End Sub
 

@@ -27,8 +27,7 @@ Public Module Ui
         Answerer = New Timer With {.Interval = 100}
         Answerer.Start()
         Said.Clear()
-        Answers.Clear()
-        Steps.Clear()
+        If Fresh Then Answers.Clear() : Steps.Clear()
         Dim Form As New ePlay
         Form.Show()
         Pump()
