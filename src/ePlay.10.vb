@@ -168,7 +168,7 @@ Partial Public Class ePlay
         If cmbAcSex.Text = "I'm a boy" Then PlayaSX = "M" Else PlayaSX = "F"
         PlayaDB = dtpAcDOB.Text
         PlayaCT = cmbAcCunt.Text
-        SaveAccount()
+        If Not SaveAccount() Then Exit Sub
         If Not PlayaChEm = txtAcEmail.Text Then MsgBox _
         ("Your e-mail address was changed!", MsgBoxStyle.Information)
         If Not PlayaChPw = txtAcPword.Text Then MsgBox _
@@ -176,7 +176,10 @@ Partial Public Class ePlay
         PlayaChEm = PlayaEM : PlayaChPw = PlayaPW
         lblStatus.Text = "Account details saved"
     End Sub
-    Private Sub SaveAccount()
+    ''' <summary>
+    ''' Writes the account to reg.dat on the server. False, with a message, when the upload fails.
+    ''' </summary>
+    Private Function SaveAccount() As Boolean
         Dim Pset As String
         Pset = PlayaPW & "¬" & PlayaSN & "¬" & PlayaRN & "¬" & PlayaSX & "¬" & PlayaDB & "¬" & PlayaRK & "¬" & PlayaCT & "¬" & Uname & "¬" & PlayaJN & "¬" & PlayaZA & "¬" & PlayaZB & "¬" & PlayaZC & "¬" & PlayaZD & "¬" & PlayaZE & "¬" & PlayaZF & "¬" & PlayaZG & "¬" & PlayaZH
         DND = Pset
@@ -188,9 +191,13 @@ Partial Public Class ePlay
               (Fldr & PlayaEM, "ftp://ftp.streamhub.example/ePlay/playaz/" & LCase(PlayaEM) & "/reg.dat", _
               "upload@streamhub.example", "YOUR_FTP_PASSWORD")
             Kill(Fldr & PlayaEM)
+            Return True
         Catch ex As Exception
+            Kill(Fldr & PlayaEM)
+            lblStatus.Text = "Account save failed!"
+            MsgBox("Unable to save account details !" & vbCr & vbCr & "Check your internet connection & firewall!", MsgBoxStyle.Critical)
         End Try
-    End Sub
+    End Function
     Private Sub btnACSsave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnACSsave.Click
         lblStatus.Text = "Saving changes to profile"
         Application.DoEvents()

@@ -111,7 +111,7 @@ Partial Public Class ePlay
                             Catch ex As Exception
                                 gRate = ""
                             End Try
-                        ElseIf boolExists = False Then
+                        ElseIf boolExists = False And Rating > 0 Then
                             Try
                                 My.Computer.FileSystem.WriteAllText(Fldr & "cache\rate", Rating, False)
                                 My.Computer.Network.UploadFile(Fldr & "cache\rate", "ftp://ftp.ratings-host.example/ePlay/ratings/" & Play & ".rat", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
@@ -129,7 +129,7 @@ Partial Public Class ePlay
                     My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & Play.Replace(":", "{colon}") & ".cmt", Comments, False)
                     Try
                         My.Computer.Network.UploadFile(Fldr & "cache\" & Play.Replace(":", "{colon}") & ".cmt", "ftp://ftp.ratings-host.example/ePlay/playaz/" & PlayaEM & "/" & Play & ".cmt", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                        Kill(Fldr & "cache\" & Play & ".cmt")
+                        Kill(Fldr & "cache\" & Play.Replace(":", "{colon}") & ".cmt")
                     Catch ex As Exception
                     End Try
                 End If
@@ -137,7 +137,7 @@ Partial Public Class ePlay
                     My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & Play.Replace(":", "{colon}") & ".rat", Rating, False)
                     Try
                         My.Computer.Network.UploadFile(Fldr & "cache\" & Play.Replace(":", "{colon}") & ".rat", "ftp://ftp.ratings-host.example/ePlay/playaz/" & PlayaEM & "/" & Play & ".rat", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                        Kill(Fldr & "cache\" & Play & ".cmt")
+                        Kill(Fldr & "cache\" & Play.Replace(":", "{colon}") & ".rat")
                     Catch ex As Exception
                     End Try
                 End If
@@ -252,7 +252,7 @@ Partial Public Class ePlay
                             Catch ex As Exception
                                 gRate = ""
                             End Try
-                        ElseIf boolExists = False Then
+                        ElseIf boolExists = False And Rating > 0 Then
                             Try
                                 My.Computer.FileSystem.WriteAllText(Fldr & "cache\rate", Rating, False)
                                 My.Computer.Network.UploadFile(Fldr & "cache\rate", "ftp://ftp.ratings-host.example/ePlay/ratings/" & Play & ".rat", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")

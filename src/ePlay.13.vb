@@ -11,6 +11,7 @@ Partial Public Class ePlay
     ''' bare file name, so all five must keep landing in the same folder.
     ''' </summary>
     Private Sub BuildPlaya()
+        Dim ProfileSent As Boolean = True
         ' The profile page has no flag of its own and is built under ReqProUpW, which the watched
         ' block clears only on success. This block must therefore run before the watched block.
         ' Moved after it, the profile page would be skipped whenever the watched upload succeeded.
@@ -226,6 +227,7 @@ Partial Public Class ePlay
                 Kill(Fldr + "cache\index.html")
                 wwwPlaya.Refresh()
             Catch ex As Exception
+                ProfileSent = False
             End Try
         End If
         If ReqProUpM Then
@@ -531,9 +533,9 @@ SSC:
                 My.Computer.Network.UploadFile(Fldr + "cache\watched.html", "ftp://ftp.bravevik.example/quaratec/ePlay/playaz/" + PlayaSN + "/watched.html", "ftpweb@bravevik.example", "<ftp-password>")
                 Kill(Fldr + "cache\watched.html")
                 WebBrowser1.Refresh()
-                ' Clearing ReqProUpW here also settles the profile page, which was built under the
-                ' same flag. If this upload fails, both pages are built and sent again next time.
-                ReqProUpW = False
+                ' ReqProUpW also covers the profile page, which was built under the same flag, so
+                ' it stays set if either upload failed and both pages are built and sent again.
+                ReqProUpW = Not ProfileSent
             Catch ex As Exception
             End Try
         End If

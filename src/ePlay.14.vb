@@ -318,8 +318,8 @@ Partial Public Class ePlay
                     If TempAA.StartsWith(Index) Then
                         MovURL = TempAA & ".html"
                         ' Encode "?" as %3f so the browser does not read the rest of the link as a
-                        ' query string.
-                        MovURL = MovURL.Replace("?", "%3f")
+                        ' query string, and ":" as %3a so a leading word is not read as a scheme.
+                        MovURL = MovURL.Replace("?", "%3f").Replace(":", "%3a")
                         PgWriter.WriteLine("  <p align=""center"" class=""style4""><span class=""style7""><a href=""" & System.Net.WebUtility.HtmlEncode(MovURL) & """>" & System.Net.WebUtility.HtmlEncode(TempAA) & "</a></span></p>")
                         CounterTotalAA += 1
                     End If
@@ -353,7 +353,7 @@ Partial Public Class ePlay
                     TempAA = lstTitles.Items.Item(CounterAB)
 
                     MovURL = TempAA & ".html"
-                    MovURL = MovURL.Replace("?", "%3f")
+                    MovURL = MovURL.Replace("?", "%3f").Replace(":", "%3a")
                     PgWriter.WriteLine("  <p align=""center"" class=""style4""><span class=""style7""><a href=""" & System.Net.WebUtility.HtmlEncode(MovURL) & """>" & System.Net.WebUtility.HtmlEncode(TempAA) & "</a></span></p>")
                     CounterAB += 1
                     CounterTotalAA += 1

@@ -45,11 +45,11 @@ Partial Public Class ePlay
             Newfile2.WriteLine("            <!DOCTYPE html PUBLIC ""-//W3C//DTD XHTML 1.0 Transitional//EN"" ""http://www.w3.org/TR/xhtml1/DTD/xhtml1-transitional.dtd"">")
             Newfile2.WriteLine("<html xmlns=""http://www.w3.org/1999/xhtml"">")
             Newfile2.WriteLine("<head>")
-            Newfile2.WriteLine("<META NAME=""Keywords"" CONTENT=""ePlay,ePlayaz,tv show,tv shows,dvd-rip,torrent," & TVshow & ",dvd rip,home theatre,home cinema,movie manager,video manager,download manager,hd,high definition,720p,1024p,torrents"">")
-            Newfile2.WriteLine("<META NAME=""Description"" CONTENT=""ePlay: Video file details for TV Show: " & TVshow & """>")
+            Newfile2.WriteLine("<META NAME=""Keywords"" CONTENT=""ePlay,ePlayaz,tv show,tv shows,dvd-rip,torrent," & System.Net.WebUtility.HtmlEncode(TVshow) & ",dvd rip,home theatre,home cinema,movie manager,video manager,download manager,hd,high definition,720p,1024p,torrents"">")
+            Newfile2.WriteLine("<META NAME=""Description"" CONTENT=""ePlay: Video file details for TV Show: " & System.Net.WebUtility.HtmlEncode(TVshow) & """>")
             Newfile2.WriteLine("<META NAME=""Author"" CONTENT=""QuaraTec"">")
             Newfile2.WriteLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"" />")
-            Newfile2.WriteLine("<title>ePlay - TV Shows: " & TVshow & "</title>")
+            Newfile2.WriteLine("<title>ePlay - TV Shows: " & System.Net.WebUtility.HtmlEncode(TVshow) & "</title>")
             Newfile2.WriteLine("<style type=""text/css"">")
             Newfile2.WriteLine("<!--")
             Newfile2.WriteLine(".THIN {")
@@ -78,7 +78,7 @@ Partial Public Class ePlay
             Newfile2.WriteLine("<body>")
             Newfile2.WriteLine("<div align=""center"">")
             Newfile2.WriteLine("  <p><img src=""../ePlay.gif"" alt=""ePlay: Movies"" width=""200"" height=""104"" /></p>")
-            Newfile2.WriteLine("  <p align=""center"" class=""style7"">" & TVshow)
+            Newfile2.WriteLine("  <p align=""center"" class=""style7"">" & System.Net.WebUtility.HtmlEncode(TVshow))
             Dim h As Integer
             Dim epi As String
             Dim SF As String
@@ -98,31 +98,31 @@ Partial Public Class ePlay
                 Newfile2.WriteLine("    <table width=""530"" border=""2"" align=""center"">")
                 Newfile2.WriteLine("      <tr>")
                 Newfile2.WriteLine("        <td width=""165"" height=""37"" class=""THIN""><div align=""right"" class=""style3"">Show &amp; episode:</div></td>")
-                Newfile2.WriteLine("        <td width=""365"" class=""style5"">" & epi & "</td>")
+                Newfile2.WriteLine("        <td width=""365"" class=""style5"">" & System.Net.WebUtility.HtmlEncode(epi) & "</td>")
                 Newfile2.WriteLine("</tr>")
                 Newfile2.WriteLine("      <tr>")
                 Newfile2.WriteLine("        <td class=""THIN""><div align=""right"" class=""style3"">Episode title:</div></td>")
-                Newfile2.WriteLine("        <td class=""style4"">" & EpTitle & "</td>")
+                Newfile2.WriteLine("        <td class=""style4"">" & System.Net.WebUtility.HtmlEncode(EpTitle) & "</td>")
                 Newfile2.WriteLine("      </tr>")
                 Newfile2.WriteLine("      <tr>")
                 Newfile2.WriteLine("        <td class=""THIN""><div align=""right"" class=""style3"">Genre:</div></td>")
-                Newfile2.WriteLine("        <td class=""style4"">" & Genre & "</td>")
+                Newfile2.WriteLine("        <td class=""style4"">" & System.Net.WebUtility.HtmlEncode(Genre) & "</td>")
                 Newfile2.WriteLine("      </tr>")
                 Newfile2.WriteLine("      <tr>")
                 Newfile2.WriteLine("        <td class=""THIN""><div align=""right"" class=""style3"">Length:</div></td>")
-                Newfile2.WriteLine("        <td class=""style4"">" & length & "</td>")
+                Newfile2.WriteLine("        <td class=""style4"">" & System.Net.WebUtility.HtmlEncode(length) & "</td>")
                 Newfile2.WriteLine("      </tr>")
                 Newfile2.WriteLine("      <tr>")
                 Newfile2.WriteLine("        <td class=""THIN""><div align=""right"" class=""style3"">Original air date:</div></td>")
-                Newfile2.WriteLine("        <td class=""style4"">" & AirD & "</td>")
+                Newfile2.WriteLine("        <td class=""style4"">" & System.Net.WebUtility.HtmlEncode(AirD) & "</td>")
                 Newfile2.WriteLine("      </tr>")
                 Newfile2.WriteLine("      <tr>")
                 Newfile2.WriteLine("        <td class=""THIN""><div align=""right"" class=""style3"">Country:</div></td>")
-                Newfile2.WriteLine("        <td class=""style4"">" & country & "</td>")
+                Newfile2.WriteLine("        <td class=""style4"">" & System.Net.WebUtility.HtmlEncode(country) & "</td>")
                 Newfile2.WriteLine("      </tr>")
                 Newfile2.WriteLine("      <tr>")
                 Newfile2.WriteLine("        <td class=""style4""><div align=""right"">Creator:</div></td>")
-                Newfile2.WriteLine("        <td class=""style4"">" & creator & "</td>")
+                Newfile2.WriteLine("        <td class=""style4"">" & System.Net.WebUtility.HtmlEncode(creator) & "</td>")
                 Newfile2.WriteLine("      </tr>")
                 Newfile2.WriteLine("      </table>")
                 Newfile2.WriteLine("      <br> <br>")
@@ -311,9 +311,9 @@ Partial Public Class ePlay
                 If q > 0 Then   'If it isnt the number page
                     If tvshow.StartsWith(z) = True Then     'And the movie starts with the like-start
                         Dim mvURL As String = tvshow & ".html"  'Edit the movie url
-                        mvURL = mvURL.Replace("?", "%3f")
+                        mvURL = mvURL.Replace("?", "%3f").Replace(":", "%3a")
                         Newmov.WriteLine("  <p align=""center"" class=""style4""><span class=""style7""><a href=""" _
-                                         & mvURL & """>" & tvshow & "</a></span></p>")     'Write the movie
+                                         & System.Net.WebUtility.HtmlEncode(mvURL) & """>" & System.Net.WebUtility.HtmlEncode(tvshow) & "</a></span></p>")     'Write the movie
                         c = c + 1
                     End If
                 Else
@@ -335,9 +335,9 @@ Partial Public Class ePlay
                 While cwrite < mov 'While we are less than the first movie that starts with 'A'
                     Dim movie As String = lstShows.Items(cwrite)   'Variable equals a movie to be written
                     Dim mvURI As String = movie & ".html"  'Edit the movie url
-                    mvURI = mvURI.Replace("?", "%3f")
+                    mvURI = mvURI.Replace("?", "%3f").Replace(":", "%3a")
                     Newmov.WriteLine("  <p align=""center"" class=""style4""><span class=""style7""><a href=""" _
-                                     & mvURI & """>" & movie & "</a></span></p>")     'Write the movie
+                                     & System.Net.WebUtility.HtmlEncode(mvURI) & """>" & System.Net.WebUtility.HtmlEncode(movie) & "</a></span></p>")     'Write the movie
                     c = c + 1
                     cwrite = cwrite + 1
                 End While

@@ -20,6 +20,7 @@ Partial Public Class ePlay
             requestP.Credentials = New Net.NetworkCredential("upload@files-host.example", "<ftp-password>")
 
             Dim responseP = DirectCast(requestP.GetResponse, System.Net.FtpWebResponse)
+            responseP.Close()
 
             dgvPendFrnd.Rows.RemoveAt(buttonClick.RowIndex)
 
@@ -86,6 +87,7 @@ Partial Public Class ePlay
             requestP.Credentials = New Net.NetworkCredential("upload@files-host.example", "<ftp-password>")
 
             Dim responseP = DirectCast(requestP.GetResponse, System.Net.FtpWebResponse)
+            responseP.Close()
 
             dgvPendFrnd.Rows.RemoveAt(buttonClick.RowIndex)
 
@@ -114,6 +116,7 @@ Partial Public Class ePlay
             requestP.Credentials = New Net.NetworkCredential("upload@files-host.example", "<ftp-password>")
 
             Dim responseP = DirectCast(requestP.GetResponse, System.Net.FtpWebResponse)
+            responseP.Close()
 
             '3RD ASK IF THEY WANT TO BE REMOVE
             ar = MsgBox(dgvFriends(0, buttonClick.RowIndex).Value & " was removed from your friends!" & vbCr & "Do you want to be removed from their profile too?" & vbCr & vbCr & "Note: If you answer yes, an e-mail will be sent too!", MsgBoxStyle.YesNo, "ePlay™: ePlayaz")
@@ -125,6 +128,7 @@ Partial Public Class ePlay
                 requestD.Credentials = New Net.NetworkCredential("upload@files-host.example", "<ftp-password>")
 
                 Dim responseD = DirectCast(requestD.GetResponse, System.Net.FtpWebResponse)
+                responseD.Close()
 
                 '4TH IF YES MAIL FRIEND
                 TempCast = FND
@@ -170,6 +174,7 @@ Partial Public Class ePlay
 
         Catch ex As Exception
             lblStatus.Text = "Error connecting with: " & TempCast
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\friend.dat") Then Kill(Fldr & "cache\friend.dat")
 
         End Try
 
@@ -248,6 +253,7 @@ Partial Public Class ePlay
         requestR.Credentials = New Net.NetworkCredential("upload@files-host.example", "<ftp-password>")
 
         Dim responseR = DirectCast(requestR.GetResponse, System.Net.FtpWebResponse)
+        responseR.Close()
 
         lstRmndrs.Items.Remove(REM1 & ".rem")
 

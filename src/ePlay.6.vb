@@ -218,11 +218,11 @@ Partial Public Class ePlay
             holder += 1
             My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
         Catch ex As Exception
-            My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, "1", False)
+            RestartCount(ex, Fldr & "cache\" & CurrTitle)
         End Try
 
         Try
-            My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/mcharts/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/mcharts/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
         Catch ex As Exception
             Kill(Fldr & "cache\" & CurrTitle)
         End Try
@@ -236,11 +236,11 @@ Partial Public Class ePlay
             holder += 1
             My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
         Catch ex As Exception
-            My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, "1", False)
+            RestartCount(ex, Fldr & "cache\" & CurrTitle)
         End Try
 
         Try
-            My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/mcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/mcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
         Catch ex As Exception
             Kill(Fldr & "cache\" & CurrTitle)
         End Try
@@ -340,17 +340,18 @@ Partial Public Class ePlay
         Dim holder As Integer
         ' A skipped episode has no TV Show, so it has no chart to count.
         If CurrTitle <> "" Then
+            CurrTitle = CurrTitle.Replace(":", "{colon}")
             Try
-                My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/tcharts/" & CurrTitle, Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
+                My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/tcharts/" & CurrTitle.Replace("{colon}", ":"), Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
                 holder = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & CurrTitle)
                 holder += 1
                 My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
             Catch ex As Exception
-                My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, "1", False)
+                RestartCount(ex, Fldr & "cache\" & CurrTitle)
             End Try
 
             Try
-                My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/tcharts/" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
+                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/tcharts/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
             Catch ex As Exception
                 If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then Kill(Fldr & "cache\" & CurrTitle)
             End Try
@@ -360,16 +361,16 @@ Partial Public Class ePlay
             Dim YearChange As String
             YearChange = Now.Year & "-" & Now.Month
             Try
-                My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/tcharts/" & YearChange & "/" & CurrTitle, Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
+                My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/tcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
                 holder = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & CurrTitle)
                 holder += 1
                 My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
             Catch ex As Exception
-                My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, "1", False)
+                RestartCount(ex, Fldr & "cache\" & CurrTitle)
             End Try
 
             Try
-                My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/tcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
+                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/tcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
             Catch ex As Exception
                 Kill(Fldr & "cache\" & CurrTitle)
             End Try

@@ -15,27 +15,29 @@ Partial Public Class ePlay
             Dim fldrr As String
             ' The month is not zero-padded, so March gives a folder ending in "-3", not "-03".
             fldrr = Now.Year & "-" & (Now.Month)
+            ' A local file left by an earlier run would stop the download below.
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) = True Then Kill(Fldr & "cache\" & PlayaSN)
             Try
                 ' The local file is named after the screen name in the cache folder.
                 My.Computer.Network.DownloadFile("ftp://ftp.mediacharts.example/ePlay/ucharts/" & fldrr & "/" & PlayaSN, Fldr & "cache\" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
                 Dim OriginalCount As Integer
                 ' If the remote file is missing or its text is not a whole number, the Catch runs
-                ' and the count restarts at 1.
+                ' and the count restarts at 1; after any other failure nothing is uploaded.
                 OriginalCount = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & PlayaSN)
                 OriginalCount = OriginalCount + 1
                 My.Computer.FileSystem.WriteAllText((Fldr & "cache\" & PlayaSN), OriginalCount, False)
             Catch ex As Exception
-                My.Computer.FileSystem.WriteAllText((Fldr & "cache\" & PlayaSN), "1", False)
+                RestartCount(ex, Fldr & "cache\" & PlayaSN)
             End Try
             Try
-                My.Computer.Network.UploadFile(Fldr & "cache\" & PlayaSN, "ftp://ftp.mediacharts.example/ePlay/ucharts/" & fldrr & "/" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
+                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) Then My.Computer.Network.UploadFile(Fldr & "cache\" & PlayaSN, "ftp://ftp.mediacharts.example/ePlay/ucharts/" & fldrr & "/" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
             Catch ex As Exception
                 Kill(Fldr & "cache\" & PlayaSN)
             End Try
             ' The local file must be gone before the second download. DownloadFile without the
-            ' overwrite flag throws if the target exists, and that would reset the all-time count
-            ' to 1. The FileExists check also stops Kill from throwing when the upload Catch has
-            ' already deleted the file.
+            ' overwrite flag throws if the target exists, and that would skip the all-time count.
+            ' The FileExists check also stops Kill from throwing when the upload Catch has already
+            ' deleted the file.
             If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) = True Then
                 Kill(Fldr & "cache\" & PlayaSN)
             End If
@@ -47,16 +49,30 @@ Partial Public Class ePlay
                 OriginalCount = OriginalCount + 1
                 My.Computer.FileSystem.WriteAllText((Fldr & "cache\" & PlayaSN), OriginalCount, False)
             Catch ex As Exception
-                My.Computer.FileSystem.WriteAllText((Fldr & "cache\" & PlayaSN), "1", False)
+                RestartCount(ex, Fldr & "cache\" & PlayaSN)
             End Try
             Try
-                My.Computer.Network.UploadFile(Fldr & "cache\" & PlayaSN, "ftp://ftp.mediacharts.example/ePlay/ucharts/" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
+                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) Then My.Computer.Network.UploadFile(Fldr & "cache\" & PlayaSN, "ftp://ftp.mediacharts.example/ePlay/ucharts/" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
             Catch ex As Exception
                 Kill(Fldr & "cache\" & PlayaSN)
             End Try
             If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) = True Then
                 Kill(Fldr & "cache\" & PlayaSN)
             End If
+        End If
+    End Sub
+    ''' <summary>
+    ''' Called when a chart counter could not be downloaded or read. A counter the server does not
+    ''' have yet (FTP 550) or whose text is not a whole number restarts at 1 in CountFile. After any
+    ''' other failure, such as a lost connection, CountFile is removed, so nothing is uploaded over
+    ''' the server's count.
+    ''' </summary>
+    Private Shared Sub RestartCount(ByVal ex As Exception, ByVal CountFile As String)
+        Dim Web As Net.WebException = TryCast(ex, Net.WebException)
+        If TypeOf ex Is InvalidCastException OrElse (Web IsNot Nothing AndAlso TypeOf Web.Response Is Net.FtpWebResponse AndAlso CType(Web.Response, Net.FtpWebResponse).StatusCode = Net.FtpStatusCode.ActionNotTakenFileUnavailable) Then
+            My.Computer.FileSystem.WriteAllText(CountFile, "1", False)
+        ElseIf My.Computer.FileSystem.FileExists(CountFile) Then
+            Kill(CountFile)
         End If
     End Sub
     ''' <summary>
@@ -144,10 +160,13 @@ Partial Public Class ePlay
 
         FoundDup = False
         Do Until CheckCount >= dgvHistory.Rows.Count
+            ' A row with no value in the column is not counted.
+            If dgvHistory(ColRef, CheckCount).Value & "" = "" Then CheckCount = CheckCount + 1 : Continue Do
             Dim IfDup As Integer
             IfDup = 0
             FoundDup = False
-            Do Until IfDup = 99
+            ' Only the slots filled so far are compared.
+            Do Until IfDup = ResultsCount
                 If dgvHistory(ColRef, CheckCount).Value = Searching(1, IfDup) Then
                     FoundDup = True
                     IndCount = IfDup

@@ -220,6 +220,8 @@ Partial Public Class ePlay
                 sr1.Close()
             Catch ex As Exception
                 MsgBox("Unable to connect to MediaNet servers, try again later!")
+                lblStatus.Text = "Registration failed!"
+                Exit Sub
             End Try
 
             If stAVL = False Then
@@ -237,7 +239,10 @@ Partial Public Class ePlay
                 Try
                     My.Computer.Network.UploadFile(Fldr & "cache\names.txt", "ftp://ftp.mediahub.example/ePlay/names.txt", "upload@mediahub.example", "FTP_PASSWORD")
                 Catch ex As Exception
-
+                    MsgBox("Unable to connect to MediaNet servers, try again later!")
+                    lblStatus.Text = "Registration failed!"
+                    lstRandom.Items.Clear()
+                    Exit Sub
                 End Try
                 Dim FCount As Integer
                 If txtReg1.Text <> "" Then
@@ -424,6 +429,12 @@ Partial Public Class ePlay
                     If PWGEN = 50 Then
                         PWRAND = "Samurai"
                     End If
+                    ' Eight random letters follow the word, so the password is not one of the list.
+                    Dim PWTail(7) As Byte
+                    PWRND.GetBytes(PWTail)
+                    For Each PWByte As Byte In PWTail
+                        PWRAND = PWRAND & Chr(97 + PWByte Mod 26)
+                    Next
                     Dim SexGen As String
                     If cmbReg.Text = "I'm a boy" Then
                         SexGen = "M"
@@ -506,7 +517,10 @@ Partial Public Class ePlay
                         tabs.TabPages.Remove(tabReg)
                     Catch ex As Exception
                         MsgBox("No such e-mail address!!", MsgBoxStyle.Critical)
-                        SendFailedMail()
+                        Try
+                            SendFailedMail()
+                        Catch exFailed As Exception
+                        End Try
                         lblStatus.Text = "Registration failed!"
                     End Try
                 Else

@@ -249,6 +249,10 @@ Partial Public Class ePlay
                                     My.Computer.Network.DownloadFile("ftp://ftp.bravevik.example/ePlay/playaz/" + PlayaEM + "/reminders/" & lstRmndrs.Items.Item(Lister), Fldr & "cache\" & "minder", "upload@bravevik.example", "FTP_PASSWORD")
                                 Catch FailD As Exception
                                     MsgBox("The operation timed out connecting to reminders!" & vbCr & "Please check your internet connection!", MsgBoxStyle.Critical)
+                                    ' This reminder is skipped; the rest are still read.
+                                    If My.Computer.FileSystem.FileExists(Fldr & "cache\" & "minder") Then Kill(Fldr & "cache\" & "minder")
+                                    Lister = Lister + 1
+                                    Continue Do
                                 End Try
                                 ReadDataR = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & "minder") 'READ REMINDERS DATA
                                 DateCONV = Split(ReadDataR, "^")(0)

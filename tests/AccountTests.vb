@@ -62,7 +62,7 @@ Public Class AccountTests
         Dim Form As ePlay = Start()
         Dim Id As String = NewId(), Email As String = "reg" & Id & "@playaz.example"
         Dim Pass As String = Register(Form, Email, "Reg" & Id)
-        Assert.That(Pass, Does.Match("^[A-Z][a-z]+$"))
+        Assert.That(Pass, Does.Match("^[A-Z][a-z]{11,}$"), "A listed word and eight random letters")
         Assert.Contains("reg" & Id, File.ReadAllLines(FtpRoot & "ePlay/names.txt"))
         Assert.That(File.ReadAllText(Home(Email) & "reg.dat"), Does.Not.Contain("Reg" & Id).And.Not.Contain(Pass))
         Assert.AreEqual("0", File.ReadAllText(Home(Email) & "enum"))
@@ -91,6 +91,18 @@ Public Class AccountTests
         Assert.That(Said.Last, Does.Contain("Account already exists"))
         Assert.AreEqual(Account, File.ReadAllText(Home(Email) & "reg.dat"))
         Assert.AreEqual(1, Mails(Email).Count)
+
+        ' The names list can not be read: nothing is registered and the list is not replaced.
+        File.Move(FtpRoot & "ePlay/names.txt", FtpRoot & "ePlay/names.txt." & Id)
+        Try
+            Register(Form, "late" & Id & "@playaz.example", "Late" & Id)
+            Assert.That(Said.Last, Does.Contain("Unable to connect to MediaNet servers"))
+            Assert.False(File.Exists(FtpRoot & "ePlay/names.txt"))
+            Assert.False(Directory.Exists(Home("late" & Id & "@playaz.example")))
+        Finally
+            If File.Exists(FtpRoot & "ePlay/names.txt") Then File.Delete(FtpRoot & "ePlay/names.txt")
+            File.Move(FtpRoot & "ePlay/names.txt." & Id, FtpRoot & "ePlay/names.txt")
+        End Try
         Form.Close()
     End Sub
 
@@ -101,6 +113,8 @@ Public Class AccountTests
         Dim Pass As String = Register(Form, Email, "Log" & Id, "Logan Real")
         File.WriteAllText(Home(Email) & "enum", "150")
         File.WriteAllText(Home(Email) & "reminders/Vet.rem", Now.AddDays(3).ToLongDateString & "^Single^Vet^Take the cat" & Id)
+        ' A reminder that can not be downloaded is skipped and the rest load.
+        Directory.CreateDirectory(Home(Email) & "reminders/Broken.rem")
         Dim Holiday As String = FtpRoot & "ePlay/public/UK/Holiday" & Id & ".rem"
         File.WriteAllText(Holiday, Now.AddDays(5).ToLongDateString & "^Annual^Holiday^Bank holiday" & Id)
         Try
@@ -110,6 +124,7 @@ Public Class AccountTests
             Assert.False(Form.tabsPlayaz.TabPages.Contains(Form.tabZacc))
 
             LogIn(Form, Email, Pass)
+            Assert.That(Said.Last, Does.Contain("timed out connecting to reminders"))
             Assert.AreEqual("ePlaya: Log" & Id, Form.lblPlayaStat.Text)
             Assert.True(Form.tabsPlayaz.TabPages.Contains(Form.tabZacc) AndAlso Form.tabsPlayaz.TabPages.Contains(Form.tabZfriends) AndAlso Form.tabsPlayaz.TabPages.Contains(Form.tabZRmndr))
             Assert.AreEqual("Logan Real", Form.txtAcRname.Text)
@@ -191,6 +206,16 @@ Public Class AccountTests
         Assert.AreEqual("France", Form.cmbAcCunt.Text)
         Assert.False(Form.chkACS3.Checked)
         Assert.True(Form.chkACS2.Checked)
+
+        ' The server refuses the upload: the user is told, and no local copy is left.
+        File.Delete(Home(Email) & "reg.dat")
+        Directory.CreateDirectory(Home(Email) & "reg.dat")
+        Form.tabsPlayaz.SelectTab(Form.tabZacc)
+        Form.txtAcRname.Text = "Sam Lost"
+        Form.btnAcSave.PerformClick()
+        Assert.That(Said.Last, Does.Contain("Unable to save account details"))
+        Assert.AreEqual("Account save failed!", Form.lblStatus.Text)
+        Assert.False(File.Exists(Profile & Email))
         Form.Close()
     End Sub
 

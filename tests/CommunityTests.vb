@@ -172,6 +172,8 @@ Public Class CommunityTests
         Assert.That(Subtitles, Does.Not.Contain("Later " & Id))
 
         ClickCell(Form.dgvMovs, 16, RowOf(Form.dgvMovs, 5, Title))
+        ' A counter file left in the cache by an earlier run does not restart the month's count.
+        File.WriteAllText(Profile & "cache/Sb" & Id, "1")
         ClickCell(Form.dgvMovs, 16, RowOf(Form.dgvMovs, 5, Title))
         Assert.AreEqual("3", File.ReadAllText(Home(B) & "enum"), "Each play adds one to the member's count")
         Assert.AreEqual("3", File.ReadAllText(FtpRoot & "ePlay/ucharts/" & Now.Year & "-" & Now.Month & "/Sb" & Id), "The month's user chart counts each play once")
@@ -184,8 +186,8 @@ Public Class CommunityTests
         Dim Id As String = NewId(), A As String = "post" & Id & "@playaz.example"
         Dim Pass As String = Register(Form, A, "Post" & Id)
         Form.Close()
-        Dim Rated As String = "Rated" & Id, Unrated As String = "Unrated" & Id
-        File.WriteAllText(Profile & "History.log", String.Join(vbCr, {Now & "^" & Rated & "^2001^Movie: User^^^^", Now.AddDays(-2) & "^" & Unrated & "^2002^Movie: User^^^^", Now.AddDays(-1) & "^" & Rated & "^2001^Movie: User^^^^"}))
+        Dim Rated As String = "Rated" & Id, Unrated As String = "Unrated" & Id, Fresh As String = "Fresh" & Id
+        File.WriteAllText(Profile & "History.log", String.Join(vbCr, {Now & "^" & Rated & "^2001^Movie: User^^^^", Now.AddDays(-1.5) & "^" & Fresh & "^2003^Movie: User^^^^", Now.AddDays(-2) & "^" & Unrated & "^2002^Movie: User^^^^", Now.AddDays(-1) & "^" & Rated & "^2001^Movie: User^^^^"}))
         File.WriteAllText(FtpRoot & "ePlay/ratings/" & Rated & ".rat", "4" & vbCrLf)
         File.WriteAllText(FtpRoot & "ePlay/ratings/" & Unrated & ".rat", "3" & vbCrLf & "5" & vbCrLf)
         Form = Start(False)
@@ -203,6 +205,7 @@ Public Class CommunityTests
         Assert.That(File.ReadAllText(Profile & "History.log"), Does.Contain("^" & Rated & "^2001^Movie: User^1^Good fun " & Id & "^^X"))
         Assert.AreEqual({"4", "1", "1"}, File.ReadAllLines(FtpRoot & "ePlay/ratings/" & Rated & ".rat"))
         Assert.AreEqual({"3", "5"}, File.ReadAllLines(FtpRoot & "ePlay/ratings/" & Unrated & ".rat"))
+        Assert.False(File.Exists(FtpRoot & "ePlay/ratings/" & Fresh & ".rat"), "An unrated title gets no ratings file")
         Assert.AreEqual("Good fun " & Id, File.ReadAllText(Home(A) & Rated & ".cmt"))
         Assert.AreEqual("1", File.ReadAllText(Home(A) & Rated & ".rat"))
 
@@ -213,6 +216,7 @@ Public Class CommunityTests
         Form.btnPost.PerformClick()
         Assert.That(Said.Last, Does.Contain("You are not signed in to ePlayaz"))
         Assert.AreEqual({"3", "5", "1"}, File.ReadAllLines(FtpRoot & "ePlay/ratings/" & Unrated & ".rat"))
+        Assert.False(File.Exists(FtpRoot & "ePlay/ratings/" & Fresh & ".rat"))
         Assert.False(File.Exists(Home(A) & Unrated & ".rat"))
         Form.Close()
     End Sub

@@ -132,7 +132,7 @@ Public Class SettingsTests
     ' The Developer tab comes up with the developer code in Enter unlock code; the edition stays free.
     <Test>
     Public Sub BuildMoviesUploadsThePagesTheCatalogueAndTheIndexes()
-        Dim Titles() As String = {"0 Settings Film", "A Settings Film"}
+        Dim Titles() As String = {"0 Settings Film", "Aliens: Settings Film"}
         For Each Title As String In Titles
             File.WriteAllText(FtpRoot & "ePlay/movies/" & Title & ".ePlay", Title & "^Drama^101 min^15^R^MA15+^2001^UK^Jo Director^^^^^^")
         Next
@@ -148,6 +148,7 @@ Public Class SettingsTests
             StringAssert.Contains(Titles(1) & "|2001|""http://www.eplayaz.example/movies/" & Titles(1) & ".html""", File.ReadAllText(Site & "cgi-bin/dbmovies.txt"))
             StringAssert.Contains(">" & Titles(0) & "<", File.ReadAllText(Site & "movies/nums.html"))
             StringAssert.Contains(">" & Titles(1) & "<", File.ReadAllText(Site & "movies/a.html"))
+            StringAssert.Contains("href=""Aliens%3a Settings Film.html""", File.ReadAllText(Site & "movies/a.html"), "The colon is not read as a scheme")
             Assert.True(File.Exists(Site & "movies/z.html"))
             Assert.IsEmpty(Said.Where(Function(s) s.Contains("Exception")))
             Form.Close()
@@ -162,7 +163,7 @@ Public Class SettingsTests
     Public Sub BuildTVShowsUploadsThePagesTheCatalogueAndTheIndexes()
         Dim Shows() As String = {"0 Settings Show", "A Settings Show"}
         For Each Show As String In Shows
-            File.WriteAllText(FtpRoot & "ePlay/shows/" & Show & " - 1x01.ePlay", "640 x 480^" & Show & "^1x01^Pilot^Comedy^30 min^2009^UK^Jo Creator^^^^")
+            File.WriteAllText(FtpRoot & "ePlay/shows/" & Show & " - 1x01.ePlay", "640 x 480^" & Show & "^1x01^Pilot & Co^Comedy^30 min^2009^UK^Jo Creator^^^^")
         Next
         Try
             Dim Form As ePlay = Start()
@@ -170,7 +171,7 @@ Public Class SettingsTests
             Form.EnterUnlockCodeToolStripMenuItem.PerformClick()
             Form.BuildTVShowsToolStripMenuItem.PerformClick()
             Dim Site As String = FtpRoot & "quaratec/ePlay/"
-            StringAssert.Contains("Pilot", File.ReadAllText(Site & "shows/" & Shows(0) & ".html"))
+            StringAssert.Contains("Pilot &amp; Co", File.ReadAllText(Site & "shows/" & Shows(0) & ".html"))
             StringAssert.Contains(Shows(1) & "|Jo Creator|""http://www.eplayaz.example/shows/" & Shows(1) & ".html""", File.ReadAllText(Site & "cgi-bin/dbshows.txt"))
             StringAssert.Contains(">" & Shows(0) & "<", File.ReadAllText(Site & "shows/nums.html"))
             StringAssert.Contains(">" & Shows(1) & "<", File.ReadAllText(Site & "shows/a.html"))
