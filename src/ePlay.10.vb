@@ -73,6 +73,7 @@ Partial Public Class ePlay
                 End While
                 dirFTPStream.Close()
                 FTPReader.Close()
+                FTPResp.Close()
             Catch ex As Exception
                 If lstTitles.Items.Count = 0 Then
                     MsgBox("Movie charts could not be obtained" & vbCr & "from the StreamHub server !" & vbCr & vbCr & _

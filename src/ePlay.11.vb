@@ -72,6 +72,7 @@ Partial Public Class ePlay
                         End While
                         responseStream.Close()
                         reader.Close()
+                        response.Close()
                         While intT < lstTemp.Items.Count
                             If Play = lstTemp.Items.Item(intT) Then
                                 boolExists = True
@@ -213,6 +214,7 @@ Partial Public Class ePlay
                         End While
                         responseStream.Close()
                         reader.Close()
+                        response.Close()
                         While intT < lstTemp.Items.Count
                             If Play = lstTemp.Items.Item(intT) Then
                                 boolExists = True

@@ -456,6 +456,7 @@ Partial Public Class ePlay
                         Sysrequest.Method = WebRequestMethods.Ftp.MakeDirectory
                         Sysrequest.Credentials = New System.Net.NetworkCredential("upload@mediahub.example", "FTP_PASSWORD")
                         Dim Systresponse As FtpWebResponse = CType(Sysrequest.GetResponse, System.Net.FtpWebResponse)
+                        Systresponse.Close()
                         My.Computer.Network.UploadFile(Fldr & txtReg1.Text, "ftp://ftp.mediahub.example/ePlay/playaz/" & txtReg1.Text.ToLower & "/reg.dat", "upload@mediahub.example", "FTP_PASSWORD")
                         Kill(Fldr & txtReg1.Text)
                     Catch ex As Exception
@@ -495,16 +496,19 @@ Partial Public Class ePlay
                         Sysrequest2.Method = WebRequestMethods.Ftp.MakeDirectory
                         Sysrequest2.Credentials = New System.Net.NetworkCredential("upload@mediahub.example", "FTP_PASSWORD")
                         Dim Systresponse2 As FtpWebResponse = CType(Sysrequest2.GetResponse, System.Net.FtpWebResponse)
+                        Systresponse2.Close()
                         Dim Sysrequest3 As FtpWebRequest
                         Sysrequest3 = FtpWebRequest.Create("ftp://ftp.mediahub.example/ePlay/playaz/" & txtReg1.Text.ToLower & "/reminders")
                         Sysrequest3.Method = WebRequestMethods.Ftp.MakeDirectory
                         Sysrequest3.Credentials = New System.Net.NetworkCredential("upload@mediahub.example", "FTP_PASSWORD")
                         Dim Systresponse3 As FtpWebResponse = CType(Sysrequest3.GetResponse, System.Net.FtpWebResponse)
+                        Systresponse3.Close()
                         Dim Sysrequest4 As FtpWebRequest
                         Sysrequest4 = FtpWebRequest.Create("ftp://ftp.bravevik.example/quaratec/ePlay/playaz/" & txtReg2.Text)
                         Sysrequest4.Method = WebRequestMethods.Ftp.MakeDirectory
                         Sysrequest4.Credentials = New System.Net.NetworkCredential("ftpweb@bravevik.example", "<ftp-password>")
                         Dim Systresponse4 As FtpWebResponse = CType(Sysrequest4.GetResponse, System.Net.FtpWebResponse)
+                        Systresponse4.Close()
                     Catch ex As Exception
                     End Try
                     Try

@@ -176,6 +176,7 @@ Partial Public Class ePlay
                                 Loop
                                 bard.Close()
                                 fan.Close()
+                                daz.Close()
                             Catch er As Exception
                                 If lstTitles.Items.Count = 0 Then MsgBox("Error retrieving friends data" & vbCr & "from the QuaraTec server !" & vbCr & vbCr & "Check your internet connection & firewall!", MsgBoxStyle.Exclamation, "QuaraTec server error:")
                             End Try
@@ -235,6 +236,7 @@ Partial Public Class ePlay
                                 Loop
                                 kil.Close()
                                 defj.Close()
+                                radio.Close()
                             Catch er As Exception
                                 If lstTitles.Items.Count = 0 Then MsgBox("ePlay was unable to obtain your reminders!" & vbCr & "from the QuaraTec server !" & vbCr & vbCr & "Check your internet connection & firewall!", MsgBoxStyle.Exclamation, "QuaraTec server error:")
                             End Try
@@ -289,6 +291,7 @@ Partial Public Class ePlay
                                     Loop
                                     kidd.Close()
                                     defjdd.Close()
+                                    raddzio.Close()
                                 End If
                             End If
                             'END RMNDR
