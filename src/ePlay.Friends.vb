@@ -1,8 +1,6 @@
 Partial Public Class ePlay
     Inherits System.Windows.Forms.Form
 
-    'GLOBAL VARIABLES
-
 #Region "FRIENDS"
     Private Sub ClickPendFriend(ByVal buttonClick As System.Windows.Forms.DataGridViewCellEventArgs)
         If buttonClick.ColumnIndex = 2 Then 'OK

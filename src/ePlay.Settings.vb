@@ -1,8 +1,6 @@
 Option Strict Off
 Partial Public Class ePlay
     Inherits System.Windows.Forms.Form
-#Region "Variables"
-#End Region
 
     Private Sub SaveSettings()
         Dim DATAstrng As String

@@ -8,12 +8,6 @@ Partial Public Class ePlay
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    ''' <summary>
-    ''' WithEvents lets event handlers bind to each control with Handles clauses. Assigning a new
-    ''' control to one of these fields moves those handlers to the new instance and detaches them
-    ''' from the old one. Friend makes the controls reachable from any code in this assembly, not
-    ''' only this form.
-    ''' </summary>
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents EPlayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SetsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -22,11 +16,6 @@ Partial Public Class ePlay
     Friend WithEvents AddTVShowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AutoDownloadDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AutoUploadDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' Despite the MenuItem name this field is a ToolStripSeparator, as are the other
-    ''' ToolStripMenuItemN fields typed that way. It draws a divider, takes no click and raises no
-    ''' Click event, so a Handles clause for Click on it would not compile.
-    ''' </summary>
     Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ForgetFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
@@ -74,10 +63,6 @@ Partial Public Class ePlay
     Friend WithEvents IMDBURLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tabPlayer As System.Windows.Forms.TabPage
-    ''' <summary>
-    ''' The player is an ActiveX interop wrapper. The Windows Media Player control must be
-    ''' registered on the machine for the wrapper to create it.
-    ''' </summary>
     Friend WithEvents wmp As AxWMPLib.AxWindowsMediaPlayer
     Friend WithEvents BuiltInEPlayerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UseEPlayerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -92,10 +77,6 @@ Partial Public Class ePlay
     Friend WithEvents pnlTitle As System.Windows.Forms.Panel
     Friend WithEvents TableLayoutPanel8 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents lblTitAddFile As System.Windows.Forms.Label
-    ''' <summary>
-    ''' This is a second, independent player instance. Its URL, play state and events are separate
-    ''' from wmp, so stopping one does not stop the other.
-    ''' </summary>
     Friend WithEvents wmpTitAdd As AxWMPLib.AxWindowsMediaPlayer
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents btnTitAdd As System.Windows.Forms.Button
@@ -103,11 +84,6 @@ Partial Public Class ePlay
     Friend WithEvents UnlockCodeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AustralianOFLCToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lblMovTot As System.Windows.Forms.Label
-    ''' <summary>
-    ''' This is the Windows Forms timer, spelled out with its full namespace. Its Tick runs on the
-    ''' UI thread, so handlers may touch controls directly. With System.Threading imported, a bare
-    ''' Timer could mean System.Threading.Timer instead, whose callback runs on a pool thread.
-    ''' </summary>
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents SubFldrMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
@@ -144,10 +120,6 @@ Partial Public Class ePlay
     Friend WithEvents txtLog1 As System.Windows.Forms.TextBox
     Friend WithEvents Label14 As System.Windows.Forms.Label
     Friend WithEvents Label15 As System.Windows.Forms.Label
-    ''' <summary>
-    ''' A MaskedTextBox holds its own mask and text. With a mask set, its Text can differ from what
-    ''' was typed, depending on its TextMaskFormat setting.
-    ''' </summary>
     Friend WithEvents txtLog2 As System.Windows.Forms.MaskedTextBox
     Friend WithEvents chkLog2 As System.Windows.Forms.CheckBox
     Friend WithEvents btnLog As System.Windows.Forms.Button
@@ -190,20 +162,12 @@ Partial Public Class ePlay
     Friend WithEvents Label32 As System.Windows.Forms.Label
     Friend WithEvents Label33 As System.Windows.Forms.Label
     Friend WithEvents dgvPlayaz As System.Windows.Forms.DataGridView
-    ''' <summary>
-    ''' Column field names are numbered without regard to position. Column26 need not be the first
-    ''' column, so use the field reference or the column's Index, not the number in its name.
-    ''' </summary>
     Friend WithEvents Column26 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column22 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column23 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column24 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column25 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents dgvTop10Mv As System.Windows.Forms.DataGridView
-    ''' <summary>
-    ''' This grid is declared like the others. Its columns are the DataGridViewTextBoxColumnN fields
-    ''' typed for it, whose names carry no order, so match columns by reference rather than by name.
-    ''' </summary>
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
     Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -273,16 +237,8 @@ Partial Public Class ePlay
     Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents SelectAllToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lstUSN As System.Windows.Forms.ListBox
-    ''' <summary>
-    ''' This control type comes from the mkc_ColorCombobox namespace. Its assembly must be
-    ''' referenced and shipped beside the program, or the form cannot load.
-    ''' </summary>
     Friend WithEvents mkcWatchCol As mkc_ColorCombobox.mkc_ColorCombobox
     Friend WithEvents ClearAllColoursToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    ''' <summary>
-    ''' This is a second colour combobox of the same type. Each keeps its own selected colour, so
-    ''' setting one does not change the other.
-    ''' </summary>
     Friend WithEvents mkcWatchColM As mkc_ColorCombobox.mkc_ColorCombobox
     Friend WithEvents chkSALL As System.Windows.Forms.CheckBox
     Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -293,26 +249,14 @@ Partial Public Class ePlay
     Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column36 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column34 As System.Windows.Forms.DataGridViewTextBoxColumn
-    ''' <summary>
-    ''' This column is a DataGridViewComboBoxColumn, so a cell value must appear among the column's
-    ''' items or the grid raises a DataError.
-    ''' </summary>
     Friend WithEvents Column37 As System.Windows.Forms.DataGridViewComboBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
-    ''' <summary>
-    ''' Clicks on a DataGridViewButtonColumn arrive through the grid's CellContentClick event, not
-    ''' through a Click event on the column.
-    ''' </summary>
     Friend WithEvents DataGridViewButtonColumn1 As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents Column35 As System.Windows.Forms.DataGridViewButtonColumn
-    ''' <summary>
-    ''' This column is a DataGridViewCheckBoxColumn, so its cell values are Boolean or Nothing
-    ''' rather than text.
-    ''' </summary>
     Friend WithEvents Column30 As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -333,10 +277,6 @@ Partial Public Class ePlay
     Friend WithEvents Column44 As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents lstFriends As System.Windows.Forms.ListBox
     Friend WithEvents tabZhome As System.Windows.Forms.TabPage
-    ''' <summary>
-    ''' The WebBrowser control hosts the Internet Explorer engine installed on the machine, so pages
-    ''' render with that engine's rules.
-    ''' </summary>
     Friend WithEvents wwwPlaya As System.Windows.Forms.WebBrowser
     Friend WithEvents tabDev As System.Windows.Forms.TabPage
     Friend WithEvents tabsDev As System.Windows.Forms.TabControl
@@ -431,20 +371,12 @@ Partial Public Class ePlay
     Friend WithEvents Label44 As System.Windows.Forms.Label
     Friend WithEvents Label45 As System.Windows.Forms.Label
     Friend WithEvents cmbRemF As System.Windows.Forms.ComboBox
-    ''' <summary>
-    ''' A DateTimePicker always holds a Date, so its Value is never Nothing, even when the user has
-    ''' not touched it.
-    ''' </summary>
     Friend WithEvents dtpRem As System.Windows.Forms.DateTimePicker
     Friend WithEvents txtRemN As System.Windows.Forms.TextBox
     Friend WithEvents txtRemM As System.Windows.Forms.TextBox
     Friend WithEvents Label46 As System.Windows.Forms.Label
     Friend WithEvents Label47 As System.Windows.Forms.Label
     Friend WithEvents Label48 As System.Windows.Forms.Label
-    ''' <summary>
-    ''' A MonthCalendar selection is a range with a start and an end. Code that wants one day should
-    ''' read SelectionStart.
-    ''' </summary>
     Friend WithEvents calRem As System.Windows.Forms.MonthCalendar
     Friend WithEvents btnRemAdd As System.Windows.Forms.Button
     Friend WithEvents TableLayoutPanel30 As System.Windows.Forms.TableLayoutPanel
@@ -457,10 +389,6 @@ Partial Public Class ePlay
     Friend WithEvents Column77 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column78 As System.Windows.Forms.DataGridViewButtonColumn
     Friend WithEvents Label50 As System.Windows.Forms.Label
-    ''' <summary>
-    ''' A NumericUpDown clamps Value to its Minimum and Maximum. Setting a value outside that range
-    ''' from code throws ArgumentOutOfRangeException.
-    ''' </summary>
     Friend WithEvents numACS As System.Windows.Forms.NumericUpDown
     Friend WithEvents chkACS7 As System.Windows.Forms.CheckBox
     Friend WithEvents menHist As System.Windows.Forms.ContextMenuStrip
@@ -477,9 +405,6 @@ Partial Public Class ePlay
     Friend WithEvents Column65 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column80 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column81 As System.Windows.Forms.DataGridViewTextBoxColumn
-    ''' <summary>
-    ''' This is a second, separate browser instance with its own navigation history.
-    ''' </summary>
     Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
     Friend WithEvents VideoTutorialsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripSeparator
@@ -499,29 +424,16 @@ Partial Public Class ePlay
     Friend WithEvents ExitEPlayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lstRemndrs As System.Windows.Forms.ListBox
 
-    ''' <summary>
-    ''' String fields with no initializer start as Nothing, not an empty string. In VB, a comparison
-    ''' such as Uname = "" is True for Nothing, but calling a member such as .Length or .Trim on it
-    ''' throws.
-    ''' </summary>
     Private Uname As String
     Private Ucode As String
     Private SecFldr As String
     Private Fldr As String
     Private Regname As String
-    ''' <summary>
-    ''' Boolean fields with no initializer start as False, so every flag below is off until code
-    ''' sets it.
-    ''' </summary>
     Private Start As Boolean
     Private PLload As Boolean
     Private PreCon As Boolean
     Private PreConTV As Boolean
     Private TVop As Integer
-    ''' <summary>
-    ''' Color is a structure, so this field is never Nothing. It starts as Color.Empty, and IsEmpty
-    ''' tells whether a colour was ever chosen.
-    ''' </summary>
     Private SelColr As Color
     Private StringCol As String
     Private XceedM As Boolean
@@ -533,16 +445,8 @@ Partial Public Class ePlay
     Private PlayaSN As String
     Private PlayaRN As String
     Private PlayaSX As String
-    ''' <summary>
-    ''' Date is a value type, so this field cannot be Nothing. Until it is assigned it holds
-    ''' Date.MinValue, and code that needs to know whether it was set must compare against that.
-    ''' </summary>
     Private PlayaDB As Date
     Private PlayaOR As String
-    ''' <summary>
-    ''' Integer fields with no initializer start at 0. PlayaRK is an Integer while PlayaRKt is a
-    ''' String, so the two are kept separately and neither updates the other.
-    ''' </summary>
     Private PlayaRK As Integer
     Private PlayaRKt As String
     Private PlayaCT As String
@@ -554,9 +458,6 @@ Partial Public Class ePlay
     Private PlayaZE As Boolean
     Private PlayaZF As Boolean
     Private PlayaZG As Boolean
-    ''' <summary>
-    ''' Unlike the True/False flags just above, this one is an Integer and starts at 0.
-    ''' </summary>
     Private PlayaZH As Integer
     Private PlayaFRNDS As Integer
     'EPlayer Update Auto Requests
@@ -578,32 +479,15 @@ Partial Public Class ePlay
     Private Transp As Boolean
     Private FreeEd As Boolean
     Private BBFC As String
-    ''' <summary>
-    ''' The brackets make Await an ordinary field name. Inside an Async method a bare Await is read
-    ''' as the operator, so references there must keep the brackets.
-    ''' </summary>
     Private [Await] As Boolean
     Private TempCast As String
     Private subPass As Boolean
     'MOVIES
     Private mPaths As Integer
     Private tPaths As Integer
-    ''' <summary>
-    ''' Dim in a class body declares a Private field. The array has no bounds here, so it stays
-    ''' Nothing until ReDim or an assignment gives it elements. Reading Length, UBound or any index
-    ''' before that throws NullReferenceException.
-    ''' </summary>
     Dim MovPath() As String
-    ''' <summary>
-    ''' This array is separate from MovPath and is sized on its own, so a ReDim of one leaves the
-    ''' other unchanged. It also stays Nothing until first sized.
-    ''' </summary>
     Dim TVPath() As String
     Private ProcessPath As String
-    ''' <summary>
-    ''' The Save, Total and Found counters for movies and for TV are separate Integer fields. Each
-    ''' starts at 0, and updating the movie counts leaves the TV counts unchanged.
-    ''' </summary>
     Private SaveMovNum As Integer
     Private TotalMovs As Integer
     Private FoundMovs As Integer
@@ -611,26 +495,11 @@ Partial Public Class ePlay
     Private TotalShows As Integer
     Private FoundShows As Integer
     Private TVsub As String
-    ''' <summary>
-    ''' This starts at 0 like the other counters. Integer is 32-bit, so it holds values up to
-    ''' 2,147,483,647.
-    ''' </summary>
     Private WatchCount As Integer
-    ''' <summary>
-    ''' ColRef and dgRef are plain Integer fields starting at 0, and 0 is also a valid row or column
-    ''' index in a DataGridView. A value of 0 therefore does not by itself mean "unset".
-    ''' </summary>
     Private ColRef As Integer
     Private dgRef As Integer
-    ''' <summary>
-    ''' These strings start as Nothing until assigned, the same as the other String fields.
-    ''' </summary>
     Private CurrTitle As String
     Private SingleFile As String
-    ''' <summary>
-    ''' This flag starts as False, and nothing in its declaration links it to the actual play state
-    ''' of wmp.
-    ''' </summary>
     Private wmpPaused As Boolean
     Private subfile As String
     Private subtitle As String
