@@ -49,7 +49,7 @@ Partial Public Class ePlay
         tabs.TabPages.Add(tabReg)
         tabs.SelectTab(tabReg)
     End Sub
-    Private Sub tabCharts_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabZcharts.Enter
+    Private Sub tabZcharts_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabZcharts.Enter
         Dim Count, AehemZ As Integer
         Dim line As String
         If ChartsLoad = False Then
@@ -213,50 +213,50 @@ Partial Public Class ePlay
         SaveAccount()
         lblStatus.Text = "Ready"
     End Sub
-    Private Sub ToolStripMenuItem10_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TVfileMenuItem10.Click
-        If TVfileMenuItem10.CheckState = CheckState.Checked Then
+    Private Sub TVFilenameToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TVFilenameToolStripMenuItem.Click
+        If TVFilenameToolStripMenuItem.CheckState = CheckState.Checked Then
             dgvTV.Columns(0).Visible = True
         Else
             dgvTV.Columns(0).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem11_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem11.Click
-        If ToolStripMenuItem11.CheckState = CheckState.Checked Then
+    Private Sub TVPathToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TVPathToolStripMenuItem.Click
+        If TVPathToolStripMenuItem.CheckState = CheckState.Checked Then
             dgvTV.Columns(1).Visible = True
         Else
             dgvTV.Columns(1).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem12_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem12.Click
-        If ToolStripMenuItem12.CheckState = CheckState.Checked Then
+    Private Sub TVSizeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TVSizeToolStripMenuItem.Click
+        If TVSizeToolStripMenuItem.CheckState = CheckState.Checked Then
             dgvTV.Columns(2).Visible = True
         Else
             dgvTV.Columns(2).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem13_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem13.Click
-        If ToolStripMenuItem13.CheckState = CheckState.Checked Then
+    Private Sub TVAddedToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TVAddedToolStripMenuItem.Click
+        If TVAddedToolStripMenuItem.CheckState = CheckState.Checked Then
             dgvTV.Columns(3).Visible = True
         Else
             dgvTV.Columns(3).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem14_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem14.Click
-        If ToolStripMenuItem14.CheckState = CheckState.Checked Then
+    Private Sub TVResolutionToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TVResolutionToolStripMenuItem.Click
+        If TVResolutionToolStripMenuItem.CheckState = CheckState.Checked Then
             dgvTV.Columns(4).Visible = True
         Else
             dgvTV.Columns(4).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem15_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem15.Click
-        If ToolStripMenuItem15.CheckState = CheckState.Checked Then
+    Private Sub TVIMDBURLToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TVIMDBURLToolStripMenuItem.Click
+        If TVIMDBURLToolStripMenuItem.CheckState = CheckState.Checked Then
             dgvTV.Columns(13).Visible = True
         Else
             dgvTV.Columns(13).Visible = False
         End If
     End Sub
-    Private Sub ToolStripMenuItem16_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem16.Click
-        If ToolStripMenuItem16.CheckState = CheckState.Checked Then
+    Private Sub TVLastWatchedToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TVLastWatchedToolStripMenuItem.Click
+        If TVLastWatchedToolStripMenuItem.CheckState = CheckState.Checked Then
             dgvTV.Columns(17).Visible = True
         Else
             dgvTV.Columns(17).Visible = False

@@ -136,7 +136,7 @@ Partial Public Class ePlay
         '
         'menMovs
         '
-        Me.menMovs.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FilenameToolStripMenuItem, Me.PathToolStripMenuItem, Me.SizeonDriveToolStripMenuItem, Me.AddedToolStripMenuItem, Me.ResolutionToolStripMenuItem, Me.ToolStripMenuItem5, Me.IMDBURLToolStripMenuItem, Me.LastWatchedToolStripMenuItem})
+        Me.menMovs.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FilenameToolStripMenuItem, Me.PathToolStripMenuItem, Me.SizeonDriveToolStripMenuItem, Me.AddedToolStripMenuItem, Me.ResolutionToolStripMenuItem, Me.ToolStripSeparator5, Me.IMDBURLToolStripMenuItem, Me.LastWatchedToolStripMenuItem})
         Me.menMovs.Name = "menMovs"
         Me.menMovs.Size = New System.Drawing.Size(144, 164)
         '
@@ -180,10 +180,10 @@ Partial Public Class ePlay
         Me.ResolutionToolStripMenuItem.Text = "Resolution"
         Me.ResolutionToolStripMenuItem.ToolTipText = "Toggle Resolution column"
         '
-        'ToolStripMenuItem5
+        'ToolStripSeparator5
         '
-        Me.ToolStripMenuItem5.Name = "ToolStripMenuItem5"
-        Me.ToolStripMenuItem5.Size = New System.Drawing.Size(140, 6)
+        Me.ToolStripSeparator5.Name = "ToolStripSeparator5"
+        Me.ToolStripSeparator5.Size = New System.Drawing.Size(140, 6)
         '
         'IMDBURLToolStripMenuItem
         '
@@ -425,54 +425,54 @@ Partial Public Class ePlay
         '
         'menTV
         '
-        Me.menTV.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TVfileMenuItem10, Me.ToolStripMenuItem11, Me.ToolStripMenuItem12, Me.ToolStripMenuItem13, Me.ToolStripMenuItem14, Me.ToolStripMenuItem17, Me.EpisodeTitleToolStripMenuItem, Me.GenreToolStripMenuItem, Me.LengthToolStripMenuItem, Me.AirDateToolStripMenuItem, Me.CountryToolStripMenuItem, Me.CreatorToolStripMenuItem, Me.ToolStripSeparator1, Me.ToolStripMenuItem15, Me.ToolStripMenuItem16})
+        Me.menTV.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.TVFilenameToolStripMenuItem, Me.TVPathToolStripMenuItem, Me.TVSizeToolStripMenuItem, Me.TVAddedToolStripMenuItem, Me.TVResolutionToolStripMenuItem, Me.ToolStripSeparator17, Me.EpisodeTitleToolStripMenuItem, Me.GenreToolStripMenuItem, Me.LengthToolStripMenuItem, Me.AirDateToolStripMenuItem, Me.CountryToolStripMenuItem, Me.CreatorToolStripMenuItem, Me.ToolStripSeparator1, Me.TVIMDBURLToolStripMenuItem, Me.TVLastWatchedToolStripMenuItem})
         Me.menTV.Name = "menMovs"
         Me.menTV.Size = New System.Drawing.Size(144, 302)
         '
-        'TVfileMenuItem10
+        'TVFilenameToolStripMenuItem
         '
-        Me.TVfileMenuItem10.CheckOnClick = True
-        Me.TVfileMenuItem10.Name = "TVfileMenuItem10"
-        Me.TVfileMenuItem10.Size = New System.Drawing.Size(143, 22)
-        Me.TVfileMenuItem10.Text = "Filename"
-        Me.TVfileMenuItem10.ToolTipText = "Toggle Filename column"
+        Me.TVFilenameToolStripMenuItem.CheckOnClick = True
+        Me.TVFilenameToolStripMenuItem.Name = "TVFilenameToolStripMenuItem"
+        Me.TVFilenameToolStripMenuItem.Size = New System.Drawing.Size(143, 22)
+        Me.TVFilenameToolStripMenuItem.Text = "Filename"
+        Me.TVFilenameToolStripMenuItem.ToolTipText = "Toggle Filename column"
         '
-        'ToolStripMenuItem11
+        'TVPathToolStripMenuItem
         '
-        Me.ToolStripMenuItem11.CheckOnClick = True
-        Me.ToolStripMenuItem11.Name = "ToolStripMenuItem11"
-        Me.ToolStripMenuItem11.Size = New System.Drawing.Size(143, 22)
-        Me.ToolStripMenuItem11.Text = "Path"
-        Me.ToolStripMenuItem11.ToolTipText = "Toggle Path column"
+        Me.TVPathToolStripMenuItem.CheckOnClick = True
+        Me.TVPathToolStripMenuItem.Name = "TVPathToolStripMenuItem"
+        Me.TVPathToolStripMenuItem.Size = New System.Drawing.Size(143, 22)
+        Me.TVPathToolStripMenuItem.Text = "Path"
+        Me.TVPathToolStripMenuItem.ToolTipText = "Toggle Path column"
         '
-        'ToolStripMenuItem12
+        'TVSizeToolStripMenuItem
         '
-        Me.ToolStripMenuItem12.CheckOnClick = True
-        Me.ToolStripMenuItem12.Name = "ToolStripMenuItem12"
-        Me.ToolStripMenuItem12.Size = New System.Drawing.Size(143, 22)
-        Me.ToolStripMenuItem12.Text = "Size"
-        Me.ToolStripMenuItem12.ToolTipText = "Toggle Size column"
+        Me.TVSizeToolStripMenuItem.CheckOnClick = True
+        Me.TVSizeToolStripMenuItem.Name = "TVSizeToolStripMenuItem"
+        Me.TVSizeToolStripMenuItem.Size = New System.Drawing.Size(143, 22)
+        Me.TVSizeToolStripMenuItem.Text = "Size"
+        Me.TVSizeToolStripMenuItem.ToolTipText = "Toggle Size column"
         '
-        'ToolStripMenuItem13
+        'TVAddedToolStripMenuItem
         '
-        Me.ToolStripMenuItem13.CheckOnClick = True
-        Me.ToolStripMenuItem13.Name = "ToolStripMenuItem13"
-        Me.ToolStripMenuItem13.Size = New System.Drawing.Size(143, 22)
-        Me.ToolStripMenuItem13.Text = "Added"
-        Me.ToolStripMenuItem13.ToolTipText = "Toggle Added column"
+        Me.TVAddedToolStripMenuItem.CheckOnClick = True
+        Me.TVAddedToolStripMenuItem.Name = "TVAddedToolStripMenuItem"
+        Me.TVAddedToolStripMenuItem.Size = New System.Drawing.Size(143, 22)
+        Me.TVAddedToolStripMenuItem.Text = "Added"
+        Me.TVAddedToolStripMenuItem.ToolTipText = "Toggle Added column"
         '
-        'ToolStripMenuItem14
+        'TVResolutionToolStripMenuItem
         '
-        Me.ToolStripMenuItem14.CheckOnClick = True
-        Me.ToolStripMenuItem14.Name = "ToolStripMenuItem14"
-        Me.ToolStripMenuItem14.Size = New System.Drawing.Size(143, 22)
-        Me.ToolStripMenuItem14.Text = "Resolution"
-        Me.ToolStripMenuItem14.ToolTipText = "Toggle Resolution column"
+        Me.TVResolutionToolStripMenuItem.CheckOnClick = True
+        Me.TVResolutionToolStripMenuItem.Name = "TVResolutionToolStripMenuItem"
+        Me.TVResolutionToolStripMenuItem.Size = New System.Drawing.Size(143, 22)
+        Me.TVResolutionToolStripMenuItem.Text = "Resolution"
+        Me.TVResolutionToolStripMenuItem.ToolTipText = "Toggle Resolution column"
         '
-        'ToolStripMenuItem17
+        'ToolStripSeparator17
         '
-        Me.ToolStripMenuItem17.Name = "ToolStripMenuItem17"
-        Me.ToolStripMenuItem17.Size = New System.Drawing.Size(140, 6)
+        Me.ToolStripSeparator17.Name = "ToolStripSeparator17"
+        Me.ToolStripSeparator17.Size = New System.Drawing.Size(140, 6)
         '
         'EpisodeTitleToolStripMenuItem
         '
@@ -532,21 +532,21 @@ Partial Public Class ePlay
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(140, 6)
         '
-        'ToolStripMenuItem15
+        'TVIMDBURLToolStripMenuItem
         '
-        Me.ToolStripMenuItem15.CheckOnClick = True
-        Me.ToolStripMenuItem15.Name = "ToolStripMenuItem15"
-        Me.ToolStripMenuItem15.Size = New System.Drawing.Size(143, 22)
-        Me.ToolStripMenuItem15.Text = "IMDB URL"
-        Me.ToolStripMenuItem15.ToolTipText = "Toggle IMDB URL column"
+        Me.TVIMDBURLToolStripMenuItem.CheckOnClick = True
+        Me.TVIMDBURLToolStripMenuItem.Name = "TVIMDBURLToolStripMenuItem"
+        Me.TVIMDBURLToolStripMenuItem.Size = New System.Drawing.Size(143, 22)
+        Me.TVIMDBURLToolStripMenuItem.Text = "IMDB URL"
+        Me.TVIMDBURLToolStripMenuItem.ToolTipText = "Toggle IMDB URL column"
         '
-        'ToolStripMenuItem16
+        'TVLastWatchedToolStripMenuItem
         '
-        Me.ToolStripMenuItem16.CheckOnClick = True
-        Me.ToolStripMenuItem16.Name = "ToolStripMenuItem16"
-        Me.ToolStripMenuItem16.Size = New System.Drawing.Size(143, 22)
-        Me.ToolStripMenuItem16.Text = "Last watched"
-        Me.ToolStripMenuItem16.ToolTipText = "Toggle Last watched column"
+        Me.TVLastWatchedToolStripMenuItem.CheckOnClick = True
+        Me.TVLastWatchedToolStripMenuItem.Name = "TVLastWatchedToolStripMenuItem"
+        Me.TVLastWatchedToolStripMenuItem.Size = New System.Drawing.Size(143, 22)
+        Me.TVLastWatchedToolStripMenuItem.Text = "Last watched"
+        Me.TVLastWatchedToolStripMenuItem.ToolTipText = "Toggle Last watched column"
         '
         'lblTV
         '

@@ -19,30 +19,30 @@ Partial Public Class ePlay
         Me.EPlayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddMoviesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddTVShowsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem8 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
         Me.FindDuplicatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem21 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator21 = New System.Windows.Forms.ToolStripSeparator()
         Me.ExitEPlayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EditToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SelectAllToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ClearSelectionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem20 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator20 = New System.Windows.Forms.ToolStripSeparator()
         Me.ClearAllColoursToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.TooldToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RandomMovieToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.RandomShowToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.WatchPlaylistToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem19 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator19 = New System.Windows.Forms.ToolStripSeparator()
         Me.SubFldrMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UnlockCodeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem18 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator18 = New System.Windows.Forms.ToolStripSeparator()
         Me.UpdateMyProfileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SetsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AutoDownloadDataToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AutoUploadDataToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.AutoCheckForUpdatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator7 = New System.Windows.Forms.ToolStripSeparator()
         Me.BuiltInEPlayerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UseEPlayerToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.StartFullScreenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -51,20 +51,20 @@ Partial Public Class ePlay
         Me.BritishBBFCToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AmericanToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AustralianOFLCToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem6 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator6 = New System.Windows.Forms.ToolStripSeparator()
         Me.ForgetFolderToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ForgetTVFolderToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem9 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator9 = New System.Windows.Forms.ToolStripSeparator()
         Me.TransparentModeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.OnlineHelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.VideoTutorialsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.QuaraTecWebSiteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AuthorsWebSiteToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.BuyUnlockCodeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.EnterUnlockCodeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.CheckForUpdatesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutEPlayToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
@@ -170,7 +170,7 @@ Partial Public Class ePlay
         Me.SizeonDriveToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AddedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ResolutionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem5 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripSeparator5 = New System.Windows.Forms.ToolStripSeparator()
         Me.IMDBURLToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LastWatchedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.lblMovTot = New System.Windows.Forms.Label()
@@ -198,12 +198,12 @@ Partial Public Class ePlay
         Me.DataGridViewTextBoxColumn20 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column47 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.menTV = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.TVfileMenuItem10 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem11 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem12 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem13 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem14 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem17 = New System.Windows.Forms.ToolStripSeparator()
+        Me.TVFilenameToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TVPathToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TVSizeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TVAddedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TVResolutionToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator17 = New System.Windows.Forms.ToolStripSeparator()
         Me.EpisodeTitleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GenreToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.LengthToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -211,8 +211,8 @@ Partial Public Class ePlay
         Me.CountryToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CreatorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripMenuItem15 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.ToolStripMenuItem16 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TVIMDBURLToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TVLastWatchedToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.lblTV = New System.Windows.Forms.Label()
         Me.tabHistory = New System.Windows.Forms.TabPage()
         Me.TableLayoutPanel18 = New System.Windows.Forms.TableLayoutPanel()
@@ -514,7 +514,7 @@ Partial Public Class ePlay
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EPlayToolStripMenuItem, Me.EditToolStripMenuItem, Me.TooldToolStripMenuItem, Me.SetsToolStripMenuItem, Me.HelpToolStripMenuItem})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.EPlayToolStripMenuItem, Me.EditToolStripMenuItem, Me.ToolsToolStripMenuItem, Me.SetsToolStripMenuItem, Me.HelpToolStripMenuItem})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(734, 24)
@@ -523,7 +523,7 @@ Partial Public Class ePlay
         '
         'EPlayToolStripMenuItem
         '
-        Me.EPlayToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddMoviesToolStripMenuItem, Me.AddTVShowsToolStripMenuItem, Me.ToolStripMenuItem8, Me.FindDuplicatesToolStripMenuItem, Me.ToolStripMenuItem21, Me.ExitEPlayToolStripMenuItem})
+        Me.EPlayToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AddMoviesToolStripMenuItem, Me.AddTVShowsToolStripMenuItem, Me.ToolStripSeparator8, Me.FindDuplicatesToolStripMenuItem, Me.ToolStripSeparator21, Me.ExitEPlayToolStripMenuItem})
         Me.EPlayToolStripMenuItem.Name = "EPlayToolStripMenuItem"
         Me.EPlayToolStripMenuItem.ShortcutKeyDisplayString = ""
         Me.EPlayToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.E), System.Windows.Forms.Keys)
@@ -544,10 +544,10 @@ Partial Public Class ePlay
         Me.AddTVShowsToolStripMenuItem.Text = "Add TV Shows"
         Me.AddTVShowsToolStripMenuItem.ToolTipText = "Add a folder containing TV Shows"
         '
-        'ToolStripMenuItem8
+        'ToolStripSeparator8
         '
-        Me.ToolStripMenuItem8.Name = "ToolStripMenuItem8"
-        Me.ToolStripMenuItem8.Size = New System.Drawing.Size(151, 6)
+        Me.ToolStripSeparator8.Name = "ToolStripSeparator8"
+        Me.ToolStripSeparator8.Size = New System.Drawing.Size(151, 6)
         '
         'FindDuplicatesToolStripMenuItem
         '
@@ -555,10 +555,10 @@ Partial Public Class ePlay
         Me.FindDuplicatesToolStripMenuItem.Size = New System.Drawing.Size(154, 22)
         Me.FindDuplicatesToolStripMenuItem.Text = "Find duplicates"
         '
-        'ToolStripMenuItem21
+        'ToolStripSeparator21
         '
-        Me.ToolStripMenuItem21.Name = "ToolStripMenuItem21"
-        Me.ToolStripMenuItem21.Size = New System.Drawing.Size(151, 6)
+        Me.ToolStripSeparator21.Name = "ToolStripSeparator21"
+        Me.ToolStripSeparator21.Size = New System.Drawing.Size(151, 6)
         '
         'ExitEPlayToolStripMenuItem
         '
@@ -568,7 +568,7 @@ Partial Public Class ePlay
         '
         'EditToolStripMenuItem
         '
-        Me.EditToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectAllToolStripMenuItem, Me.ClearSelectionToolStripMenuItem, Me.ToolStripMenuItem20, Me.ClearAllColoursToolStripMenuItem})
+        Me.EditToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectAllToolStripMenuItem, Me.ClearSelectionToolStripMenuItem, Me.ToolStripSeparator20, Me.ClearAllColoursToolStripMenuItem})
         Me.EditToolStripMenuItem.Name = "EditToolStripMenuItem"
         Me.EditToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.D), System.Windows.Forms.Keys)
         Me.EditToolStripMenuItem.Size = New System.Drawing.Size(39, 20)
@@ -591,10 +591,10 @@ Partial Public Class ePlay
         Me.ClearSelectionToolStripMenuItem.Text = "Clear selection"
         Me.ClearSelectionToolStripMenuItem.ToolTipText = "Clear playlist selection"
         '
-        'ToolStripMenuItem20
+        'ToolStripSeparator20
         '
-        Me.ToolStripMenuItem20.Name = "ToolStripMenuItem20"
-        Me.ToolStripMenuItem20.Size = New System.Drawing.Size(197, 6)
+        Me.ToolStripSeparator20.Name = "ToolStripSeparator20"
+        Me.ToolStripSeparator20.Size = New System.Drawing.Size(197, 6)
         '
         'ClearAllColoursToolStripMenuItem
         '
@@ -604,13 +604,13 @@ Partial Public Class ePlay
         Me.ClearAllColoursToolStripMenuItem.Text = "Clear all colours"
         Me.ClearAllColoursToolStripMenuItem.ToolTipText = "Clear all colours back to black" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10)
         '
-        'TooldToolStripMenuItem
+        'ToolsToolStripMenuItem
         '
-        Me.TooldToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RandomMovieToolStripMenuItem, Me.RandomShowToolStripMenuItem, Me.WatchPlaylistToolStripMenuItem, Me.ToolStripMenuItem19, Me.SubFldrMenuItem, Me.UnlockCodeToolStripMenuItem, Me.ToolStripMenuItem18, Me.UpdateMyProfileToolStripMenuItem})
-        Me.TooldToolStripMenuItem.Name = "TooldToolStripMenuItem"
-        Me.TooldToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
-        Me.TooldToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
-        Me.TooldToolStripMenuItem.Text = "Tools"
+        Me.ToolsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.RandomMovieToolStripMenuItem, Me.RandomShowToolStripMenuItem, Me.WatchPlaylistToolStripMenuItem, Me.ToolStripSeparator19, Me.SubFldrMenuItem, Me.UnlockCodeToolStripMenuItem, Me.ToolStripSeparator18, Me.UpdateMyProfileToolStripMenuItem})
+        Me.ToolsToolStripMenuItem.Name = "ToolsToolStripMenuItem"
+        Me.ToolsToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.T), System.Windows.Forms.Keys)
+        Me.ToolsToolStripMenuItem.Size = New System.Drawing.Size(48, 20)
+        Me.ToolsToolStripMenuItem.Text = "Tools"
         '
         'RandomMovieToolStripMenuItem
         '
@@ -636,10 +636,10 @@ Partial Public Class ePlay
         Me.WatchPlaylistToolStripMenuItem.Size = New System.Drawing.Size(211, 22)
         Me.WatchPlaylistToolStripMenuItem.Text = "Watch playlist"
         '
-        'ToolStripMenuItem19
+        'ToolStripSeparator19
         '
-        Me.ToolStripMenuItem19.Name = "ToolStripMenuItem19"
-        Me.ToolStripMenuItem19.Size = New System.Drawing.Size(208, 6)
+        Me.ToolStripSeparator19.Name = "ToolStripSeparator19"
+        Me.ToolStripSeparator19.Size = New System.Drawing.Size(208, 6)
         '
         'SubFldrMenuItem
         '
@@ -656,10 +656,10 @@ Partial Public Class ePlay
         Me.UnlockCodeToolStripMenuItem.Text = "Unlock code"
         Me.UnlockCodeToolStripMenuItem.Visible = False
         '
-        'ToolStripMenuItem18
+        'ToolStripSeparator18
         '
-        Me.ToolStripMenuItem18.Name = "ToolStripMenuItem18"
-        Me.ToolStripMenuItem18.Size = New System.Drawing.Size(208, 6)
+        Me.ToolStripSeparator18.Name = "ToolStripSeparator18"
+        Me.ToolStripSeparator18.Size = New System.Drawing.Size(208, 6)
         '
         'UpdateMyProfileToolStripMenuItem
         '
@@ -671,7 +671,7 @@ Partial Public Class ePlay
         '
         'SetsToolStripMenuItem
         '
-        Me.SetsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AutoDownloadDataToolStripMenuItem, Me.AutoUploadDataToolStripMenuItem, Me.ToolStripMenuItem2, Me.AutoCheckForUpdatesToolStripMenuItem, Me.ToolStripMenuItem1, Me.BuiltInEPlayerToolStripMenuItem, Me.CertToolStripMenuItem, Me.ToolStripMenuItem6, Me.ForgetFolderToolStripMenuItem, Me.ForgetTVFolderToolStripMenuItem, Me.ToolStripMenuItem9, Me.TransparentModeToolStripMenuItem})
+        Me.SetsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AutoDownloadDataToolStripMenuItem, Me.AutoUploadDataToolStripMenuItem, Me.ToolStripSeparator2, Me.AutoCheckForUpdatesToolStripMenuItem, Me.ToolStripSeparator7, Me.BuiltInEPlayerToolStripMenuItem, Me.CertToolStripMenuItem, Me.ToolStripSeparator6, Me.ForgetFolderToolStripMenuItem, Me.ForgetTVFolderToolStripMenuItem, Me.ToolStripSeparator9, Me.TransparentModeToolStripMenuItem})
         Me.SetsToolStripMenuItem.Name = "SetsToolStripMenuItem"
         Me.SetsToolStripMenuItem.ShortcutKeys = CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
         Me.SetsToolStripMenuItem.Size = New System.Drawing.Size(61, 20)
@@ -699,10 +699,10 @@ Partial Public Class ePlay
         Me.AutoUploadDataToolStripMenuItem.ToolTipText = "Upload missing data to ePlay database" & Global.Microsoft.VisualBasic.ChrW(13) & Global.Microsoft.VisualBasic.ChrW(10) & "(Can only be disabled in F" &
     "ull Edition!)"
         '
-        'ToolStripMenuItem2
+        'ToolStripSeparator2
         '
-        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
-        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(194, 6)
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(194, 6)
         '
         'AutoCheckForUpdatesToolStripMenuItem
         '
@@ -714,10 +714,10 @@ Partial Public Class ePlay
         Me.AutoCheckForUpdatesToolStripMenuItem.Text = "Auto check for updates"
         Me.AutoCheckForUpdatesToolStripMenuItem.ToolTipText = "Auto check for updates"
         '
-        'ToolStripMenuItem1
+        'ToolStripSeparator7
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(194, 6)
+        Me.ToolStripSeparator7.Name = "ToolStripSeparator7"
+        Me.ToolStripSeparator7.Size = New System.Drawing.Size(194, 6)
         '
         'BuiltInEPlayerToolStripMenuItem
         '
@@ -793,10 +793,10 @@ Partial Public Class ePlay
         Me.AustralianOFLCToolStripMenuItem.Text = "Australian [OFLC]"
         Me.AustralianOFLCToolStripMenuItem.ToolTipText = "Office of Film and Literature Classification"
         '
-        'ToolStripMenuItem6
+        'ToolStripSeparator6
         '
-        Me.ToolStripMenuItem6.Name = "ToolStripMenuItem6"
-        Me.ToolStripMenuItem6.Size = New System.Drawing.Size(194, 6)
+        Me.ToolStripSeparator6.Name = "ToolStripSeparator6"
+        Me.ToolStripSeparator6.Size = New System.Drawing.Size(194, 6)
         '
         'ForgetFolderToolStripMenuItem
         '
@@ -811,10 +811,10 @@ Partial Public Class ePlay
         Me.ForgetTVFolderToolStripMenuItem.Size = New System.Drawing.Size(197, 22)
         Me.ForgetTVFolderToolStripMenuItem.Text = "Forget TV folder"
         '
-        'ToolStripMenuItem9
+        'ToolStripSeparator9
         '
-        Me.ToolStripMenuItem9.Name = "ToolStripMenuItem9"
-        Me.ToolStripMenuItem9.Size = New System.Drawing.Size(194, 6)
+        Me.ToolStripSeparator9.Name = "ToolStripSeparator9"
+        Me.ToolStripSeparator9.Size = New System.Drawing.Size(194, 6)
         '
         'TransparentModeToolStripMenuItem
         '
@@ -826,7 +826,7 @@ Partial Public Class ePlay
         '
         'HelpToolStripMenuItem
         '
-        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OnlineHelpToolStripMenuItem, Me.VideoTutorialsToolStripMenuItem, Me.QuaraTecWebSiteToolStripMenuItem, Me.AuthorsWebSiteToolStripMenuItem, Me.ToolStripMenuItem3, Me.BuyUnlockCodeToolStripMenuItem, Me.EnterUnlockCodeToolStripMenuItem, Me.ToolStripMenuItem4, Me.CheckForUpdatesToolStripMenuItem, Me.AboutEPlayToolStripMenuItem})
+        Me.HelpToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OnlineHelpToolStripMenuItem, Me.VideoTutorialsToolStripMenuItem, Me.QuaraTecWebSiteToolStripMenuItem, Me.AuthorsWebSiteToolStripMenuItem, Me.ToolStripSeparator3, Me.BuyUnlockCodeToolStripMenuItem, Me.EnterUnlockCodeToolStripMenuItem, Me.ToolStripSeparator4, Me.CheckForUpdatesToolStripMenuItem, Me.AboutEPlayToolStripMenuItem})
         Me.HelpToolStripMenuItem.Name = "HelpToolStripMenuItem"
         Me.HelpToolStripMenuItem.Size = New System.Drawing.Size(44, 20)
         Me.HelpToolStripMenuItem.Text = "Help"
@@ -860,10 +860,10 @@ Partial Public Class ePlay
         Me.AuthorsWebSiteToolStripMenuItem.Text = "Author's web site"
         Me.AuthorsWebSiteToolStripMenuItem.ToolTipText = "Visit the author's web site"
         '
-        'ToolStripMenuItem3
+        'ToolStripSeparator3
         '
-        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
-        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(185, 6)
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(185, 6)
         '
         'BuyUnlockCodeToolStripMenuItem
         '
@@ -880,10 +880,10 @@ Partial Public Class ePlay
         Me.EnterUnlockCodeToolStripMenuItem.Text = "Enter unlock code"
         Me.EnterUnlockCodeToolStripMenuItem.ToolTipText = "Enter purchased unlock code"
         '
-        'ToolStripMenuItem4
+        'ToolStripSeparator4
         '
-        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
-        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(185, 6)
+        Me.ToolStripSeparator4.Name = "ToolStripSeparator4"
+        Me.ToolStripSeparator4.Size = New System.Drawing.Size(185, 6)
         '
         'CheckForUpdatesToolStripMenuItem
         '

@@ -308,11 +308,11 @@ Partial Public Class ePlay
             IMDBURLToolStripMenuItem.CheckState = CheckState.Unchecked
         End If
     End Sub
-    Private Sub txtTVSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTV.Click
+    Private Sub txtTV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTV.Click
         ' Works as for movies, hiding the file, genre, country and creator columns.
         If txtTV.Text = "--> New TV Shows -->" Then
             txtTV.Text = ""
-            TVfileMenuItem10.CheckState = CheckState.Unchecked
+            TVFilenameToolStripMenuItem.CheckState = CheckState.Unchecked
             dgvTV.Columns(0).Visible = False
             GenreToolStripMenuItem.CheckState = CheckState.Unchecked
             dgvTV.Columns(8).Visible = False

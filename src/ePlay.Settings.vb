@@ -270,7 +270,7 @@ Partial Public Class ePlay
     Private Sub AboutEPlayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutEPlayToolStripMenuItem.Click
         Me.pnlAbout.BringToFront()
     End Sub
-    Private Sub PictureBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picAbout.Click
+    Private Sub picAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles picAbout.Click
         Me.pnlAbout.SendToBack()
     End Sub
     Private Sub OnlineHelpToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OnlineHelpToolStripMenuItem.Click

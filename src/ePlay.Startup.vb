@@ -291,7 +291,7 @@ Partial Public Class ePlay
     End Sub
 
     Private Sub TVEditMode()
-        TVfileMenuItem10.Checked = True
+        TVFilenameToolStripMenuItem.Checked = True
         GenreToolStripMenuItem.Checked = True
         CountryToolStripMenuItem.Checked = True
         CreatorToolStripMenuItem.Checked = True

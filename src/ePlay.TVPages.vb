@@ -400,7 +400,7 @@ Partial Public Class ePlay
             ClickHistory(e)
         End If
     End Sub
-    Private Sub dgvRmndrs_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRemndrs.CellContentClick
+    Private Sub dgvRemndrs_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvRemndrs.CellContentClick
         If IsANonHeaderButtonCellrmnd(e) Then
             'A1 Perform button functionality
             ClickRmndr(e)

@@ -16,7 +16,7 @@ Partial Public Class ePlay
     Friend WithEvents AddTVShowsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AutoDownloadDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AutoUploadDataToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ForgetFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
@@ -34,7 +34,7 @@ Partial Public Class ePlay
     Friend WithEvents txtMovSearch As System.Windows.Forms.TextBox
     Friend WithEvents btnMovSave As System.Windows.Forms.Button
     Friend WithEvents cmbMovFilt As System.Windows.Forms.ComboBox
-    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents AutoCheckForUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents pnlAbout As System.Windows.Forms.Panel
     Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
@@ -44,8 +44,8 @@ Partial Public Class ePlay
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents QuaraTecWebSiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AuthorsWebSiteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents lblVbuild As System.Windows.Forms.Label
@@ -61,14 +61,14 @@ Partial Public Class ePlay
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
     Friend WithEvents ForgetTVFolderToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents IMDBURLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tabPlayer As System.Windows.Forms.TabPage
     Friend WithEvents wmp As AxWMPLib.AxWindowsMediaPlayer
     Friend WithEvents BuiltInEPlayerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents UseEPlayerToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents StartFullScreenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents TooldToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RandomMovieToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RandomShowToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -87,11 +87,11 @@ Partial Public Class ePlay
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents SubFldrMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents FindDuplicatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ResolutionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LastWatchedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents TransparentModeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AddedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tabHistory As System.Windows.Forms.TabPage
@@ -208,14 +208,14 @@ Partial Public Class ePlay
     Friend WithEvents cmbTV As System.Windows.Forms.ComboBox
     Friend WithEvents lblTV As System.Windows.Forms.Label
     Friend WithEvents menTV As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents TVfileMenuItem10 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem13 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem14 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TVFilenameToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TVPathToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TVSizeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TVAddedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TVResolutionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripMenuItem15 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TVIMDBURLToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TVLastWatchedToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents dgvTV As System.Windows.Forms.DataGridView
     Friend WithEvents btnTVwatch As System.Windows.Forms.Button
     Friend WithEvents pnlTVtit As System.Windows.Forms.Panel
@@ -224,7 +224,7 @@ Partial Public Class ePlay
     Friend WithEvents Label38 As System.Windows.Forms.Label
     Friend WithEvents cmbTVtit As System.Windows.Forms.ComboBox
     Friend WithEvents btnTVfind As System.Windows.Forms.Button
-    Friend WithEvents ToolStripMenuItem17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents EpisodeTitleToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GenreToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents LengthToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -333,7 +333,7 @@ Partial Public Class ePlay
     Friend WithEvents menPlayaz As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents OpenInBrowserToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lstTemp As System.Windows.Forms.ListBox
-    Friend WithEvents ToolStripMenuItem18 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator18 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents UpdateMyProfileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Column1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents Column11 As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -407,7 +407,7 @@ Partial Public Class ePlay
     Friend WithEvents Column81 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
     Friend WithEvents VideoTutorialsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem19 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator19 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents tabTVPL As System.Windows.Forms.TabPage
     Friend WithEvents TableLayoutPanel33 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents lstTVpl As System.Windows.Forms.ListBox
@@ -418,9 +418,9 @@ Partial Public Class ePlay
     Friend WithEvents btnPLwatch As System.Windows.Forms.Button
     Friend WithEvents btnPLrem As System.Windows.Forms.Button
     Friend WithEvents ClearSelectionToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents WatchPlaylistToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ExitEPlayToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents lstRemndrs As System.Windows.Forms.ListBox
 
