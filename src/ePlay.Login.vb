@@ -18,7 +18,6 @@ Partial Public Class ePlay
         'CONNECTING PHASE
         Dim PlayerOLCount As Int32
         Dim Failed As Boolean
-        Dim Fail001 As Exception
 
         If PlayaOL = False Then
             Failed = False
@@ -32,7 +31,7 @@ Partial Public Class ePlay
                 If My.Computer.FileSystem.FileExists(Fldr & txtLog1.Text) = True Then Kill(Fldr & txtLog1.Text)
                 Try
                     My.Computer.Network.DownloadFile("ftp://ftp.bravevik.example/ePlay/playaz/" & txtLog1.Text.ToLower & "/reg.dat", Fldr & txtLog1.Text, "upload@bravevik.example", "FTP_PASSWORD")
-                Catch Fail001
+                Catch ex As Exception
                     lblStatus.Text = "Login failed! - Account not found"
                     lblPlayaStat.Text = "ePlayaz: Offline"
                     MsgBox("Unable to log in to ePlayaz !" & vbCr & vbCr & "Account not found on server !", MsgBoxStyle.Critical)
@@ -41,21 +40,18 @@ Partial Public Class ePlay
 
                 If Failed = False Then
                     PlayaChEm = txtLog1.Text.ToLower
-                    Dim File006 As String = My.Computer.FileSystem.ReadAllText(Fldr & txtLog1.Text)
-                    DND = File006
+                    DND = My.Computer.FileSystem.ReadAllText(Fldr & txtLog1.Text)
                     Decrypt_settings()
                     Dim SplitData = Split(DND, "¬")
-                    Dim PhotoY As String = SplitData(0)
-                    PlayaPW = PhotoY
-                    PlayaChPw = PhotoY
-                    If PhotoY = txtLog2.Text Then
+                    Dim Password As String = SplitData(0)
+                    PlayaPW = Password
+                    PlayaChPw = Password
+                    If Password = txtLog2.Text Then
                         Kill(Fldr & txtLog1.Text)
-                        Dim SplitData2 = Split(DND, "¬")
-                        PlayaSN = SplitData2(1)
+                        PlayaSN = SplitData(1)
                         lblPlayaStat.Text = "ePlaya: " & PlayaSN
 
-                        Dim SplitData3 = Split(DND, "¬")
-                        PlayaRK = SplitData3(5)
+                        PlayaRK = SplitData(5)
                         If PlayaRK = "0" Then
                             lblStatus.Text = "User is banned!"
                             lblPlayaStat.Text = "ePlayaz: Banned"
@@ -79,21 +75,14 @@ Partial Public Class ePlay
                             txtAcEmail.Text = PlayaEM
                             PlayaChEm = PlayaEM
                             txtAcSname.Text = PlayaSN
-                            Dim SplitData8 = Split(DND, "¬")
-                            PlayaRN = SplitData8(2)
-                            Dim SplitData9 = Split(DND, "¬")
-                            PlayaSX = SplitData9(3)
-                            Dim SplitData10 = Split(DND, "¬")
-                            PlayaDB = SplitData10(4)
-                            Dim SplitData11 = Split(DND, "¬")
-                            PlayaCT = SplitData11(6)
-                            Dim SplitData12 = Split(DND, "¬")
-                            lblACjoined.Text = "Joined: " & SplitData12(8)
-                            Dim SplitData13 = Split(DND, "¬")
-                            PlayaJN = SplitData13(8)
+                            PlayaRN = SplitData(2)
+                            PlayaSX = SplitData(3)
+                            PlayaDB = SplitData(4)
+                            PlayaCT = SplitData(6)
+                            lblACjoined.Text = "Joined: " & SplitData(8)
+                            PlayaJN = SplitData(8)
                             txtAcRname.Text = PlayaRN
-                            Dim SplitData15 = Split(DND, "¬")
-                            txtAcPword.Text = SplitData15(0)
+                            txtAcPword.Text = SplitData(0)
                             If PlayaSX = "F" Then
                                 cmbAcSex.Text = "I'm a girl"
                             Else
@@ -107,22 +96,14 @@ Partial Public Class ePlay
 
                             btnLog.Text = "Log me out"
                             ToolTip1.SetToolTip(btnLog, "Log out of ePlayaz")
-                            Dim SplitData14 = Split(DND, "¬")
-                            PlayaZA = SplitData14(9)
-                            Dim SplitData16 = Split(DND, "¬")
-                            PlayaZB = SplitData16(10)
-                            Dim SplitData17 = Split(DND, "¬")
-                            PlayaZC = SplitData17(11)
-                            Dim SplitData18 = Split(DND, "¬")
-                            PlayaZD = SplitData18(12)
-                            Dim SplitData19 = Split(DND, "¬")
-                            PlayaZE = SplitData19(13)
-                            Dim SplitData20 = Split(DND, "¬")
-                            PlayaZF = SplitData20(14)
-                            Dim SplitData21 = Split(DND, "¬")
-                            PlayaZG = SplitData21(15)
-                            Dim SplitData22 = Split(DND, "¬")
-                            PlayaZH = SplitData22(16)
+                            PlayaZA = SplitData(9)
+                            PlayaZB = SplitData(10)
+                            PlayaZC = SplitData(11)
+                            PlayaZD = SplitData(12)
+                            PlayaZE = SplitData(13)
+                            PlayaZF = SplitData(14)
+                            PlayaZG = SplitData(15)
+                            PlayaZH = SplitData(16)
                             If PlayaZA = True Then
                                 chkACS0.CheckState = CheckState.Checked
                             Else
@@ -162,21 +143,21 @@ Partial Public Class ePlay
 
                             'LISTING FRIENDS
                             Try
-                                Dim ddaz As FtpWebRequest = DirectCast(WebRequest.Create("ftp://ftp.bravevik.example/ePlay/playaz/" + PlayaEM + "/friends/"), FtpWebRequest)
-                                ddaz.Method = WebRequestMethods.Ftp.ListDirectory
-                                ddaz.Credentials = New NetworkCredential("upload@bravevik.example", "FTP_PASSWORD")
-                                Dim daz As FtpWebResponse = DirectCast(ddaz.GetResponse, FtpWebResponse)
-                                Dim bard As Stream = daz.GetResponseStream
-                                Dim fan As New StreamReader(bard, True)
-                                Do While bard.CanRead 'this makes the while do until therer is nothing more to read
-                                    Dim fang As String = fan.ReadLine() 'lol here we read the name of the files or folders
-                                    If fang <> "." And fang <> ".." And fang <> "" Then
-                                        lstFriends.Items.Add(fang)
+                                Dim FriendsRequest As FtpWebRequest = DirectCast(WebRequest.Create("ftp://ftp.bravevik.example/ePlay/playaz/" + PlayaEM + "/friends/"), FtpWebRequest)
+                                FriendsRequest.Method = WebRequestMethods.Ftp.ListDirectory
+                                FriendsRequest.Credentials = New NetworkCredential("upload@bravevik.example", "FTP_PASSWORD")
+                                Dim FriendsResponse As FtpWebResponse = DirectCast(FriendsRequest.GetResponse, FtpWebResponse)
+                                Dim FriendsStream As Stream = FriendsResponse.GetResponseStream
+                                Dim FriendsReader As New StreamReader(FriendsStream, True)
+                                Do While FriendsStream.CanRead 'this makes the while do until therer is nothing more to read
+                                    Dim FriendEntry As String = FriendsReader.ReadLine() 'lol here we read the name of the files or folders
+                                    If FriendEntry <> "." And FriendEntry <> ".." And FriendEntry <> "" Then
+                                        lstFriends.Items.Add(FriendEntry)
                                     End If
                                 Loop
-                                bard.Close()
-                                fan.Close()
-                                daz.Close()
+                                FriendsStream.Close()
+                                FriendsReader.Close()
+                                FriendsResponse.Close()
                             Catch er As Exception
                                 If lstTitles.Items.Count = 0 Then MsgBox("Error retrieving friends data" & vbCr & "from the QuaraTec server !" & vbCr & vbCr & "Check your internet connection & firewall!", MsgBoxStyle.Exclamation, "QuaraTec server error:")
                             End Try
@@ -191,14 +172,14 @@ Partial Public Class ePlay
                                     Dim PendRow As Int32 = dgvPendFrnd.Rows.Add()
                                     Try 'DOWNLOADING & READING PLAYER SETTINGS
                                         My.Computer.Network.DownloadFile("Ftp://ftp.bravevik.example/ePlay/playaz/" & Split(FriendRECORD, "^")(0) & "/reg.dat", Fldr & "cache\" & "pend", "upload@bravevik.example", "FTP_PASSWORD")
-                                        Dim File018 As String = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & "pend")
+                                        Dim PendData As String = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & "pend")
                                         Kill(Fldr & "cache\" & "pend")
-                                        DND = File018
+                                        DND = PendData
                                         Decrypt_settings()
                                         Dim SplitZF = Split(DND, "¬")
                                         dgvPendFrnd.Item(0, PendRow).Value = SplitZF(2)
                                         dgvPendFrnd.Item(1, PendRow).Value = Split(FriendRECORD, "^")(0)
-                                    Catch Fail022 As Exception
+                                    Catch ex As Exception
                                         MsgBox("Error retrieving friends data" & vbCr & "from the QuaraTec server !" & vbCr & vbCr & "Check your internet connection & firewall!", MsgBoxStyle.Exclamation, "QuaraTec server error:")
                                     End Try
                                 Else
@@ -211,9 +192,7 @@ Partial Public Class ePlay
 
                             PlayaFRNDS = dgvFriends.Rows.Count
 
-                            Dim StringBuilder0 As String
-                            StringBuilder0 = "http://www.bravevik.example/quaratec/ePlay/playaz/" & PlayaSN
-                            wwwPlaya.Navigate(New Uri(StringBuilder0))
+                            wwwPlaya.Navigate(New Uri("http://www.bravevik.example/quaratec/ePlay/playaz/" & PlayaSN))
                             tabsPlayaz.SelectTab(tabZhome)
 
                             If PlayaSN = "PlayaFounder" Then PlayaJN = "Since the dawn of ePlay!"
@@ -222,21 +201,21 @@ Partial Public Class ePlay
                             lblStatus.Text = "Loading reminders..."
                             Application.DoEvents()
                             Try
-                                Dim dddx As FtpWebRequest = DirectCast(WebRequest.Create("ftp://ftp.bravevik.example/ePlay/playaz/" + PlayaEM + "/reminders"), FtpWebRequest)
-                                dddx.Method = WebRequestMethods.Ftp.ListDirectory
-                                dddx.Credentials = New NetworkCredential("upload@bravevik.example", "FTP_PASSWORD")
-                                Dim radio As FtpWebResponse = DirectCast(dddx.GetResponse, FtpWebResponse)
-                                Dim kil As Stream = radio.GetResponseStream
-                                Dim defj As New StreamReader(kil, True)
-                                Do While kil.CanRead 'this makes the while do until there is nothing more to read
-                                    Dim jefd As Object = defj.ReadLine() 'lol here we read the name of the files or folders
-                                    If jefd <> "." And jefd <> ".." And jefd <> "" Then
-                                        lstRmndrs.Items.Add(jefd)
+                                Dim RemindersRequest As FtpWebRequest = DirectCast(WebRequest.Create("ftp://ftp.bravevik.example/ePlay/playaz/" + PlayaEM + "/reminders"), FtpWebRequest)
+                                RemindersRequest.Method = WebRequestMethods.Ftp.ListDirectory
+                                RemindersRequest.Credentials = New NetworkCredential("upload@bravevik.example", "FTP_PASSWORD")
+                                Dim RemindersResponse As FtpWebResponse = DirectCast(RemindersRequest.GetResponse, FtpWebResponse)
+                                Dim RemindersStream As Stream = RemindersResponse.GetResponseStream
+                                Dim RemindersReader As New StreamReader(RemindersStream, True)
+                                Do While RemindersStream.CanRead 'this makes the while do until there is nothing more to read
+                                    Dim ReminderFile As String = RemindersReader.ReadLine() 'lol here we read the name of the files or folders
+                                    If ReminderFile <> "." And ReminderFile <> ".." And ReminderFile <> "" Then
+                                        lstRmndrs.Items.Add(ReminderFile)
                                     End If
                                 Loop
-                                kil.Close()
-                                defj.Close()
-                                radio.Close()
+                                RemindersStream.Close()
+                                RemindersReader.Close()
+                                RemindersResponse.Close()
                             Catch er As Exception
                                 If lstTitles.Items.Count = 0 Then MsgBox("ePlay was unable to obtain your reminders!" & vbCr & "from the QuaraTec server !" & vbCr & vbCr & "Check your internet connection & firewall!", MsgBoxStyle.Exclamation, "QuaraTec server error:")
                             End Try
@@ -249,7 +228,7 @@ Partial Public Class ePlay
                             Do Until Lister = lstRmndrs.Items.Count
                                 Try
                                     My.Computer.Network.DownloadFile("ftp://ftp.bravevik.example/ePlay/playaz/" + PlayaEM + "/reminders/" & lstRmndrs.Items.Item(Lister), Fldr & "cache\" & "minder", "upload@bravevik.example", "FTP_PASSWORD")
-                                Catch FailD As Exception
+                                Catch ex As Exception
                                     MsgBox("The operation timed out connecting to reminders!" & vbCr & "Please check your internet connection!", MsgBoxStyle.Critical)
                                     ' This reminder is skipped; the rest are still read.
                                     If My.Computer.FileSystem.FileExists(Fldr & "cache\" & "minder") Then Kill(Fldr & "cache\" & "minder")
@@ -270,16 +249,16 @@ Partial Public Class ePlay
                             'LOAD IN PUBLIC REMINDERS
                             If PlayaZF = True Then
                                 If PlayaCT = "United Kingdom" Then 'UK
-                                    Dim dddzg As FtpWebRequest = DirectCast(WebRequest.Create("ftp://ftp.bravevik.example/ePlay/public/UK"), FtpWebRequest)
-                                    dddzg.Method = WebRequestMethods.Ftp.ListDirectory
-                                    dddzg.Credentials = New NetworkCredential("upload@bravevik.example", "FTP_PASSWORD")
-                                    Dim raddzio As FtpWebResponse = DirectCast(dddzg.GetResponse, FtpWebResponse)
-                                    Dim kidd As Stream = raddzio.GetResponseStream
-                                    Dim defjdd As New StreamReader(kidd, True)
-                                    Do While kidd.CanRead 'this makes the while do until there is nothing more to read
-                                        Dim jefddd As Object = defjdd.ReadLine() 'lol here we read the name of the files or folders
-                                        If jefddd <> "." And jefddd <> ".." And jefddd <> "" Then
-                                            My.Computer.Network.DownloadFile("ftp://ftp.bravevik.example/ePlay/public/UK/" & jefddd, Fldr & "cache\" & "minder", "upload@bravevik.example", "FTP_PASSWORD")
+                                    Dim PublicRequest As FtpWebRequest = DirectCast(WebRequest.Create("ftp://ftp.bravevik.example/ePlay/public/UK"), FtpWebRequest)
+                                    PublicRequest.Method = WebRequestMethods.Ftp.ListDirectory
+                                    PublicRequest.Credentials = New NetworkCredential("upload@bravevik.example", "FTP_PASSWORD")
+                                    Dim PublicResponse As FtpWebResponse = DirectCast(PublicRequest.GetResponse, FtpWebResponse)
+                                    Dim PublicStream As Stream = PublicResponse.GetResponseStream
+                                    Dim PublicReader As New StreamReader(PublicStream, True)
+                                    Do While PublicStream.CanRead 'this makes the while do until there is nothing more to read
+                                        Dim PublicReminder As String = PublicReader.ReadLine() 'lol here we read the name of the files or folders
+                                        If PublicReminder <> "." And PublicReminder <> ".." And PublicReminder <> "" Then
+                                            My.Computer.Network.DownloadFile("ftp://ftp.bravevik.example/ePlay/public/UK/" & PublicReminder, Fldr & "cache\" & "minder", "upload@bravevik.example", "FTP_PASSWORD")
                                             Dim ReadDataU As String = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & "minder") 'READ REMINDERS DATA
                                             DateCONVz = Split(ReadDataU, "^")(0)
                                             dgvRemndrs.Rows.Add(DateCONVz)
@@ -289,9 +268,9 @@ Partial Public Class ePlay
                                             Kill(Fldr & "cache\" & "minder")
                                         End If
                                     Loop
-                                    kidd.Close()
-                                    defjdd.Close()
-                                    raddzio.Close()
+                                    PublicStream.Close()
+                                    PublicReader.Close()
+                                    PublicResponse.Close()
                                 End If
                             End If
                             'END RMNDR
@@ -300,8 +279,8 @@ Partial Public Class ePlay
 
                             'PENDING FRIENDS
                             If dgvPendFrnd.Rows.Count > 0 Then
-                                Dim ooo = MsgBox("You have pending friend request(s)!" & vbCr & "Would you like to go there now?", MsgBoxStyle.YesNo, "ePlay™: ePlayaz")
-                                If ooo <> MsgBoxResult.No Then
+                                Dim Answer = MsgBox("You have pending friend request(s)!" & vbCr & "Would you like to go there now?", MsgBoxStyle.YesNo, "ePlay™: ePlayaz")
+                                If Answer <> MsgBoxResult.No Then
                                     tabs.SelectTab(tabPlayaz)
                                     tabsPlayaz.SelectTab(tabZfriends)
                                 End If
@@ -363,9 +342,8 @@ Partial Public Class ePlay
                     Kill(Fldr & "cache\" & "enum")
                 End If
                 My.Computer.Network.DownloadFile("ftp://ftp.bravevik.example/ePlay/playaz/" & PlayaEM & "/enum", Fldr & "cache\" & "enum", "upload@bravevik.example", "FTP_PASSWORD")
-                Dim SplitData001 As Int32 = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & "enum")
-                WatchCount = SplitData001
-            Catch fail23D As Exception
+                WatchCount = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & "enum")
+            Catch ex As Exception
 
             End Try
             If My.Computer.FileSystem.FileExists(Fldr & "cache\" & "enum") Then
