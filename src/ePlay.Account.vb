@@ -50,7 +50,7 @@ Partial Public Class ePlay
         tabs.SelectTab(tabReg)
     End Sub
     Private Sub tabZcharts_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles tabZcharts.Enter
-        Dim Count, AehemZ As Integer
+        Dim Count, ChartRow As Integer
         Dim line As String
         If ChartsLoad = False Then
             lblStatus.Text = "Analysing usage data: Movies..."
@@ -82,29 +82,29 @@ Partial Public Class ePlay
                 End If
             End Try
 
-            While AehemZ < lstChtTits.Items.Count
-                line = lstChtTits.Items(AehemZ)
+            While ChartRow < lstChtTits.Items.Count
+                line = lstChtTits.Items(ChartRow)
                 dgvSYSmov.Rows.Add(line)
                 Try
                     My.Computer.Network.DownloadFile( _
                     "ftp://ftp.streamhub.example/ePlay/mcharts/" & line, _
                     Fldr & "cache\" & line, "upload@streamhub.example", "YOUR_FTP_PASSWORD")
                     Count = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & line)
-                    dgvSYSmov.Item(1, AehemZ).Value = Count
+                    dgvSYSmov.Item(1, ChartRow).Value = Count
                 Catch ex As Exception
                 End Try
 
                 If My.Computer.FileSystem.FileExists(Fldr & "cache\" & line) Then Kill(Fldr & "cache\" & line)
-                AehemZ += 1
+                ChartRow += 1
             End While
             dgvSYSmov.Sort(Column28, ComponentModel.ListSortDirection.Descending)
 
-            AehemZ = 0 : While AehemZ < 10 And AehemZ < dgvSYSmov.Rows.Count
-                Dim ears As String = AehemZ + 1
-                dgvTop10Mv.Rows.Add(ears)
-                dgvTop10Mv.Item(1, AehemZ).Value = dgvSYSmov.Item(0, AehemZ).Value
-                dgvTop10Mv.Item(2, AehemZ).Value = dgvSYSmov.Item(1, AehemZ).Value
-                AehemZ += 1
+            ChartRow = 0 : While ChartRow < 10 And ChartRow < dgvSYSmov.Rows.Count
+                Dim Rank As String = ChartRow + 1
+                dgvTop10Mv.Rows.Add(Rank)
+                dgvTop10Mv.Item(1, ChartRow).Value = dgvSYSmov.Item(0, ChartRow).Value
+                dgvTop10Mv.Item(2, ChartRow).Value = dgvSYSmov.Item(1, ChartRow).Value
+                ChartRow += 1
             End While
             ChartsLoad = True
         End If
@@ -341,16 +341,16 @@ Partial Public Class ePlay
     End Sub
     Private Sub ProcessTree(ByVal Dir As String)
         If Not Dir.Contains("RECYCLE") Then lstTree.Items.Add(Dir)
-        Dim diar1 As IO.DirectoryInfo() = New IO.DirectoryInfo(Dir).GetDirectories("*.*")
-        Dim isd As IO.DirectoryInfo
-        For Each isd In diar1
-            If Not isd.Name = "System Volume Information" And Not isd.Name = "RECYCLER" Then
+        Dim SubDirs As IO.DirectoryInfo() = New IO.DirectoryInfo(Dir).GetDirectories("*.*")
+        Dim SubDir As IO.DirectoryInfo
+        For Each SubDir In SubDirs
+            If Not SubDir.Name = "System Volume Information" And Not SubDir.Name = "RECYCLER" Then
                 Try
-                    ProcessTree(isd.FullName)
+                    ProcessTree(SubDir.FullName)
                 Catch ex As Exception
-                    MsgBox("Error accessing " & isd.FullName, MsgBoxStyle.Critical)
+                    MsgBox("Error accessing " & SubDir.FullName, MsgBoxStyle.Critical)
                 End Try
             End If
-        Next isd
+        Next SubDir
     End Sub
 End Class

@@ -59,7 +59,7 @@ Partial Public Class ePlay
             My.Computer.Network.UploadFile(Fldr & "cache\AUTO-" & PlayaSN & ".rem", "ftp://ftp.files-host.example/ePlay/playaz/" & FND & "/reminders/AUTO-" & PlayaSN & ".rem", "upload@files-host.example", "<ftp-password>")
             Kill(Fldr & "cache\AUTO-" & PlayaSN & ".rem")
 
-            TempCast = FND
+            FriendEM = FND
 
             Kill(Fldr & "cache\friend.dat")
 
@@ -97,10 +97,10 @@ Partial Public Class ePlay
 
     End Sub
     Private Sub ClickFriend(ByVal buttonClick As System.Windows.Forms.DataGridViewCellEventArgs)
-        Dim ar As Integer
+        Dim Answer As Integer
         If buttonClick.ColumnIndex = 4 Then ' REMOVE
-            ar = MsgBox("OUCH! - This will remove " & dgvFriends(0, buttonClick.RowIndex).Value & " as a friend!" & vbCr & "Are you sure you want to do that?", MsgBoxStyle.YesNo, "ePlay™: ePlayaz")
-            If ar = 7 Then Exit Sub
+            Answer = MsgBox("OUCH! - This will remove " & dgvFriends(0, buttonClick.RowIndex).Value & " as a friend!" & vbCr & "Are you sure you want to do that?", MsgBoxStyle.YesNo, "ePlay™: ePlayaz")
+            If Answer = 7 Then Exit Sub
             lblStatus.Text = "Respectfully removing: " & dgvFriends(1, buttonClick.RowIndex).Value
             Application.DoEvents()
 
@@ -117,9 +117,9 @@ Partial Public Class ePlay
             responseP.Close()
 
             '3RD ASK IF THEY WANT TO BE REMOVE
-            ar = MsgBox(dgvFriends(0, buttonClick.RowIndex).Value & " was removed from your friends!" & vbCr & "Do you want to be removed from their profile too?" & vbCr & vbCr & "Note: If you answer yes, an e-mail will be sent too!", MsgBoxStyle.YesNo, "ePlay™: ePlayaz")
+            Answer = MsgBox(dgvFriends(0, buttonClick.RowIndex).Value & " was removed from your friends!" & vbCr & "Do you want to be removed from their profile too?" & vbCr & vbCr & "Note: If you answer yes, an e-mail will be sent too!", MsgBoxStyle.YesNo, "ePlay™: ePlayaz")
             '2ND IF YES REMOVE FRIEND
-            If ar <> 7 Then
+            If Answer <> 7 Then
                 Dim requestD As System.Net.FtpWebRequest = DirectCast(Net.WebRequest.Create("ftp://ftp.files-host.example/ePlay/playaz/" & FND & "/friends/" & PlayaEM & "^C"), System.Net.FtpWebRequest)
                 requestD.Method = Net.WebRequestMethods.Ftp.DeleteFile
 
@@ -129,7 +129,7 @@ Partial Public Class ePlay
                 responseD.Close()
 
                 '4TH IF YES MAIL FRIEND
-                TempCast = FND
+                FriendEM = FND
                 SendFriendRemMail()
 
             End If
@@ -148,7 +148,7 @@ Partial Public Class ePlay
         Dim CNT As String
         Dim DOB As Date
         Try
-            My.Computer.Network.DownloadFile("ftp://ftp.files-host.example/ePlay/playaz/" & TempCast & "/reg.dat", Fldr & "cache\friend.dat", "upload@files-host.example", "<ftp-password>")
+            My.Computer.Network.DownloadFile("ftp://ftp.files-host.example/ePlay/playaz/" & FriendEM & "/reg.dat", Fldr & "cache\friend.dat", "upload@files-host.example", "<ftp-password>")
 
             CNT = My.Computer.FileSystem.ReadAllText(Fldr & "cache\friend.dat")
 
@@ -163,7 +163,7 @@ Partial Public Class ePlay
 
             DOB = DND.Split("¬"c)(4)
             dgvFriends(3, dgvFriends.Rows.Count - 1).Value = DOB.ToShortDateString
-            dgvFriends(5, dgvFriends.Rows.Count - 1).Value = TempCast
+            dgvFriends(5, dgvFriends.Rows.Count - 1).Value = FriendEM
             dgvFriends(6, dgvFriends.Rows.Count - 1).Value = DND.Split("¬"c)(5)
 
             dgvFriends.Sort(Me.Column70, System.ComponentModel.ListSortDirection.Descending)
@@ -171,14 +171,14 @@ Partial Public Class ePlay
             Kill(Fldr & "cache\friend.dat")
 
         Catch ex As Exception
-            lblStatus.Text = "Error connecting with: " & TempCast
+            lblStatus.Text = "Error connecting with: " & FriendEM
             If My.Computer.FileSystem.FileExists(Fldr & "cache\friend.dat") Then Kill(Fldr & "cache\friend.dat")
 
         End Try
 
     End Sub
     Private Sub SendFriendAddMail()
-        Dim message As New System.Net.Mail.MailMessage("ePlay@files-host.example", TempCast)
+        Dim message As New System.Net.Mail.MailMessage("ePlay@files-host.example", FriendEM)
         Dim sender As New System.Net.Mail.MailAddress("ePlay@files-host.example")
         With message
             .From = sender
@@ -197,11 +197,11 @@ Partial Public Class ePlay
         smtp.Send(message)
     End Sub
     Private Sub SendFriendRemMail()
-        Dim message As New System.Net.Mail.MailMessage("ePlay@files-host.example", TempCast)
+        Dim message As New System.Net.Mail.MailMessage("ePlay@files-host.example", FriendEM)
         Dim sender As New System.Net.Mail.MailAddress("ePlay@files-host.example")
         With message
             .From = sender
-            .Body = "Dear " & TempCast & "," & vbCr & vbCr & _
+            .Body = "Dear " & FriendEM & "," & vbCr & vbCr & _
                 PlayaRN & " (aka: " & PlayaSN & ") has removed you as a friend on ePlay!  You will notice they will no longer be in your friends list or attached to your web profile!" & vbCr & vbCr & vbCr & _
                 "Happy ePlaying," & vbCr & _
                 "ePlay MailBot" & vbCr & vbCr & _
@@ -229,10 +229,10 @@ Partial Public Class ePlay
 #End Region
 #Region "REMINDERS"
     Private Sub ClickRmndr(ByVal buttonClick As System.Windows.Forms.DataGridViewCellEventArgs)
-        Dim ar As Integer
-        ar = MsgBox("You are about to remove " & dgvRemndrs(2, buttonClick.RowIndex).Value & " reminder!" & vbCr & "Are you sure you want to do that?", MsgBoxStyle.YesNo, "ePlay™: Reminders")
+        Dim Answer As Integer
+        Answer = MsgBox("You are about to remove " & dgvRemndrs(2, buttonClick.RowIndex).Value & " reminder!" & vbCr & "Are you sure you want to do that?", MsgBoxStyle.YesNo, "ePlay™: Reminders")
 
-        If ar = 7 Then Exit Sub
+        If Answer = 7 Then Exit Sub
 
         If dgvRemndrs(2, buttonClick.RowIndex).Value.ToString.StartsWith("SYS") Then
             MsgBox("You can not delete system reminders!" & Chr(13) & "De-activate them in your ePlayaz settings!", MsgBoxStyle.Critical)
@@ -242,10 +242,10 @@ Partial Public Class ePlay
         lblStatus.Text = "Deleting reminder..."
         Application.DoEvents()
 
-        Dim REM1 As String
-        REM1 = dgvRemndrs(2, buttonClick.RowIndex).Value
+        Dim ReminderName As String
+        ReminderName = dgvRemndrs(2, buttonClick.RowIndex).Value
 
-        Dim requestR As System.Net.FtpWebRequest = DirectCast(Net.WebRequest.Create("ftp://ftp.files-host.example/ePlay/playaz/" & PlayaEM & "/reminders/" & REM1 & ".rem"), System.Net.FtpWebRequest)
+        Dim requestR As System.Net.FtpWebRequest = DirectCast(Net.WebRequest.Create("ftp://ftp.files-host.example/ePlay/playaz/" & PlayaEM & "/reminders/" & ReminderName & ".rem"), System.Net.FtpWebRequest)
         requestR.Method = Net.WebRequestMethods.Ftp.DeleteFile
 
         requestR.Credentials = New Net.NetworkCredential("upload@files-host.example", "<ftp-password>")
@@ -253,7 +253,7 @@ Partial Public Class ePlay
         Dim responseR = DirectCast(requestR.GetResponse, System.Net.FtpWebResponse)
         responseR.Close()
 
-        lstRmndrs.Items.Remove(REM1 & ".rem")
+        lstRmndrs.Items.Remove(ReminderName & ".rem")
 
         dgvRemndrs.Rows.RemoveAt(buttonClick.RowIndex)
         lblStatus.Text = "Ready"
@@ -292,8 +292,8 @@ Partial Public Class ePlay
 
         My.Computer.Network.UploadFile(Fldr & "cache\minder", "ftp://ftp.files-host.example/ePlay/playaz/" & PlayaEM & "/reminders/" & txtRemN.Text & ".rem", "upload@files-host.example", "<ftp-password>")
 
-        Dim DOB As Date = dtpRem.Text
-        dgvRemndrs.Rows.Add(New [Object]() {DOB.ToShortDateString})
+        Dim RemDate As Date = dtpRem.Text
+        dgvRemndrs.Rows.Add(New [Object]() {RemDate.ToShortDateString})
         dgvRemndrs(1, dgvRemndrs.Rows.Count - 1).Value = cmbRemF.Text
         dgvRemndrs(2, dgvRemndrs.Rows.Count - 1).Value = txtRemN.Text
         dgvRemndrs(3, dgvRemndrs.Rows.Count - 1).Value = txtRemM.Text

@@ -183,7 +183,7 @@ Partial Public Class ePlay
                                         MsgBox("Error retrieving friends data" & vbCr & "from the QuaraTec server !" & vbCr & vbCr & "Check your internet connection & firewall!", MsgBoxStyle.Exclamation, "QuaraTec server error:")
                                     End Try
                                 Else
-                                    TempCast = Split(FriendRECORD, "^")(0)
+                                    FriendEM = Split(FriendRECORD, "^")(0)
                                     AddFriend()
                                 End If
                                 itemc = itemc + 1

@@ -105,32 +105,32 @@ Partial Public Class ePlay
 
     Private Sub GetComments()
         lstComments.Items.Clear()
-        Dim FMSz As String, FMSzi As Integer, i As Integer
+        Dim FriendComment As String, FriendRating As Integer, i As Integer
         If PlayaZD = True Then
             While i < PlayaFRNDS
                 Try
                     My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/playaz/" & dgvFriends.Item(5, i).Value & "/" & CurrTitle & ".cmt", Fldr & "cache\comment", "uploader@charts.example", "FTP_PASSWORD")
-                    FMSz = My.Computer.FileSystem.ReadAllText(Fldr & "cache\comment")
+                    FriendComment = My.Computer.FileSystem.ReadAllText(Fldr & "cache\comment")
                     Kill(Fldr & "cache\comment")
                 Catch ex As Exception
-                    FMSz = ""
+                    FriendComment = ""
                 End Try
 
                 Try
                     My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/playaz/" & dgvFriends.Item(5, i).Value & "/" & CurrTitle & ".rat", Fldr & "cache\rating", "uploader@charts.example", "FTP_PASSWORD")
-                    FMSzi = My.Computer.FileSystem.ReadAllText(Fldr & "cache\rating")
+                    FriendRating = My.Computer.FileSystem.ReadAllText(Fldr & "cache\rating")
                     Kill(Fldr & "cache\rating")
                 Catch ex As Exception
-                    FMSzi = 0
+                    FriendRating = 0
                 End Try
-                If Not FMSz = "" Or FMSzi > 0 Then lstComments.Items.Add(dgvFriends.Item(0, i).Value & "^" & dgvFriends.Item(2, i).Value & "^" & FMSz & "^" & FMSzi)
+                If Not FriendComment = "" Or FriendRating > 0 Then lstComments.Items.Add(dgvFriends.Item(0, i).Value & "^" & dgvFriends.Item(2, i).Value & "^" & FriendComment & "^" & FriendRating)
                 i += 1
             End While
         End If
     End Sub
 
     Private Sub GetReminders()
-        Dim bling As Date = Now
+        Dim TimeNow As Date = Now
         lstRemndrs.Items.Clear()
         Dim DaysOut As String, FormatedDate As Date, i As Integer
         If PlayaZE = True Then
@@ -149,7 +149,7 @@ Partial Public Class ePlay
                     End If
                 End If
 
-                If bling.AddDays(8) > FormatedDate Then
+                If TimeNow.AddDays(8) > FormatedDate Then
                     DaysOut = DateDiff(DateInterval.Day, My.Computer.Clock.LocalTime.Date, FormatedDate)
                     DaysOut += " days"
                     If DaysOut = "7 days" Then DaysOut = "1 week"
@@ -158,7 +158,7 @@ Partial Public Class ePlay
                     lstRemndrs.Items.Add(FormatedDate & "^" & DaysOut & "^" & dgvRemndrs.Item(3, i).Value)
                 End If
 
-                If bling.Date.AddDays(14) = FormatedDate Then
+                If TimeNow.Date.AddDays(14) = FormatedDate Then
                     DaysOut = "2 weeks"
                     lstRemndrs.Items.Add(FormatedDate & "^" & DaysOut & "^" & dgvRemndrs.Item(3, i).Value)
                 End If
@@ -228,10 +228,10 @@ Partial Public Class ePlay
         End Try
         If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then Kill(Fldr & "cache\" & CurrTitle)
 
-        Dim YearChange As String
-        YearChange = Now.Year & "-" & Now.Month
+        Dim MonthFolder As String
+        MonthFolder = Now.Year & "-" & Now.Month
         Try
-            My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/mcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
+            My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/mcharts/" & MonthFolder & "/" & CurrTitle.Replace("{colon}", ":"), Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
             holder = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & CurrTitle)
             holder += 1
             My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
@@ -240,7 +240,7 @@ Partial Public Class ePlay
         End Try
 
         Try
-            If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/mcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
+            If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/mcharts/" & MonthFolder & "/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
         Catch ex As Exception
             Kill(Fldr & "cache\" & CurrTitle)
         End Try
@@ -358,10 +358,10 @@ Partial Public Class ePlay
             If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then Kill(Fldr & "cache\" & CurrTitle)
 
 
-            Dim YearChange As String
-            YearChange = Now.Year & "-" & Now.Month
+            Dim MonthFolder As String
+            MonthFolder = Now.Year & "-" & Now.Month
             Try
-                My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/tcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
+                My.Computer.Network.DownloadFile("ftp://ftp.charts.example/ePlay/tcharts/" & MonthFolder & "/" & CurrTitle.Replace("{colon}", ":"), Fldr & "cache\" & CurrTitle, "uploader@charts.example", "FTP_PASSWORD")
                 holder = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & CurrTitle)
                 holder += 1
                 My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & CurrTitle, holder, False)
@@ -370,7 +370,7 @@ Partial Public Class ePlay
             End Try
 
             Try
-                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/tcharts/" & YearChange & "/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
+                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & CurrTitle) Then My.Computer.Network.UploadFile(Fldr & "cache\" & CurrTitle, "ftp://ftp.charts.example/ePlay/tcharts/" & MonthFolder & "/" & CurrTitle.Replace("{colon}", ":"), "uploader@charts.example", "FTP_PASSWORD")
             Catch ex As Exception
                 Kill(Fldr & "cache\" & CurrTitle)
             End Try

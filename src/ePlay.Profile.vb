@@ -75,15 +75,15 @@ Partial Public Class ePlay
             s1.WriteLine("  <table width=""100%"" border=""0"">")
             s1.WriteLine("    <tr>")
             s1.WriteLine("      <td width=""21%"" height=""187"" valign=""top""><p class=""style5"">" + HtmlText(PlayaSN) + "'s friends:</p>")
-            Dim FRND1 As Integer = 0
+            Dim FriendRow As Integer = 0
             ' With no friends, the placeholder links back to this same page.
             If PlayaFRNDS = 0 Then s1.WriteLine("        <p><a href=""index.html"" class=""style3"">None added yet</a></p>")
-            While FRND1 < PlayaFRNDS
+            While FriendRow < PlayaFRNDS
                 ' Each name in column 0 of dgvFriends becomes a link one level up, to the folder
                 ' that friend's pages are uploaded to by screen name. PlayaFRNDS must not exceed
                 ' the row count of dgvFriends.
-                s1.WriteLine("        <p><a href=""../" & HtmlText(dgvFriends.Item(0, FRND1).Value) & """ class=" & """style3""" & ">" & HtmlText(dgvFriends.Item(0, FRND1).Value) & "</a></p>")
-                FRND1 = FRND1 + 1
+                s1.WriteLine("        <p><a href=""../" & HtmlText(dgvFriends.Item(0, FriendRow).Value) & """ class=" & """style3""" & ">" & HtmlText(dgvFriends.Item(0, FriendRow).Value) & "</a></p>")
+                FriendRow = FriendRow + 1
             End While
             s1.WriteLine("      </td>")
             s1.WriteLine("      <td width=""79%"" valign=""top""><table width=""100%"" border=""2"">")
@@ -92,11 +92,11 @@ Partial Public Class ePlay
             s1.WriteLine("          <td width=""68%"" class=""style5"">" + HtmlText(PlayaSN) + "</td>")
             s1.WriteLine("        </tr>")
             s1.WriteLine("        <tr>")
-            Dim fdr12 As String = ""
+            Dim SexText As String = ""
             ' Any PlayaSX other than "M", including an empty one, is shown as a girl.
-            If PlayaSX = "M" Then fdr12 = "I'm a boy!" Else fdr12 = "I'm a girl!"
+            If PlayaSX = "M" Then SexText = "I'm a boy!" Else SexText = "I'm a girl!"
             s1.WriteLine("          <td class=""style3""><div align=""right"" class=""style10"">Sex:</div></td>")
-            s1.WriteLine("          <td class=""style3"">" + fdr12 + "</td>")
+            s1.WriteLine("          <td class=""style3"">" + SexText + "</td>")
             s1.WriteLine("        </tr>")
             s1.WriteLine("        <tr>")
             Dim DOB As Date = PlayaDB
@@ -120,61 +120,61 @@ Partial Public Class ePlay
             s1.WriteLine("          <td class=""style4"">" & years & "</td>")
             s1.WriteLine("        </tr>")
             s1.WriteLine("        <tr>")
-            Dim sss As String = ""
+            Dim StarSign As String = ""
             ' DOB now carries the current year, but only its month and day are read. Each month is
             ' split at one day so every date gets exactly one sign: 20 March gives Pisces and 21
             ' March gives Aries.
-            If DOB.Month = 3 And DOB.Day > 20 Then sss = "Aries"
-            If DOB.Month = 4 And DOB.Day < 20 Then sss = "Aries"
-            If DOB.Month = 4 And DOB.Day > 19 Then sss = "Taurus"
-            If DOB.Month = 5 And DOB.Day < 22 Then sss = "Taurus"
-            If DOB.Month = 5 And DOB.Day > 21 Then sss = "Gemini"
-            If DOB.Month = 6 And DOB.Day < 21 Then sss = "Gemini"
-            If DOB.Month = 6 And DOB.Day > 20 Then sss = "Cancer"
-            If DOB.Month = 7 And DOB.Day < 24 Then sss = "Cancer"
-            If DOB.Month = 7 And DOB.Day > 23 Then sss = "Leo"
-            If DOB.Month = 8 And DOB.Day < 24 Then sss = "Leo"
-            If DOB.Month = 8 And DOB.Day > 23 Then sss = "Virgo"
-            If DOB.Month = 9 And DOB.Day < 24 Then sss = "Virgo"
-            If DOB.Month = 9 And DOB.Day > 23 Then sss = "Libra"
-            If DOB.Month = 10 And DOB.Day < 24 Then sss = "Libra"
-            If DOB.Month = 10 And DOB.Day > 23 Then sss = "Scorpio"
-            If DOB.Month = 11 And DOB.Day < 23 Then sss = "Scorpio"
-            If DOB.Month = 11 And DOB.Day > 22 Then sss = "Saggitarius"
-            If DOB.Month = 12 And DOB.Day < 22 Then sss = "Saggitarius"
-            If DOB.Month = 12 And DOB.Day > 21 Then sss = "Capricorn"
-            If DOB.Month = 1 And DOB.Day < 21 Then sss = "Capricorn"
-            If DOB.Month = 1 And DOB.Day > 20 Then sss = "Aquarius"
-            If DOB.Month = 2 And DOB.Day < 20 Then sss = "Aquarius"
-            If DOB.Month = 2 And DOB.Day > 19 Then sss = "Pisces"
-            If DOB.Month = 3 And DOB.Day < 21 Then sss = "Pisces"
+            If DOB.Month = 3 And DOB.Day > 20 Then StarSign = "Aries"
+            If DOB.Month = 4 And DOB.Day < 20 Then StarSign = "Aries"
+            If DOB.Month = 4 And DOB.Day > 19 Then StarSign = "Taurus"
+            If DOB.Month = 5 And DOB.Day < 22 Then StarSign = "Taurus"
+            If DOB.Month = 5 And DOB.Day > 21 Then StarSign = "Gemini"
+            If DOB.Month = 6 And DOB.Day < 21 Then StarSign = "Gemini"
+            If DOB.Month = 6 And DOB.Day > 20 Then StarSign = "Cancer"
+            If DOB.Month = 7 And DOB.Day < 24 Then StarSign = "Cancer"
+            If DOB.Month = 7 And DOB.Day > 23 Then StarSign = "Leo"
+            If DOB.Month = 8 And DOB.Day < 24 Then StarSign = "Leo"
+            If DOB.Month = 8 And DOB.Day > 23 Then StarSign = "Virgo"
+            If DOB.Month = 9 And DOB.Day < 24 Then StarSign = "Virgo"
+            If DOB.Month = 9 And DOB.Day > 23 Then StarSign = "Libra"
+            If DOB.Month = 10 And DOB.Day < 24 Then StarSign = "Libra"
+            If DOB.Month = 10 And DOB.Day > 23 Then StarSign = "Scorpio"
+            If DOB.Month = 11 And DOB.Day < 23 Then StarSign = "Scorpio"
+            If DOB.Month = 11 And DOB.Day > 22 Then StarSign = "Saggitarius"
+            If DOB.Month = 12 And DOB.Day < 22 Then StarSign = "Saggitarius"
+            If DOB.Month = 12 And DOB.Day > 21 Then StarSign = "Capricorn"
+            If DOB.Month = 1 And DOB.Day < 21 Then StarSign = "Capricorn"
+            If DOB.Month = 1 And DOB.Day > 20 Then StarSign = "Aquarius"
+            If DOB.Month = 2 And DOB.Day < 20 Then StarSign = "Aquarius"
+            If DOB.Month = 2 And DOB.Day > 19 Then StarSign = "Pisces"
+            If DOB.Month = 3 And DOB.Day < 21 Then StarSign = "Pisces"
             s1.WriteLine("          <td class=""style3""><div align=""right"" class=""style10"">Star sign (Western):</div></td>")
-            s1.WriteLine("          <td class=""style3"">" + sss + "</td>")
+            s1.WriteLine("          <td class=""style3"">" + StarSign + "</td>")
             s1.WriteLine("        </tr>")
             s1.WriteLine("        <tr>")
-            Dim ss2 As String = Nothing
-            Dim ss3 As Integer = PlayaDB.Year
+            Dim EasternSign As String = Nothing
+            Dim SignYear As Integer = PlayaDB.Year
             ' Only the calendar year is used; month and day play no part. Stepping back 12 years
             ' at a time, up to 20 times, brings any birth year from 1912 to 2151 into the 1912 to
             ' 1923 table. For example, 1990 reaches 1918 after six steps and gives Horse. Outside
-            ' that range ss2 stays Nothing and the cell is written empty.
-            For Loopdy As Integer = 1 To 20
-                If ss3 = 1912 Then ss2 = "Rat"
-                If ss3 = 1913 Then ss2 = "Ox"
-                If ss3 = 1914 Then ss2 = "Tiger"
-                If ss3 = 1915 Then ss2 = "Rabbit"
-                If ss3 = 1916 Then ss2 = "Dragon"
-                If ss3 = 1917 Then ss2 = "Snake"
-                If ss3 = 1918 Then ss2 = "Horse"
-                If ss3 = 1919 Then ss2 = "Sheep"
-                If ss3 = 1920 Then ss2 = "Monkey"
-                If ss3 = 1921 Then ss2 = "Rooster"
-                If ss3 = 1922 Then ss2 = "Dog"
-                If ss3 = 1923 Then ss2 = "Boar"
-                ss3 = ss3 - 12
+            ' that range EasternSign stays Nothing and the cell is written empty.
+            For Cycle As Integer = 1 To 20
+                If SignYear = 1912 Then EasternSign = "Rat"
+                If SignYear = 1913 Then EasternSign = "Ox"
+                If SignYear = 1914 Then EasternSign = "Tiger"
+                If SignYear = 1915 Then EasternSign = "Rabbit"
+                If SignYear = 1916 Then EasternSign = "Dragon"
+                If SignYear = 1917 Then EasternSign = "Snake"
+                If SignYear = 1918 Then EasternSign = "Horse"
+                If SignYear = 1919 Then EasternSign = "Sheep"
+                If SignYear = 1920 Then EasternSign = "Monkey"
+                If SignYear = 1921 Then EasternSign = "Rooster"
+                If SignYear = 1922 Then EasternSign = "Dog"
+                If SignYear = 1923 Then EasternSign = "Boar"
+                SignYear = SignYear - 12
             Next
             s1.WriteLine("          <td class=""style3""><div align=""right"" class=""style10"">Star sign (Eastern):</div></td>")
-            s1.WriteLine("          <td class=""style3"">" + ss2 + "</td>")
+            s1.WriteLine("          <td class=""style3"">" + EasternSign + "</td>")
             s1.WriteLine("</tr>")
             s1.WriteLine("        <tr>")
             s1.WriteLine("          <td height=""31"" valign=""top"" class=""style3""><div align=""right"" class=""style10"">Country:</div></td>")
@@ -277,24 +277,24 @@ Partial Public Class ePlay
             ' lstTemp is a shared scratch list and must be empty here. Anything left in it would
             ' be sorted in with the titles and push some titles past the TotalMovs items that are
             ' written. TotalMovs must not exceed the row count of dgvMovs.
-            Dim MainPlaya1 As Integer = 0
-            While MainPlaya1 < TotalMovs
-                lstTemp.Items.Add(dgvMovs.Item(5, MainPlaya1).Value)
-                MainPlaya1 = MainPlaya1 + 1
+            Dim MovRow As Integer = 0
+            While MovRow < TotalMovs
+                lstTemp.Items.Add(dgvMovs.Item(5, MovRow).Value)
+                MovRow = MovRow + 1
             End While
-            MainPlaya1 = 0
+            MovRow = 0
             ' Setting Sorted after the items are added sorts them in place as text. It is not set
             ' back, so lstTemp keeps sorting what is added to it until something else changes it.
             lstTemp.Sorted = True
-            Dim Title3 As String
+            Dim MovTitle As String
             ' Unlike the TV show list, movie titles are not merged; each of the TotalMovs rows
             ' gets its own line.
-            While MainPlaya1 < TotalMovs
-                Title3 = lstTemp.Items.Item(MainPlaya1)
+            While MovRow < TotalMovs
+                MovTitle = lstTemp.Items.Item(MovRow)
                 ' Links starting ../../ reach the shared movie and show pages two levels above the
                 ' member folder, and ../ePlayaz.gif sits one level above it.
-                s3.WriteLine("        <p class=""style3""><a href=""../../movies/" + HtmlText(Title3) + ".html"">" + HtmlText(Title3) + "</a></p>")
-                MainPlaya1 = MainPlaya1 + 1
+                s3.WriteLine("        <p class=""style3""><a href=""../../movies/" + HtmlText(MovTitle) + ".html"">" + HtmlText(MovTitle) + "</a></p>")
+                MovRow = MovRow + 1
             End While
             ' Cleared so the next page starts with an empty scratch list.
             lstTemp.Items.Clear()
@@ -371,24 +371,24 @@ Partial Public Class ePlay
             s4.WriteLine("        <p><strong>" + HtmlText(PlayaSN) + "'s TV Shows:</strong></p>")
             ' Column 5 of dgvTV is copied for the first TotalShows rows, so TotalShows must not
             ' exceed the grid's row count.
-            Dim MainPlaya2 As Integer = 0
-            While MainPlaya2 < TotalShows
-                lstTemp.Items.Add(dgvTV.Item(5, MainPlaya2).Value)
-                MainPlaya2 = MainPlaya2 + 1
+            Dim ShowRow As Integer = 0
+            While ShowRow < TotalShows
+                lstTemp.Items.Add(dgvTV.Item(5, ShowRow).Value)
+                ShowRow = ShowRow + 1
             End While
-            MainPlaya2 = 0
+            ShowRow = 0
             lstTemp.Sorted = True
-            Dim Title1, Title2 As String
-            While MainPlaya2 < TotalShows
-                Title2 = Title1
-                Title1 = lstTemp.Items.Item(MainPlaya2)
+            Dim ShowTitle, PrevTitle As String
+            While ShowRow < TotalShows
+                PrevTitle = ShowTitle
+                ShowTitle = lstTemp.Items.Item(ShowRow)
                 ' Sorting has placed equal titles next to each other, so comparing with the
                 ' previous title writes each show once rather than once per row. For example, A,
                 ' A, B gives A and B.
-                If Title2 = Title1 Then GoTo SSC
-                s4.WriteLine("        <p class=""style3""><a href=""../../shows/" + HtmlText(Title1) + ".html"">" + HtmlText(Title1) + "</a></p>")
+                If PrevTitle = ShowTitle Then GoTo SSC
+                s4.WriteLine("        <p class=""style3""><a href=""../../shows/" + HtmlText(ShowTitle) + ".html"">" + HtmlText(ShowTitle) + "</a></p>")
 SSC:
-                MainPlaya2 = MainPlaya2 + 1
+                ShowRow = ShowRow + 1
             End While
             lstTemp.Items.Clear()
             s4.WriteLine("      </div></td>")
@@ -468,9 +468,9 @@ SSC:
             ' A private history replaces the whole list with a notice. Any PlayaSX other than "M"
             ' gives "her".
             If PlayaZG Then
-                Dim ZSX As String
-                If PlayaSX = "M" Then ZSX = "his" Else ZSX = "her"
-                s6.WriteLine(HtmlText(PlayaSN) + " has set " + ZSX + " watched history to private !")
+                Dim HisHer As String
+                If PlayaSX = "M" Then HisHer = "his" Else HisHer = "her"
+                s6.WriteLine(HtmlText(PlayaSN) + " has set " + HisHer + " watched history to private !")
             Else
                 s6.WriteLine("          <tr>")
                 s6.WriteLine("            <td width=""19%"" bgcolor=""#CCCCCC""><span class=""style13"">Date / time:</span></td>")
@@ -592,20 +592,20 @@ SSC:
             ' left in it.
             lblStatus.Text = "Updating profile: Charts"
             Application.DoEvents()
-            Dim NTemp As Integer = lstTemp.Items.Count - 1
-            Dim NTemp0 As String
-            Dim NTemp1, Chart_Num As Integer
+            Dim ChartItem As Integer = lstTemp.Items.Count - 1
+            Dim ChartName As String
+            Dim ChartCount, Chart_Num As Integer
             Chart_Num = 1
             ' Items are read from last to first, so the last item in lstTemp is ranked #1. Each
             ' item is "count:name". The count is converted to Integer, and a count that is not a
             ' whole number throws here, outside any Try. A name containing a colon is cut at its
             ' first colon.
-            While NTemp > -1
-                NTemp0 = lstTemp.Items.Item(NTemp)
-                NTemp1 = NTemp0.Split(":")(0)
-                NTemp0 = NTemp0.Split(":")(1)
-                s8.WriteLine("        <p class=""style3""><a href=""../../shows/" & HtmlText(NTemp0) & ".html"">#" & Chart_Num & ": " & HtmlText(NTemp0) & " (" & NTemp1 & ")</a></p>")
-                NTemp = NTemp - 1
+            While ChartItem > -1
+                ChartName = lstTemp.Items.Item(ChartItem)
+                ChartCount = ChartName.Split(":")(0)
+                ChartName = ChartName.Split(":")(1)
+                s8.WriteLine("        <p class=""style3""><a href=""../../shows/" & HtmlText(ChartName) & ".html"">#" & Chart_Num & ": " & HtmlText(ChartName) & " (" & ChartCount & ")</a></p>")
+                ChartItem = ChartItem - 1
                 Chart_Num = Chart_Num + 1
             End While
             s8.WriteLine("<br><br>")
@@ -617,14 +617,14 @@ SSC:
             AnalyseHist()
             lblStatus.Text = "Updating profile: Charts"
             Application.DoEvents()
-            NTemp = lstTemp.Items.Count - 1
+            ChartItem = lstTemp.Items.Count - 1
             Chart_Num = 1
-            While NTemp > -1
-                NTemp0 = lstTemp.Items.Item(NTemp)
-                NTemp1 = NTemp0.Split(":")(0)
-                NTemp0 = NTemp0.Split(":")(1)
-                s8.WriteLine("        <p class=""style3"">#" & Chart_Num & ": " & HtmlText(NTemp0) & " (" & NTemp1 & ")</p>")
-                NTemp = NTemp - 1
+            While ChartItem > -1
+                ChartName = lstTemp.Items.Item(ChartItem)
+                ChartCount = ChartName.Split(":")(0)
+                ChartName = ChartName.Split(":")(1)
+                s8.WriteLine("        <p class=""style3"">#" & Chart_Num & ": " & HtmlText(ChartName) & " (" & ChartCount & ")</p>")
+                ChartItem = ChartItem - 1
                 Chart_Num = Chart_Num + 1
             End While
             s8.WriteLine("<br><br>")
@@ -634,17 +634,17 @@ SSC:
             AnalyseHist()
             lblStatus.Text = "Updating profile: Charts"
             Application.DoEvents()
-            NTemp = lstTemp.Items.Count - 1
+            ChartItem = lstTemp.Items.Count - 1
             Chart_Num = 1
-            While NTemp > -1
-                NTemp0 = lstTemp.Items.Item(NTemp)
-                NTemp1 = NTemp0.Split(":")(0)
+            While ChartItem > -1
+                ChartName = lstTemp.Items.Item(ChartItem)
+                ChartCount = ChartName.Split(":")(0)
                 ' Type entries carry a colon of their own, so parts 1 and 2 are joined back
                 ' together. Every entry here needs at least two colons or index 2 throws; anything
                 ' after a third colon is dropped.
-                NTemp0 = NTemp0.Split(":")(1) + ":" + NTemp0.Split(":")(2)
-                s8.WriteLine("        <p class=""style3"">#" & Chart_Num & ": " & HtmlText(NTemp0) & " (" & NTemp1 & ")</p>")
-                NTemp = NTemp - 1
+                ChartName = ChartName.Split(":")(1) + ":" + ChartName.Split(":")(2)
+                s8.WriteLine("        <p class=""style3"">#" & Chart_Num & ": " & HtmlText(ChartName) & " (" & ChartCount & ")</p>")
+                ChartItem = ChartItem - 1
                 Chart_Num = Chart_Num + 1
             End While
             s8.WriteLine("<br><br>")

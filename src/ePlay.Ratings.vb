@@ -24,14 +24,14 @@ Partial Public Class ePlay
             Dim Comments As String
             Dim gRate As String
             Dim lRate As String
-            Dim Dum As String
+            Dim WatchType As String
             Dim SID As String
             'save array to history
             While intS < dgvHistory.Rows.Count
                 Dte = dgvHistory.Item(0, intS).Value
                 Play = dgvHistory.Item(1, intS).Value
                 Epi = dgvHistory.Item(2, intS).Value
-                Dum = dgvHistory.Item(3, intS).Value
+                WatchType = dgvHistory.Item(3, intS).Value
                 StRating = dgvHistory.Item(5, intS).Value
                 Rating = 0
                 If StRating = "★" Then Rating = 1
@@ -46,7 +46,7 @@ Partial Public Class ePlay
                 If gRate = "" Then
                     Dim boolExists As Boolean = False
                     Dim intT As Integer = 0
-                    Dim boolL As Boolean = False
+                    Dim Listed As Boolean = False
 
                     'do an NLST on the ratings folder
 
@@ -81,22 +81,22 @@ Partial Public Class ePlay
                             End If
                             intT = intT + 1
                         End While
-                        boolL = True
+                        Listed = True
                     Catch ex As Exception
-                        boolL = False
+                        Listed = False
                     End Try
                     lstTemp.Items.Clear()
-                    If boolL = True Then
+                    If Listed = True Then
                         If boolExists = True And Rating > 0 Then
                             'get cached value from server
                             Try
                                 My.Computer.Network.DownloadFile("ftp://ftp.ratings-host.example/ePlay/ratings/" & Play & ".rat", Fldr & "cache\rate", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                                Dim B As StreamReader = File.OpenText(Fldr & "cache\rate")
-                                Do While B.Peek > -1
-                                    Dim gVRates As String = B.ReadLine()
+                                Dim RateReader As StreamReader = File.OpenText(Fldr & "cache\rate")
+                                Do While RateReader.Peek > -1
+                                    Dim gVRates As String = RateReader.ReadLine()
                                     lstTemp.Items.Add(gVRates)
                                 Loop
-                                B.Close()
+                                RateReader.Close()
                                 lstTemp.Items.Add(Rating)
                                 Kill(Fldr & "cache\rate")
                                 Dim swRate As StreamWriter = File.CreateText(Fldr & "cache\rate")
@@ -125,7 +125,7 @@ Partial Public Class ePlay
                     End If
                 End If
                 lstTemp.Items.Clear()
-                swHistory.WriteLine(Dte & "^" & Play & "^" & Epi & "^" & Dum & "^" & Rating & "^" & Comments & "^" & SID & "^" & gRate)
+                swHistory.WriteLine(Dte & "^" & Play & "^" & Epi & "^" & WatchType & "^" & Rating & "^" & Comments & "^" & SID & "^" & gRate)
                 If Comments <> "" Then
                     My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & Play.Replace(":", "{colon}") & ".cmt", Comments, False)
                     Try
@@ -166,14 +166,14 @@ Partial Public Class ePlay
             Dim Comments As String
             Dim gRate As String
             Dim lRate As String
-            Dim Dum As String
+            Dim WatchType As String
             Dim SID As String
             'save array to history
             While intS < dgvHistory.Rows.Count
                 Dte = dgvHistory.Item(0, intS).Value
                 Play = dgvHistory.Item(1, intS).Value
                 Epi = dgvHistory.Item(2, intS).Value
-                Dum = dgvHistory.Item(3, intS).Value
+                WatchType = dgvHistory.Item(3, intS).Value
                 StRating = dgvHistory.Item(5, intS).Value
                 Rating = 0
                 If StRating = "★" Then Rating = 1
@@ -188,7 +188,7 @@ Partial Public Class ePlay
                 If gRate = "" Then
                     Dim boolExists As Boolean = False
                     Dim intT As Integer = 0
-                    Dim boolL As Boolean = False
+                    Dim Listed As Boolean = False
 
                     'do an NLST on the ratings folder
 
@@ -223,22 +223,22 @@ Partial Public Class ePlay
                             End If
                             intT = intT + 1
                         End While
-                        boolL = True
+                        Listed = True
                     Catch ex As Exception
-                        boolL = False
+                        Listed = False
                     End Try
                     lstTemp.Items.Clear()
-                    If boolL = True Then
+                    If Listed = True Then
                         If boolExists = True And Rating > 0 Then
                             'get cached value from server
                             Try
                                 My.Computer.Network.DownloadFile("ftp://ftp.ratings-host.example/ePlay/ratings/" & Play & ".rat", Fldr & "cache\rate", "YOUR_FTP_USER", "YOUR_FTP_PASSWORD")
-                                Dim B As StreamReader = File.OpenText(Fldr & "cache\rate")
-                                Do While B.Peek > -1
-                                    Dim gVRates As String = B.ReadLine()
+                                Dim RateReader As StreamReader = File.OpenText(Fldr & "cache\rate")
+                                Do While RateReader.Peek > -1
+                                    Dim gVRates As String = RateReader.ReadLine()
                                     lstTemp.Items.Add(gVRates)
                                 Loop
-                                B.Close()
+                                RateReader.Close()
                                 lstTemp.Items.Add(Rating)
                                 Kill(Fldr & "cache\rate")
                                 Dim swRate As StreamWriter = File.CreateText(Fldr & "cache\rate")
@@ -267,7 +267,7 @@ Partial Public Class ePlay
                     End If
                 End If
                 lstTemp.Items.Clear()
-                swHistory.WriteLine(Dte & "^" & Play & "^" & Epi & "^" & Dum & "^" & Rating & "^" & Comments & "^" & SID & "^" & gRate)
+                swHistory.WriteLine(Dte & "^" & Play & "^" & Epi & "^" & WatchType & "^" & Rating & "^" & Comments & "^" & SID & "^" & gRate)
                 prgStatus.Value = intS
                 Application.DoEvents()
                 intS = intS + 1

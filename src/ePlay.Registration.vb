@@ -230,10 +230,10 @@ Partial Public Class ePlay
                 Kill(Fldr & "cache\names.txt")
                 lstRandom.Items.Add(stNME)
                 Dim sw1 As StreamWriter = File.CreateText(Fldr & "cache\names.txt")
-                Dim xfx As Integer = 0
-                Do While xfx < lstRandom.Items.Count
-                    sw1.WriteLine(lstRandom.Items.Item(xfx))
-                    xfx = xfx + 1
+                Dim NameNo As Integer = 0
+                Do While NameNo < lstRandom.Items.Count
+                    sw1.WriteLine(lstRandom.Items.Item(NameNo))
+                    NameNo = NameNo + 1
                 Loop
                 sw1.Close()
                 Try

@@ -12,14 +12,14 @@ Partial Public Class ePlay
     ''' </summary>
     Private Sub PlayaChart()
         If PlayaOL = True Then
-            Dim fldrr As String
+            Dim MonthFolder As String
             ' The month is not zero-padded, so March gives a folder ending in "-3", not "-03".
-            fldrr = Now.Year & "-" & (Now.Month)
+            MonthFolder = Now.Year & "-" & (Now.Month)
             ' A local file left by an earlier run would stop the download below.
             If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) = True Then Kill(Fldr & "cache\" & PlayaSN)
             Try
                 ' The local file is named after the screen name in the cache folder.
-                My.Computer.Network.DownloadFile("ftp://ftp.mediacharts.example/ePlay/ucharts/" & fldrr & "/" & PlayaSN, Fldr & "cache\" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
+                My.Computer.Network.DownloadFile("ftp://ftp.mediacharts.example/ePlay/ucharts/" & MonthFolder & "/" & PlayaSN, Fldr & "cache\" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
                 Dim OriginalCount As Integer
                 ' If the remote file is missing or its text is not a whole number, the Catch runs
                 ' and the count restarts at 1; after any other failure nothing is uploaded.
@@ -30,7 +30,7 @@ Partial Public Class ePlay
                 RestartCount(ex, Fldr & "cache\" & PlayaSN)
             End Try
             Try
-                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) Then My.Computer.Network.UploadFile(Fldr & "cache\" & PlayaSN, "ftp://ftp.mediacharts.example/ePlay/ucharts/" & fldrr & "/" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
+                If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) Then My.Computer.Network.UploadFile(Fldr & "cache\" & PlayaSN, "ftp://ftp.mediacharts.example/ePlay/ucharts/" & MonthFolder & "/" & PlayaSN, "upload@mediacharts.example", "FTP_PASSWORD")
             Catch ex As Exception
                 Kill(Fldr & "cache\" & PlayaSN)
             End Try

@@ -83,8 +83,8 @@ Partial Public Class ePlay
             Dim epi As String
             Dim SF As String
             Dim creator As String
-            Dim ma As Boolean = True
-            While ma = True And h < lstEps.Items.Count
+            Dim SameShow As Boolean = True
+            While SameShow = True And h < lstEps.Items.Count
                 epi = lstEps.Items(h)
                 Dim Show2 = epi.Split("-")(0)
                 Dim EpTitle As String = dgvCentT.Item(1, h).Value
@@ -136,10 +136,10 @@ Partial Public Class ePlay
                 Show2 = epi.Split("-")(0)
 
                 If SF <> Show2 Then
-                    ma = False
+                    SameShow = False
                 End If
                 If h > lstEps.Items.Count Then
-                    ma = False
+                    SameShow = False
                 End If
             End While
             Newfile2.WriteLine("  </div>")
@@ -154,12 +154,12 @@ Partial Public Class ePlay
             My.Computer.FileSystem.WriteAllText(Fldr & "cache\dbshows.txt", TVshow & "|" & creator & "|" & """http://www.eplayaz.example/shows/" & TVshow & ".html""" & vbCr, True, System.Text.Encoding.ASCII)
 
             Try
-                Dim ftpeplShowNm As String = Show
-                ftpeplShowNm = ftpeplShowNm.Replace("{colon}", ":")
-                ftpeplShowNm = ftpeplShowNm.Replace("{question}", "?")
-                My.Computer.Network.UploadFile(ShowPath, "ftp://ftp.bravevik.example/quaratec/ePlay/shows/" & ftpeplShowNm, "ftpweb@bravevik.example", "YOUR_FTP_PASSWORD")
-            Catch xx As Exception
-                MsgBox(xx.ToString)
+                Dim UploadName As String = Show
+                UploadName = UploadName.Replace("{colon}", ":")
+                UploadName = UploadName.Replace("{question}", "?")
+                My.Computer.Network.UploadFile(ShowPath, "ftp://ftp.bravevik.example/quaratec/ePlay/shows/" & UploadName, "ftpweb@bravevik.example", "YOUR_FTP_PASSWORD")
+            Catch ex As Exception
+                MsgBox(ex.ToString)
             End Try
 
             q = q + 1
@@ -355,8 +355,8 @@ Partial Public Class ePlay
             c = 0
             Try
                 My.Computer.Network.UploadFile(Fldr & "cache\" & FileNm, "ftp://ftp.bravevik.example/quaratec/ePlay/shows/" & FileNm, "ftpweb@bravevik.example", "YOUR_FTP_PASSWORD")
-            Catch xx As Exception
-                MsgBox(xx.ToString)
+            Catch ex As Exception
+                MsgBox(ex.ToString)
             End Try
             q = q + 1
         End While
@@ -423,12 +423,12 @@ Partial Public Class ePlay
 
         If buttonClick.ColumnIndex = 4 Then
             dgvHistory.Item(10, buttonClick.RowIndex).Value = "X"
-            Dim mslb As String = dgvHistory.Item(5, buttonClick.RowIndex).Value
-            If mslb = "★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = ""
-            If mslb = "★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★"
-            If mslb = "★★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★"
-            If mslb = "★★★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★★"
-            If mslb = "★★★★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★★★"
+            Dim Stars As String = dgvHistory.Item(5, buttonClick.RowIndex).Value
+            If Stars = "★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = ""
+            If Stars = "★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★"
+            If Stars = "★★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★"
+            If Stars = "★★★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★★"
+            If Stars = "★★★★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★★★"
             Dim z As Integer = 0
             While z < dgvHistory.Rows.Count
                 If dgvHistory.Item(1, z).Value = dgvHistory.Item(1, buttonClick.RowIndex).Value Then
@@ -439,12 +439,12 @@ Partial Public Class ePlay
         End If
         If buttonClick.ColumnIndex = 6 Then
             dgvHistory.Item(10, buttonClick.RowIndex).Value = "X"
-            Dim mslb As String = dgvHistory.Item(5, buttonClick.RowIndex).Value
-            If mslb = "" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★"
-            If mslb = "★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★"
-            If mslb = "★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★★"
-            If mslb = "★★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★★★"
-            If mslb = "★★★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★★★★"
+            Dim Stars As String = dgvHistory.Item(5, buttonClick.RowIndex).Value
+            If Stars = "" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★"
+            If Stars = "★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★"
+            If Stars = "★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★★"
+            If Stars = "★★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★★★"
+            If Stars = "★★★★" Then dgvHistory.Item(5, buttonClick.RowIndex).Value = "★★★★★"
             Dim v As Integer = 0
             While v < dgvHistory.Rows.Count
                 If dgvHistory.Item(1, v).Value = dgvHistory.Item(1, buttonClick.RowIndex).Value Then

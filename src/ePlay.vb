@@ -480,7 +480,7 @@ Partial Public Class ePlay
     Private FreeEd As Boolean
     Private BBFC As String
     Private [Await] As Boolean
-    Private TempCast As String
+    Private FriendEM As String
     Private subPass As Boolean
     'MOVIES
     Private mPaths As Integer
