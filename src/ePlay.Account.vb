@@ -306,8 +306,7 @@ Partial Public Class ePlay
     End Sub
     Private Sub AddTVShowsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTVShowsToolStripMenuItem.Click
         Dim tvfile As String
-        Dim ChosenTvPath As Integer = FolderBrowserDialog1.ShowDialog
-        If ChosenTvPath = 1 Then
+        If FolderBrowserDialog1.ShowDialog = DialogResult.OK Then
             tabs.SelectTab(tabTV)
             Dim tPath As String = FolderBrowserDialog1.SelectedPath
             TVPath(tPaths) = tPath

@@ -100,7 +100,7 @@ Partial Public Class ePlay
         Dim Answer As Integer
         If buttonClick.ColumnIndex = 4 Then ' REMOVE
             Answer = MsgBox("OUCH! - This will remove " & dgvFriends(0, buttonClick.RowIndex).Value & " as a friend!" & vbCr & "Are you sure you want to do that?", MsgBoxStyle.YesNo, "ePlay™: ePlayaz")
-            If Answer = 7 Then Exit Sub
+            If Answer = MsgBoxResult.No Then Exit Sub
             lblStatus.Text = "Respectfully removing: " & dgvFriends(1, buttonClick.RowIndex).Value
             Application.DoEvents()
 
@@ -119,7 +119,7 @@ Partial Public Class ePlay
             '3RD ASK IF THEY WANT TO BE REMOVE
             Answer = MsgBox(dgvFriends(0, buttonClick.RowIndex).Value & " was removed from your friends!" & vbCr & "Do you want to be removed from their profile too?" & vbCr & vbCr & "Note: If you answer yes, an e-mail will be sent too!", MsgBoxStyle.YesNo, "ePlay™: ePlayaz")
             '2ND IF YES REMOVE FRIEND
-            If Answer <> 7 Then
+            If Answer <> MsgBoxResult.No Then
                 Dim requestD As System.Net.FtpWebRequest = DirectCast(Net.WebRequest.Create("ftp://ftp.files-host.example/ePlay/playaz/" & FND & "/friends/" & PlayaEM & "^C"), System.Net.FtpWebRequest)
                 requestD.Method = Net.WebRequestMethods.Ftp.DeleteFile
 
@@ -232,10 +232,10 @@ Partial Public Class ePlay
         Dim Answer As Integer
         Answer = MsgBox("You are about to remove " & dgvRemndrs(2, buttonClick.RowIndex).Value & " reminder!" & vbCr & "Are you sure you want to do that?", MsgBoxStyle.YesNo, "ePlay™: Reminders")
 
-        If Answer = 7 Then Exit Sub
+        If Answer = MsgBoxResult.No Then Exit Sub
 
         If dgvRemndrs(2, buttonClick.RowIndex).Value.ToString.StartsWith("SYS") Then
-            MsgBox("You can not delete system reminders!" & Chr(13) & "De-activate them in your ePlayaz settings!", MsgBoxStyle.Critical)
+            MsgBox("You can not delete system reminders!" & vbCr & "De-activate them in your ePlayaz settings!", MsgBoxStyle.Critical)
             Exit Sub
         End If
 

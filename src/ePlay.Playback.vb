@@ -281,7 +281,7 @@ Partial Public Class ePlay
             dgvHistory.Item(2, dgvHistory.Rows.Count - 1).Value = dgvMovs.Item(6, buttonClick.RowIndex).Value
             dgvHistory.Item(3, dgvHistory.Rows.Count - 1).Value = "Movie: User"
             dgvHistory.Sort(Column29, System.ComponentModel.ListSortDirection.Descending)
-            My.Computer.FileSystem.WriteAllText(Fldr & "History.log", Now & "^" & CurrTitle & "^" & dgvMovs.Item(6, buttonClick.RowIndex).Value & "^" & "Movie: User" & "^^^^" & Chr(13), True)
+            My.Computer.FileSystem.WriteAllText(Fldr & "History.log", Now & "^" & CurrTitle & "^" & dgvMovs.Item(6, buttonClick.RowIndex).Value & "^" & "Movie: User" & "^^^^" & vbCr, True)
             WatchCount += 1
 
             PlayMovie()

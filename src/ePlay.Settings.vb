@@ -305,8 +305,7 @@ Partial Public Class ePlay
     End Sub
 #Region "Add Movies"
     Private Sub AddMoviesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddMoviesToolStripMenuItem.Click
-        Dim result As Integer = FolderBrowserDialog1.ShowDialog()
-        If result = DialogResult.OK Then
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
             tabs.SelectTab(tabMovs)
             Dim NewPath As String = FolderBrowserDialog1.SelectedPath
             MovPath(mPaths) = NewPath
