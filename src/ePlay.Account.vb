@@ -9,7 +9,6 @@ Partial Public Class ePlay
     Dim PlayaChEm As String : Dim PlayaChPw As String
 
     Private Sub btnLogB_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLogB.Click
-        Dim Pset As String
         Dim AckBack As Boolean = False
         If Not txtLog1B.Text = "" Then
             If My.Computer.FileSystem.FileExists(Fldr & txtLog1B.Text) Then Kill(Fldr & txtLog1B.Text)
@@ -24,8 +23,7 @@ Partial Public Class ePlay
                 AckBack = True
             End Try
             If AckBack = False Then
-                Pset = My.Computer.FileSystem.ReadAllText(Fldr & txtLog1B.Text)
-                DND = Pset
+                DND = My.Computer.FileSystem.ReadAllText(Fldr & txtLog1B.Text)
                 Decrypt_settings()
                 If CDate(DND.Split("¬")(4)) = CDate(dtpLog.Text) Then
                     lblStatus.Text = "E-mailing your password..."
@@ -305,7 +303,6 @@ Partial Public Class ePlay
         End If
     End Sub
     Private Sub AddTVShowsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTVShowsToolStripMenuItem.Click
-        Dim tvfile As String
         If FolderBrowserDialog1.ShowDialog = DialogResult.OK Then
             tabs.SelectTab(tabTV)
             Dim tPath As String = FolderBrowserDialog1.SelectedPath
@@ -324,7 +321,6 @@ Partial Public Class ePlay
             TVEditMode()
             tabs.SelectTab(tabTV)
             cntr = 0 : While cntr < TotalShows
-                tvfile = dgvTV.Item(1, cntr).Value
                 SaveTVNum = cntr
                 SaveShow()
                 cntr += 1

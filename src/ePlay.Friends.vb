@@ -7,7 +7,7 @@ Partial Public Class ePlay
             lblStatus.Text = "Adding friend: " & dgvPendFrnd(0, buttonClick.RowIndex).Value
             Application.DoEvents()
 
-            Dim FND, CNT As String
+            Dim FND As String
 
             FND = dgvPendFrnd(1, buttonClick.RowIndex).Value
 
@@ -28,8 +28,7 @@ Partial Public Class ePlay
 
             My.Computer.Network.DownloadFile("ftp://ftp.files-host.example/ePlay/playaz/" & FND & "/reg.dat", Fldr & "cache\friend.dat", "upload@files-host.example", "<ftp-password>")
 
-            CNT = My.Computer.FileSystem.ReadAllText(Fldr & "cache\friend.dat")
-            DND = CNT
+            DND = My.Computer.FileSystem.ReadAllText(Fldr & "cache\friend.dat")
             Decrypt_settings()
 
 
@@ -145,14 +144,11 @@ Partial Public Class ePlay
 
     End Sub
     Private Sub AddFriend()
-        Dim CNT As String
         Dim DOB As Date
         Try
             My.Computer.Network.DownloadFile("ftp://ftp.files-host.example/ePlay/playaz/" & FriendEM & "/reg.dat", Fldr & "cache\friend.dat", "upload@files-host.example", "<ftp-password>")
 
-            CNT = My.Computer.FileSystem.ReadAllText(Fldr & "cache\friend.dat")
-
-            DND = CNT
+            DND = My.Computer.FileSystem.ReadAllText(Fldr & "cache\friend.dat")
             Decrypt_settings()
 
 
@@ -260,8 +256,7 @@ Partial Public Class ePlay
 
     End Sub
     Private Sub dtpRem_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dtpRem.ValueChanged
-        Dim LowerValue As Date = dtpRem.Text
-        calRem.SetDate(LowerValue)
+        calRem.SetDate(dtpRem.Text)
 
     End Sub
     Private Sub calRem_DateChanged(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DateRangeEventArgs) Handles calRem.DateChanged

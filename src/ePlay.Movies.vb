@@ -122,14 +122,11 @@ Partial Public Class ePlay
                             ' The player opens the file asynchronously. DoEvents lets it progress
                             ' while this polls every 100 ms until it leaves the opening state.
                             Do While wmp.openState = WMPLib.WMPOpenState.wmposOpeningUnknownURL
-                                Dim MovLen = wmp.Ctlcontrols.currentItem.durationString
                                 Threading.Thread.Sleep(100)
                                 Application.DoEvents()
                             Loop
-                            Dim MovLen1 As String = wmp.Ctlcontrols.currentItem.durationString
-                            dgvMovs.Item(7, mCtrlNo + TotalInFolder).Value = MovLen1
-                            Dim MovImg As String = wmp.Ctlcontrols.currentItem.imageSourceWidth & " x " & wmp.Ctlcontrols.currentItem.imageSourceHeight
-                            dgvMovs.Item(4, mCtrlNo + TotalInFolder).Value = MovImg
+                            dgvMovs.Item(7, mCtrlNo + TotalInFolder).Value = wmp.Ctlcontrols.currentItem.durationString
+                            dgvMovs.Item(4, mCtrlNo + TotalInFolder).Value = wmp.Ctlcontrols.currentItem.imageSourceWidth & " x " & wmp.Ctlcontrols.currentItem.imageSourceHeight
                             wmp.Ctlcontrols.stop()
                             ' "X" in column 18 marks the row for upload in btnMovSave_Click when
                             ' AutUp is on.
@@ -140,14 +137,11 @@ Partial Public Class ePlay
                         ' player probe above threw. The probe is repeated here.
                         wmp.URL = seMovie
                         Do While wmp.openState = WMPLib.WMPOpenState.wmposOpeningUnknownURL
-                            Dim MovLen = wmp.Ctlcontrols.currentItem.durationString
                             Threading.Thread.Sleep(100)
                             Application.DoEvents()
                         Loop
-                        Dim MovLen1 As String = wmp.Ctlcontrols.currentItem.durationString
-                        dgvMovs.Item(7, mCtrlNo + TotalInFolder).Value = MovLen1
-                        Dim MovImg As String = wmp.Ctlcontrols.currentItem.imageSourceWidth & " x " & wmp.Ctlcontrols.currentItem.imageSourceHeight
-                        dgvMovs.Item(4, mCtrlNo + TotalInFolder).Value = MovImg
+                        dgvMovs.Item(7, mCtrlNo + TotalInFolder).Value = wmp.Ctlcontrols.currentItem.durationString
+                        dgvMovs.Item(4, mCtrlNo + TotalInFolder).Value = wmp.Ctlcontrols.currentItem.imageSourceWidth & " x " & wmp.Ctlcontrols.currentItem.imageSourceHeight
                         dgvMovs.Item(18, mCtrlNo + TotalInFolder).Value = "X" 'File does not exist on FTP, mark as needing upload...
                         wmp.Ctlcontrols.stop()
                         'Check for conectivity...
@@ -218,8 +212,7 @@ Partial Public Class ePlay
                 lenout = lenout.Split(".")(0) & " Mb"
                 dgvMovs.Item(2, mCtrlNo + TotalInFolder).Value = lenout
                 ' Column 3 shows the creation time, not the last write time.
-                Dim tmeModify As DateTime = mFileInfo.CreationTime
-                dgvMovs.Item(3, mCtrlNo + TotalInFolder).Value = tmeModify
+                dgvMovs.Item(3, mCtrlNo + TotalInFolder).Value = mFileInfo.CreationTime
                 mCtrlNo += 1
                 lstmFiles.Items.RemoveAt(0)
                 prgStatus.Value += 1

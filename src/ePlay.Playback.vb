@@ -255,12 +255,11 @@ Partial Public Class ePlay
     End Sub
 
     Private Sub ClickPlayMovie(ByVal buttonClick As System.Windows.Forms.DataGridViewCellEventArgs)
-        Dim SaveAs As String, holder2 As Integer
+        Dim SaveAs As String
         If buttonClick.ColumnIndex = 16 Then
             SingleFile = dgvMovs.Item(0, buttonClick.RowIndex).Value
             CurrTitle = dgvMovs.Item(5, buttonClick.RowIndex).Value
-            Dim FormatedDate As Date = Now
-            dgvMovs.Item(17, buttonClick.RowIndex).Value = FormatedDate
+            dgvMovs.Item(17, buttonClick.RowIndex).Value = Now
             GetCMBcolorM()
             dgvMovs.Item(5, buttonClick.RowIndex).Style.ForeColor = SelColr
             SaveAs = mkcWatchColM.SelectedColor.ToString
@@ -271,9 +270,8 @@ Partial Public Class ePlay
             SaveAs = SingleFile & ".ePlay"
             SaveAs = SaveAs.Replace(CStr(dgvMovs.Item(1, buttonClick.RowIndex).Value), "")
 
-            holder2 = buttonClick.RowIndex
-            ProcessPath = dgvMovs.Item(1, holder2).Value
-            SaveMovNum = holder2
+            ProcessPath = dgvMovs.Item(1, buttonClick.RowIndex).Value
+            SaveMovNum = buttonClick.RowIndex
             SaveMovie()
 
             dgvHistory.Rows.Add(Now)

@@ -71,8 +71,7 @@ Partial Public Class ePlay
                     End If
                     SRCHfnd = SRCHfnd + 1
                 Loop
-                Dim DateN As Date = Now
-                dgvTV.Item(17, TVthisnum).Value = DateN
+                dgvTV.Item(17, TVthisnum).Value = Now
                 Dim TVthisShow As String = SingleFile & ".ePlay"
                 TVthisShow = TVthisShow.Replace(dgvTV.Item(1, TVthisnum).Value, "")
                 ProcessPath = dgvTV.Item(1, TVthisnum).Value

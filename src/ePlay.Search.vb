@@ -14,7 +14,7 @@ Partial Public Class ePlay
         If PlayaOL = True Then
             Dim MonthFolder As String
             ' The month is not zero-padded, so March gives a folder ending in "-3", not "-03".
-            MonthFolder = Now.Year & "-" & (Now.Month)
+            MonthFolder = Now.Year & "-" & Now.Month
             ' A local file left by an earlier run would stop the download below.
             If My.Computer.FileSystem.FileExists(Fldr & "cache\" & PlayaSN) = True Then Kill(Fldr & "cache\" & PlayaSN)
             Try
@@ -25,7 +25,7 @@ Partial Public Class ePlay
                 ' and the count restarts at 1; after any other failure nothing is uploaded.
                 OriginalCount = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & PlayaSN)
                 OriginalCount = OriginalCount + 1
-                My.Computer.FileSystem.WriteAllText((Fldr & "cache\" & PlayaSN), OriginalCount, False)
+                My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & PlayaSN, OriginalCount, False)
             Catch ex As Exception
                 RestartCount(ex, Fldr & "cache\" & PlayaSN)
             End Try
@@ -47,7 +47,7 @@ Partial Public Class ePlay
                 Dim OriginalCount As Integer
                 OriginalCount = My.Computer.FileSystem.ReadAllText(Fldr & "cache\" & PlayaSN)
                 OriginalCount = OriginalCount + 1
-                My.Computer.FileSystem.WriteAllText((Fldr & "cache\" & PlayaSN), OriginalCount, False)
+                My.Computer.FileSystem.WriteAllText(Fldr & "cache\" & PlayaSN, OriginalCount, False)
             Catch ex As Exception
                 RestartCount(ex, Fldr & "cache\" & PlayaSN)
             End Try
@@ -98,8 +98,6 @@ Partial Public Class ePlay
             indColor = "color." & indColor.Split("[")(1)
             indColor = indColor.Replace("]", "")
             dgvTV(19, buttonClick.RowIndex).Value = indColor
-            Dim eFile As String
-            eFile = ProcessPath & "\" & SingleFile & ".ePlay"
 
             SaveTVNum = buttonClick.RowIndex
             SaveShow()
@@ -121,7 +119,7 @@ Partial Public Class ePlay
             Try
                 ' Writes one "^"-separated entry per play, ended by a carriage return only. A
                 ' failed write is ignored so the episode still plays.
-                My.Computer.FileSystem.WriteAllText((Fldr & "History.log"), (Now & "^" & CurrTitle & " - " & EphInd & "^" & dgvTV.Item(8, buttonClick.RowIndex).Value & "^" & "TV Show: User" & "^^^" & CurrTitle & "^" + vbCr), True)
+                My.Computer.FileSystem.WriteAllText(Fldr & "History.log", Now & "^" & CurrTitle & " - " & EphInd & "^" & dgvTV.Item(8, buttonClick.RowIndex).Value & "^" & "TV Show: User" & "^^^" & CurrTitle & "^" + vbCr, True)
             Catch ex As Exception
 
             End Try
@@ -197,10 +195,10 @@ Partial Public Class ePlay
                 lstTemp.Items.Add(Searching(0, CheckCount) & ":" & Searching(1, CheckCount))
             End If
             If ReNum > 9 And ReNum < 100 Then
-                lstTemp.Items.Add(("0") & Searching(0, CheckCount) & ":" & Searching(1, CheckCount))
+                lstTemp.Items.Add("0" & Searching(0, CheckCount) & ":" & Searching(1, CheckCount))
             End If
             If ReNum < 10 Then
-                lstTemp.Items.Add(("00") & Searching(0, CheckCount) & ":" & Searching(1, CheckCount))
+                lstTemp.Items.Add("00" & Searching(0, CheckCount) & ":" & Searching(1, CheckCount))
             End If
             CheckCount = CheckCount + 1
         Loop
@@ -651,7 +649,7 @@ Partial Public Class ePlay
                 dgvHistory.Item(2, dgvHistory.Rows.Count - 1).Value = ResultGen
                 dgvHistory.Item(3, dgvHistory.Rows.Count - 1).Value = "Movie: Random"
                 Me.dgvHistory.Sort(Column29, System.ComponentModel.ListSortDirection.Descending)
-                My.Computer.FileSystem.WriteAllText((Fldr & "History.log"), (Now & "^" & ResultTit & "^" & ResultGen & "^" & "Movie: Random" & "^^^^" + vbCr), True)
+                My.Computer.FileSystem.WriteAllText(Fldr & "History.log", Now & "^" & ResultTit & "^" & ResultGen & "^" & "Movie: Random" & "^^^^" + vbCr, True)
                 ' Accepting a movie ends the outer loop.
                 Count = FoundMovs
             Else
